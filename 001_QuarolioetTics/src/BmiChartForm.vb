@@ -28,7 +28,15 @@ Friend NotInheritable Class BmiChartForm
         Dim value As String = CStr(userWeight)
         IniFile.ReadIniValue(section, key, defaultValue, value, AppPaths.DataFolder & IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         userWeight = CSng(value)
-        userHeight = CInt(MainForm2.CurrentUser.taille)
+        ' The table is in kilograms and centimetres, so pounds and feet are converted first.
+        If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
+            userWeight = Utilities.PoundsToKilograms(userWeight)
+        End If
+        If MainForm2.CurrentUser.uniteTaille.Equals(ResourceStrings.GetString(1875657040)) Then
+            userHeight = Utilities.FeetInchesToCentimeters(MainForm2.CurrentUser.taille)
+        Else
+            userHeight = CInt(MainForm2.CurrentUser.taille)
+        End If
 
         weights = New List(Of Single)
         ' Thirteen weights from userWeight - 3 to userWeight + 3 in 0.5 steps; weightIndex ends at
@@ -96,7 +104,7 @@ Friend NotInheritable Class BmiChartForm
                 ElseIf bmi > 24 AndAlso bmi < 30 Then
                     g.FillRectangle(New SolidBrush(Color.FromArgb(235, 211, 51)), cellColumn * 55, cellRow * 25, 55, 25)
                     g.DrawString(Math.Round(bmi, 1).ToString, Me.Font, textBrush, cellColumn * 55 + 27 - 11, cellRow * 25 + 12 - 7)
-                ElseIf bmi > 30 Then
+                ElseIf bmi >= 30 Then
                     g.FillRectangle(New SolidBrush(Color.FromArgb(255, 105, 47)), cellColumn * 55, cellRow * 25, 55, 25)
                     g.DrawString(Math.Round(bmi, 1).ToString, Me.Font, textBrush, cellColumn * 55 + 27 - 11, cellRow * 25 + 12 - 7)
                 End If

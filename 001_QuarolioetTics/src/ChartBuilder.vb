@@ -767,10 +767,10 @@ Public Module ChartBuilder
         If (showTrend AndAlso _lesMesures.Count > 2) Then
             Dim _pRegr As New List(Of PointF)
             For Each dP As WeightEntry In _lesMesures
-                ' X is the whole number of days (TimeSpan.Days truncates) between this entry and
-                ' the last kept entry in list order, so the last entry sits at 0. Example:
-                ' measures on the 1st, 5th and 10th give X = 9, 5 and 0.
-                _pRegr.Add(New PointF(Math.Abs((_lesMesures.Last().DateP.Subtract(dP.DateP)).Days), CDbl(dP.Poids.ToString)))
+                ' X is the whole number of days (TimeSpan.Days truncates) from this entry to the
+                ' last kept entry in list order, so the last entry sits at 0. Example: the weight
+                ' list, newest first, with measures on the 10th, 5th and 1st gives X = -9, -4 and 0.
+                _pRegr.Add(New PointF((_lesMesures.Last().DateP.Subtract(dP.DateP)).Days, CDbl(dP.Poids.ToString)))
             Next
 
             Dim pSeg As List(Of PointF)
@@ -786,8 +786,8 @@ Public Module ChartBuilder
             End With
 
             For Each dPR As PointF In pSeg
-                ' This turns the day offset back into a date by counting X days back from the last
-                ' measure, the reverse of the mapping used to build _pRegr.
+                ' This turns the day offset back into a date, the last measure's date less X days,
+                ' the reverse of the mapping used to build _pRegr.
                 _regrI.Points.AddXY(_lesMesures.Last().DateP.AddDays(-dPR.X), CDbl(dPR.Y.ToString))
             Next
 
