@@ -45,6 +45,10 @@ Partial Friend NotInheritable Class MainForm2
 
         _toolbarDropDownProfile.DropDownItems.Add(New ToolStripControlHost(BalanceToolbar))
 
+        ' The journal tree draws a food's name apart from the rest of its text, which follows this
+        ' separator (DietXmlStore.vb:301, PriceCalculatorDialog.vb:166).
+        NoteTree.MySeparator = ResourceStrings.GetString(1875658674)
+
         Dim cheminUtilisateur As String = AppPaths.BasePath & Path.DirectorySeparatorChar & _
                                             CurrentUser.nom & _
                                             ResourceStrings.GetString(1875662838)

@@ -8,6 +8,8 @@ Partial Public Class CarreTendance
         BAISSE
         CONSTANT
         NONE
+        Stable = CONSTANT
+        Aucune = NONE
     End Enum
 
     ''' <summary>

@@ -4,7 +4,10 @@ Partial Public NotInheritable Class ChampRecherche
     Public Enum Parametres
         CONTENANT
         COMMENCANT
-
+        E = CONTENANT
+        D = COMMENCANT
+        Logiciel
+        All
     End Enum
 
     ''' <summary>
@@ -73,8 +76,7 @@ Partial Public NotInheritable Class ChampRecherche
     End Sub
 
     ''' <summary>
-    ''' Values 0 and 1 share one message and every other value gets the second. The balloon appears
-    ''' 40 px above the search icon for 2000 ms.
+    ''' The balloon shows the count 40 px above the search icon for 2000 ms.
     ''' </summary>
     Public Sub Informer(ByVal param As Integer)
 
@@ -83,11 +85,7 @@ Partial Public NotInheritable Class ChampRecherche
         toolTip1.ReshowDelay = 500
         toolTip1.IsBalloon = True
 
-        If param = 0 OrElse param = 1 Then
-            toolTip1.Show(param.ToString() & " ##bon-vehicule.gif", Me, New Point(pictureBoxRechercher.Left, pictureBoxRechercher.Top - 40), 2000)
-        Else
-            toolTip1.Show(param.ToString() & " 2014-07-01_12-01-43.gif", Me, New Point(pictureBoxRechercher.Left, pictureBoxRechercher.Top - 40), 2000)
-        End If
+        toolTip1.Show(param.ToString(), Me, New Point(pictureBoxRechercher.Left, pictureBoxRechercher.Top - 40), 2000)
 
     End Sub
     Public Property MyFont() As Font

@@ -22,9 +22,19 @@ Public NotInheritable Class MyTreeView
     Dim myForeGColor As New SolidBrush(Color.White)
     Dim myChildForeFcolor As New SolidBrush(Color.Black)
 
-    Dim imgDown As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream(""))
-    Dim imgUp As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream(""))
+    Dim imgDown As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream("Composants.Fleche-Basse.png"))
+    Dim imgUp As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream("Composants.Fleche-Haute.png"))
     Dim myRegex As Regex = New Regex("")
+
+    ''' <summary>
+    ''' The program's separator that follows the food name in a child node's text. Until it is set,
+    ''' the whole text is drawn in MyChildFont.
+    ''' </summary>
+    Public WriteOnly Property MySeparator() As String
+        Set
+            myRegex = New Regex(Regex.Escape(Value))
+        End Set
+    End Property
 
     Public Property MyParentFont() As Font
         Get
@@ -67,7 +77,6 @@ Public NotInheritable Class MyTreeView
         ' 13x13 expand image at X + 2.
         If IsNothing(e.Node.Parent) Then
             g.FillRectangle(myBackG, 0, e.Bounds.Y, Me.Width, e.Bounds.Height)
-            g.DrawString(e.Node.Text, Me.MyParentFont, myForeGColor, e.Bounds.X + 25, e.Bounds.Top + 7)
 
             Dim ms As SizeF = g.MeasureString(e.Node.Text, Me.MyParentFont)
 
@@ -104,10 +113,10 @@ Public NotInheritable Class MyTreeView
                 ' A selected child node is filled across the full control width.
                 g.FillRectangle(myForeGSelect, 0, e.Bounds.Y, Me.Width, e.Bounds.Height)
                 g.DrawString(s(0), bigFont, myChildForeFcolor, e.Bounds.X + 5, e.Bounds.Top + 8)
-                g.DrawString(s(1), Me.MyChildFont, myChildForeFcolor, e.Bounds.X + ms.Width, e.Bounds.Top + 7)
+                g.DrawString(s(1), Me.MyChildFont, myChildForeFcolor, e.Bounds.X + 5 + ms.Width, e.Bounds.Top + 7)
             Else
                 g.DrawString(s(0), bigFont, myChildForeFcolor, e.Bounds.X + 5, e.Bounds.Top + 8)
-                g.DrawString(s(1), Me.MyChildFont, myChildForeFcolor, e.Bounds.X + ms.Width, e.Bounds.Top + 7)
+                g.DrawString(s(1), Me.MyChildFont, myChildForeFcolor, e.Bounds.X + 5 + ms.Width, e.Bounds.Top + 7)
             End If
 
             ' EnsureVisible expands this node and may scroll, and this runs every time the node is
