@@ -16,10 +16,10 @@ Friend Class ActivityEntryForm
         xmldoc = xmlUser
         xmldoc_activite = xmlConstante
         If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
-            ' For pound users, MyMg is converted to kilograms and rounded to one decimal.
-            Me.quantite = CSng(Math.Round(aliment.MyMg * Utilities.PoundsToKilograms(1.0F), 1))
+            ' For pound users, Calories is converted to kilograms and rounded to one decimal.
+            Me.quantite = CSng(Math.Round(aliment.Calories * Utilities.PoundsToKilograms(1.0F), 1))
         Else
-            Me.quantite = aliment.MyMg
+            Me.quantite = aliment.Calories
         End If
         InitializeComponent()
         ' Without a valid licence the recurrence group stays disabled and Label5 stays shown.
@@ -65,14 +65,14 @@ Friend Class ActivityEntryForm
                     ' The day nodes are created in both documents if needed before the entry is
                     ' written.
                     ActivityXmlStorage.EnsureDayEntryInMemory(dateplusdiff.ToShortDateString, xmldoc_activite)
-                    DietXmlStore.writeTo_jourCou(dateplusdiff.ToShortDateString, xmldoc)
+                    DietXmlStore.xmlMettreValeurParDefaut(dateplusdiff.ToShortDateString, xmldoc)
 
 
                     ' Example: 60 g entered, quantite 2 and centre_defaut 15 give 60 × 2 × 15 / 30
                     ' = 60. CInt rounds halves to even.
                     Dim aliments_bolus As Integer = CInt(Convert.ToSingle(NumericUpDownBorder1.Value) * quantite * centre_defaut / 30)
 
-                    Dim excell = DietXmlStore.lecture_xml_remplissage(xmldoc, dateplusdiff)
+                    Dim excell = DietXmlStore.xmlTraverser(xmldoc, dateplusdiff)
 
                     ' Each share is the amount times that field over _row, rounded to two
                     ' decimals.
@@ -94,7 +94,7 @@ Friend Class ActivityEntryForm
 
                     ' Recalculation runs only for days whose date is before now.
                     If (dateplusdiff < DateTime.Now()) Then
-                        DataSync.RecalculGrammesBolus(xmldoc, xmldoc_activite)
+                        DataSync.Synchronize(xmldoc, xmldoc_activite)
                     End If
 
                 Next
@@ -106,7 +106,7 @@ Friend Class ActivityEntryForm
         Else
             Dim aliments_bolus As Integer = CInt(Convert.ToSingle(NumericUpDownBorder1.Value) * quantite * centre_defaut / 30)
 
-            Dim excell = DietXmlStore.lecture_xml_remplissage(xmldoc, MainForm2.CurrentDate)
+            Dim excell = DietXmlStore.xmlTraverser(xmldoc, MainForm2.CurrentDate)
 
             Dim Pp = Utilities.RoundDoubleTo(aliments_bolus * excell._count / excell._row, 2)
             Dim P = Utilities.RoundDoubleTo(aliments_bolus * excell._span / excell._row, 2)
@@ -118,7 +118,7 @@ Friend Class ActivityEntryForm
             ActivityXmlStorage.AddActivityEntry(Aliment_bolus, MainForm2.CurrentDate, xmldoc_activite)
 
             If CDate(MainForm2.CurrentDate) < DateTime.Now() Then
-                DataSync.RecalculGrammesBolus(xmldoc, xmldoc_activite)
+                DataSync.Synchronize(xmldoc, xmldoc_activite)
             End If
 
             xmldoc.Save(MainForm2.CurrentUser.cheminBolXml.ToString)

@@ -48,7 +48,7 @@ Friend NotInheritable Class ActivityEntryForm2
 
     Public Sub ShowHelp(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim help_Form As New MessageDialog(MessageDialog.DialogKind.QUANTITEDEFINE) : help_Form.ShowDialog() ' Afficher l'aide.
+        Dim help_Form As New MessageDialog(MessageDialog.DialogKind.Quantite) : help_Form.ShowDialog() ' Afficher l'aide.
 
     End Sub
 
@@ -60,7 +60,7 @@ Friend NotInheritable Class ActivityEntryForm2
         ' Only an exactly empty name is refused. Spaces pass.
         If txt_Aliment.Text.Equals(String.Empty) Then
             MessageBox.Show(AjouterAliment_Prog.ALIMENTVIDE, _
-                            CAP_CHECK_TXT, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) ' Vérifier qu'il y a aucune erreur
+                            Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) ' Vérifier qu'il y a aucune erreur
             Return
         End If
 
@@ -68,16 +68,16 @@ Friend NotInheritable Class ActivityEntryForm2
 
             Dim aliment_To_Add As DiaryEntry = New DiaryEntry() ' Aliment à ajouter
 
-            aliment_To_Add.setAliment(txt_Aliment.Text) ' Ajouter le nom spécifié
+            aliment_To_Add.Name = txt_Aliment.Text ' Ajouter le nom spécifié
             aliment_To_Add.setImages(String.Empty) ' Aucune images
 
             ' Vérifier l'unite de quantité du client.
             If MainForm2.CurrentUser.unitePoids.Equals(VariablesGlobales.kgl) Then
                 ' For the kgl unit the value is scaled by the pound value of one kilogram, then
                 ' rounded to one decimal.
-                aliment_To_Add.setRegimeAlimentaire(Math.Round(((cal_Q_Approx / unite_cal) * Utilities.KilogramsToPounds(1)), 1)) ' Si le client utilise les kg, appliquer le facteur de conversion en livres.
+                aliment_To_Add.Calories = Math.Round(((cal_Q_Approx / unite_cal) * Utilities.KilogramsToPounds(1)), 1) ' Si le client utilise les kg, appliquer le facteur de conversion en livres.
             Else
-                aliment_To_Add.setRegimeAlimentaire(Math.Round((cal_Q_Approx / unite_cal), 1))
+                aliment_To_Add.Calories = Math.Round((cal_Q_Approx / unite_cal), 1)
             End If
             Dim aliment_Exist As Boolean = False ' Vérifier si déjà inclus dans la liste.
 
@@ -85,10 +85,10 @@ Friend NotInheritable Class ActivityEntryForm2
             ' so the list gets no duplicate.
             For Each aliment_Actual As DiaryEntry In MainForm2.WeightList().Items
 
-                If (aliment_Actual.getAliment.Equals(txt_Aliment.Text)) Then
+                If (aliment_Actual.Name.Equals(txt_Aliment.Text)) Then
 
                     FoodDataStore.RemoveDiaryEntry(aliment_To_Add) ' Supprimer l'ancienne entrée
-                    aliment_Actual.setRegimeAlimentaire(aliment_To_Add.getRegimeAlimentaire)
+                    aliment_Actual.Calories = aliment_To_Add.Calories
                     aliment_Exist = True
                     Exit For
 
@@ -113,7 +113,7 @@ Friend NotInheritable Class ActivityEntryForm2
             ' An index of -1 would give a step of zero, and the loop would never advance.
             If cb_Heure.SelectedIndex < 0 Then
                 MessageBox.Show("Heure non spécifiée !", _
-                                    CAP_CHECK_TXT, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                    Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Return
             End If
 
@@ -124,7 +124,7 @@ Friend NotInheritable Class ActivityEntryForm2
             ' so returning here keeps it but logs no portion.
             If differenceJour < 1 Then ' Si plus petit qu'un jour ne rien ajouter à l'historique.
                 MessageBox.Show("Le délai minimum est d'un jour ! Vérifiez la date choisie !", _
-                                    CAP_CHECK_TXT, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                    Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Return
             End If
             ' The step is the chosen list index plus one: "Minuit" repeats every day, index 2
@@ -137,10 +137,10 @@ Friend NotInheritable Class ActivityEntryForm2
                 ' Both day entries must exist before getXmlCalorie reads the day at 405.
                 ActivityXmlStorage.EnsureDayEntryInMemory(dateTest.ToShortDateString, base_Calories) ' Créer l'entrée d'activités du jour s'il n'existe pas.
 
-                DietXmlStore.writeXml(dateTest.ToShortDateString, base_Historique) ' Créer l'entrée d'historique du jour s'il n'existe pas.
+                DietXmlStore.xmlMettreValeurParDefaut(dateTest.ToShortDateString, base_Historique) ' Créer l'entrée d'historique du jour s'il n'existe pas.
 
                 Dim nb_Q_A As Integer = num_Gramme.Value ' Quantité.
-                Dim calorie As DisplayMetrics = DietXmlStore.getXmlCalorie(base_Historique, dateTest) ' Récupère les calories se trouvant dans la quantité 1.
+                Dim calorie As DisplayMetrics = DietXmlStore.xmlTraverser(base_Historique, dateTest) ' Récupère les calories se trouvant dans la quantité 1.
 
                 ' Each value is scaled by the product weight over calorie._row and rounded to two
                 ' decimals. For example, with _count 50, _row 100 and 200 g, G_A is 100.
@@ -168,7 +168,7 @@ Friend NotInheritable Class ActivityEntryForm2
                 ' Date.Now includes the time of day, so the current date, at midnight, usually
                 ' passes and future days are skipped.
                 If dateTest < Date.Now Then
-                    DataSync.ajouterModif(base_Historique, base_Calories)
+                    DataSync.Synchronize(base_Historique, base_Calories)
                 End If
 
             Next
@@ -178,7 +178,7 @@ Friend NotInheritable Class ActivityEntryForm2
         Else
 
             Dim nb_Q_A As Integer = num_Gramme.Value ' Quantité.
-            Dim calorie As DisplayMetrics = DietXmlStore.getXmlCalorie(base_Historique, MainForm2.CurrentDate) ' Récupère les calories se trouvant dans la quantité 1.
+            Dim calorie As DisplayMetrics = DietXmlStore.xmlTraverser(base_Historique, MainForm2.CurrentDate) ' Récupère les calories se trouvant dans la quantité 1.
 
             Dim G_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._count / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
             Dim I_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._span / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
@@ -198,7 +198,7 @@ Friend NotInheritable Class ActivityEntryForm2
             ActivityXmlStorage.AddActivityEntry(aliment_Ajoute, MainForm2.CurrentDate, base_Calories)
 
             If CDate(MainForm2.CurrentDate) < Date.Now Then
-                DataSync.ajouterModif(base_Historique, base_Calories)
+                DataSync.Synchronize(base_Historique, base_Calories)
             End If
 
             base_Historique.Save(MainForm2.CurrentUser.cheminBolXml.ToString)
@@ -245,7 +245,7 @@ Friend NotInheritable Class ActivityEntryForm2
 
     Public Sub OnProCheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Unticks the meal option when the licence is not valid.
-        If Not HardwareIdentity.IsLicenseValid() Then MessageBox.Show("Non disponible dans cette version !", CAP_CHECK_TXT, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) : chk_Repas.Checked = False
+        If Not HardwareIdentity.IsLicenseValid() Then MessageBox.Show("Non disponible dans cette version !", Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) : chk_Repas.Checked = False
     End Sub
 
     Public Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -167,7 +167,7 @@ Module ActivityXmlStorage
             ' This compares the strings directly, so day must be formatted exactly like
             ' CurrentDate.
             If (day.Equals(MainForm2.CurrentDate)) Then
-                DietXmlStore.addMonitoring(day, xmlempty)
+                DietXmlStore.xmlMettreLesValeurs(day, xmlempty)
             End If
 
             Return False
@@ -404,7 +404,7 @@ Module ActivityXmlStorage
                     xmlDocument.Save(MainForm2.CurrentUser.cheminBolXml.ToString)
                     If Not (day.Equals(MainForm2.CurrentDate)) Then
                     Else
-                        DietXmlStore.addMonitoring(day, xmlDocument)
+                        DietXmlStore.xmlMettreLesValeurs(day, xmlDocument)
                     End If
                     ' If the day is absent, nothing changes and the method still returns True.
                     Exit For
@@ -415,7 +415,7 @@ Module ActivityXmlStorage
             Return True
         Else
             If (day.Equals(MainForm2.CurrentDate)) Then
-                DietXmlStore.addMonitoring(day, xmlDocument)
+                DietXmlStore.xmlMettreLesValeurs(day, xmlDocument)
             End If
 
             Return False
@@ -456,7 +456,7 @@ Module ActivityXmlStorage
                     ' string.
                     If Not (day.Equals(MainForm2.CurrentDate)) Then
                     Else
-                        DietXmlStore.addMonitoring(day, xmlDocument)
+                        DietXmlStore.xmlMettreLesValeurs(day, xmlDocument)
                     End If
                     Exit For
                 End If
@@ -466,7 +466,7 @@ Module ActivityXmlStorage
             Return True
         Else
             If (day.Equals(MainForm2.CurrentDate)) Then
-                DietXmlStore.addMonitoring(day, xmlDocument)
+                DietXmlStore.xmlMettreLesValeurs(day, xmlDocument)
             End If
             Return False
         End If

@@ -8,7 +8,7 @@ Imports System.Drawing.Drawing2D
 Partial Friend Class AddFoodForm
 
     Dim aliment As Food
-    Dim alim As CatalogStore
+    Dim alim As Catalog
     Public BlueBrush As New LinearGradientBrush(New Point(0, 0), New Point(200, 200), Color.FromArgb(33, 102, 144), Color.FromArgb(33, 227, 253))
     Public OrangeBrush As New LinearGradientBrush(New Point(0, 0), New Point(200, 200), Color.Orange, Color.FromArgb(255, 192, 128))
     Public GreenBrush As New LinearGradientBrush(New Point(0, 0), New Point(200, 200), Color.Green, Color.LightGreen)
@@ -25,7 +25,7 @@ Partial Friend Class AddFoodForm
     ''' <summary>
     ''' OnFormLoad and AddEntry dereference both arguments, so the form needs this constructor.
     ''' </summary>
-    Public Sub New(ByRef _Aliment As Food, ByRef _Sup_Aliment As CatalogStore)
+    Public Sub New(ByRef _Aliment As Food, ByRef _Sup_Aliment As Catalog)
 
         ' Cet appel de méthode est requis par le Concepteur Windows Form.
         InitializeComponent()
@@ -38,22 +38,22 @@ Partial Friend Class AddFoodForm
 
         Me.ComboBoxBorder1.SelectedIndex = 0
 
-        ' With che() at 0 the second choice is removed, so the quantity is always read as grams.
-        If aliment.che() = 0 Then
+        ' With Weight at 0 the second choice is removed, so the quantity is always read as grams.
+        If aliment.Weight = 0 Then
             Me.ComboBoxBorder1.Items.RemoveAt(1)
         End If
 
-        Me.CalorieTotalLabel.Text = aliment.cha().ToString
+        Me.CalorieTotalLabel.Text = aliment.Calories.ToString
 
         LstData.Clear()
-        LstData.Add(New PieData("P", aliment.fi(), StringResources.StatusBrushes.BlueBrush))
-        LstData.Add(New PieData("%", aliment.fj(), StringResources.StatusBrushes.YellowBrush))
-        LstData.Add(New PieData("L", aliment.chb(), StringResources.StatusBrushes.GreenBrush))
+        LstData.Add(New PieData("P", aliment.Proteins, StringResources.StatusBrushes.BlueBrush))
+        LstData.Add(New PieData("%", aliment.Carbohydrates, StringResources.StatusBrushes.YellowBrush))
+        LstData.Add(New PieData("L", aliment.Lipids, StringResources.StatusBrushes.GreenBrush))
         Me.Pie1.SetList(LstData)
 
-        Me.Label15.Text = aliment.fi()
-        Me.Label12.Text = aliment.fj()
-        Me.Label5.Text = aliment.chb()
+        Me.Label15.Text = aliment.Proteins
+        Me.Label12.Text = aliment.Carbohydrates
+        Me.Label5.Text = aliment.Lipids
 
         keyListener.HookKeyDown(Me)
 
@@ -69,24 +69,24 @@ Partial Friend Class AddFoodForm
         If ComboBoxBorder1.SelectedIndex = 0 Then
             poids = Utilities.RoundTo(CSng(Me.NumericUpDownBorder1.Value), 1)
         Else
-            ' The count is multiplied by che() and rounded to one decimal; 2.5 with che() at 30
+            ' The count is multiplied by Weight and rounded to one decimal; 2.5 with Weight at 30
             ' gives 75.
-            poids = Utilities.RoundTo(aliment.che() * CSng(Me.NumericUpDownBorder1.Value), 1)
+            poids = Utilities.RoundTo(aliment.Weight * CSng(Me.NumericUpDownBorder1.Value), 1)
         End If
 
-        Dim nw As New DayRecord
+        Dim nw As New ActivityItem2
 
-        nw.Nom = aliment.fh()
-        ' CLng rounds to a whole number before \ truncates; 123.4 g with cha() at 52 gives 6416.8,
+        nw.Nom = aliment.Name
+        ' CLng rounds to a whole number before \ truncates; 123.4 g with Calories at 52 gives 6416.8,
         ' then 6417 \ 100 = 64.
-        nw.Calorie = CInt(CLng(poids * aliment.cha()) \ 100)
-        ' Each figure is scaled per 100 g; 150 g with fi() at 20 gives 30.
-        nw.Protide = poids * CSng(aliment.fi()) / 100
-        nw.Glucide = poids * CSng(aliment.fj()) / 100
-        nw.Lipide = poids * CSng(aliment.chb()) / 100
+        nw.Calorie = CInt(CLng(poids * aliment.Calories) \ 100)
+        ' Each figure is scaled per 100 g; 150 g with Proteins at 20 gives 30.
+        nw.Protide = poids * CSng(aliment.Proteins) / 100
+        nw.Glucide = poids * CSng(aliment.Carbohydrates) / 100
+        nw.Lipide = poids * CSng(aliment.Lipids) / 100
         nw.Poids = poids
 
-        alim.cho().Add(nw)
+        alim.Items.Add(nw)
 
         Me.Close()
 

@@ -40,7 +40,7 @@ Friend NotInheritable Class AllocationForm
 
         objetAliment = p_Aliment
 
-        txtAliment.Text = objetAliment.getNomAliment()
+        txtAliment.Text = objetAliment.Name
 
         ' 100 matches the box's starting Value, so the first return to weight mode shows 100.
         _newQuantity = 100
@@ -48,7 +48,7 @@ Friend NotInheritable Class AllocationForm
         docJournee = p_docJournee
         ' initialisation des libelles
 
-        ptxtAliment.Text = objetAliment.getPoidsCalorique()
+        ptxtAliment.Text = objetAliment.Calories
     End Sub
 
 
@@ -61,7 +61,7 @@ Friend NotInheritable Class AllocationForm
         ' object.
         objetAliment = New Food
 
-        objetAliment.setNomAliment(p_Aliment.getNomAliment())
+        objetAliment.Name = p_Aliment.Name
         objetAliment.setIdAliment(p_Aliment.getIdAliment())
         objetAliment.setTypeAliment(p_Aliment.getTypeAliment())
         objetAliment.setRepas(p_Aliment.getRepas())
@@ -70,7 +70,7 @@ Friend NotInheritable Class AllocationForm
         objetAliment.setValeur(p_Aliment.getValeur())
 
 
-        txtAliment.Text = objetAliment.getNomAliment()
+        txtAliment.Text = objetAliment.Name
 
         _newQuantity = 100
         docAliment = p_docAliment
@@ -81,7 +81,7 @@ Friend NotInheritable Class AllocationForm
         newPoidsCalorique = p_newPoidsCalorique
         docDureeFeedback = p_docDureeFeedback
 
-        ptxtAliment.Text = objetAliment.getPoidsCalorique()
+        ptxtAliment.Text = objetAliment.Calories
     End Sub
 
 #End Region
@@ -112,12 +112,12 @@ Friend NotInheritable Class AllocationForm
                 newQte = Utilities.RoundTo(Convert.ToSingle(PercentBox.Value), 1)
             Else
                 ' Le poids total 
-                newQte = Utilities.RoundTo(objetAliment.getPoidsPortion() * Convert.ToSingle(PercentBox.Value), 1)
+                newQte = Utilities.RoundTo(objetAliment.Weight * Convert.ToSingle(PercentBox.Value), 1)
 
             End If
 
             ' - J'ajoute l'élément
-            Dim elem As String = DietXmlStore.AddElementAListe(objetAliment, cbo_Recommander_Consommer.SelectedItem.ToString(), MainForm2.CurrentDate, newQte, 0, docAliment)
+            Dim elem As String = DietXmlStore.xmlAjouterAliment(objetAliment, cbo_Recommander_Consommer.SelectedItem.ToString(), MainForm2.CurrentDate, newQte, 0, docAliment)
 
             ' J'ajoute une node au dailymenu
             Select Case cbo_Recommander_Consommer.SelectedIndex
@@ -143,11 +143,11 @@ Friend NotInheritable Class AllocationForm
 
             End Select
 
-            DietXmlStore.MiseAJourNutritionResult()
+            DietXmlStore.compterNombreActivite()
 
             ' Sauvegarder le journalAlimentaire
             If CDate(MainForm2.CurrentDate) < Date.Now Then
-                DataSync.SauvegarderJournal(docAliment, docJournee)
+                DataSync.Synchronize(docAliment, docJournee)
                 If MainForm2.HistoryListBox().Items.Count > 0 Then
                     MainForm2.ToolbarButtonNew.Enabled = True
                     MainForm2.ToggleMonth.Enabled = True
@@ -166,7 +166,7 @@ Friend NotInheritable Class AllocationForm
 
         If MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionOne) OrElse MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionTwo) Then
 
-            If CInt(MainForm2.StatusValue.Text) < CDec(objetAliment.getCalories()) * PercentBox.Value / 100D Then
+            If CInt(MainForm2.StatusValue.Text) < CDec(objetAliment.Calories) * PercentBox.Value / 100D Then
                 picWarning.Visible = True
             Else
                 picWarning.Visible = False
@@ -179,7 +179,7 @@ Friend NotInheritable Class AllocationForm
 
         ' A zero portion weight would divide by zero when converting to portions, so portion mode
         ' is removed.
-        If objetAliment.getPoidsPortion() = 0 Then
+        If objetAliment.Weight = 0 Then
             cbo_Poids_Calorique_ParPortion.Items.RemoveAt(1)
         End If
 
@@ -239,7 +239,7 @@ Friend NotInheritable Class AllocationForm
         ElseIf HardwareIdentity.IsLicenseValid() Then
             ' This turns the weight into a portion count, e.g. 150 g / 60 g = 2.5. It never goes
             ' below 1, which is the box's Minimum, so 30 g / 60 g gives 1.
-            PercentBox.Value = New Decimal(Math.Max(Convert.ToSingle(PercentBox.Value) / objetAliment.getPoidsPortion(), 1.0F))
+            PercentBox.Value = New Decimal(Math.Max(Convert.ToSingle(PercentBox.Value) / objetAliment.Weight, 1.0F))
         Else
 
             MessageBox.Show(ResourceStrings.GetString(1875660896), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -266,7 +266,7 @@ Friend NotInheritable Class AllocationForm
             If cbo_Poids_Calorique_ParPortion.SelectedIndex = 0 Then
                 ' In weight mode the calories are per 100 units, e.g. 250 kcal and 150 g give 375
                 ' kcal. The warning shows when the remaining allowance is below that.
-                If CInt(MainForm2.StatusValue.Text) < CDec(objetAliment.getCalories()) * PercentBox.Value / 100D Then
+                If CInt(MainForm2.StatusValue.Text) < CDec(objetAliment.Calories) * PercentBox.Value / 100D Then
                     picWarning.Visible = True
                 Else
                     picWarning.Visible = False
@@ -276,7 +276,7 @@ Friend NotInheritable Class AllocationForm
 
                 ' In portion mode the calories scale with count × portion weight, e.g. 200 kcal
                 ' per 100 g, 2 portions of 50 g: 200 × 2 × 50 / 100 = 200 kcal.
-                If CInt(MainForm2.StatusValue.Text) < Convert.ToSingle(CDec(objetAliment.getCalories()) * PercentBox.Value) * objetAliment.getPoidsPortion() / 100.0F Then
+                If CInt(MainForm2.StatusValue.Text) < Convert.ToSingle(CDec(objetAliment.Calories) * PercentBox.Value) * objetAliment.Weight / 100.0F Then
                     picWarning.Visible = True
                 Else
                     picWarning.Visible = False

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Lists the .bac backups in DataFolder\Backup, creates at most one backup per day from Cours.xml,
+''' Lists the .bac backups in DataFolder\Backup, creates at most one backup per day from the food catalog,
 ''' and restores the chosen one over it.
 ''' </summary>
 Friend NotInheritable Class BackupForm
@@ -44,10 +44,10 @@ Friend NotInheritable Class BackupForm
     Public Sub RestoreSelectedBackup(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not Me.ListeBackup.SelectedItem Is Nothing Then
             'Delete the current data file
-            File.Delete(MainForm2.DataFolder & Path.DirectorySeparatorChar & "Cours.xml")
+            File.Delete(MainForm2.DataFolder & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875658445))
 
             'copy selected Backup over the data file
-            File.Copy(MainForm2.DataFolder & Path.DirectorySeparatorChar & "Backup" & Path.DirectorySeparatorChar & Me.ListeBackup.SelectedItem.ToString() + ".bac", MainForm2.DataFolder & Path.DirectorySeparatorChar & "Cours.xml")
+            File.Copy(MainForm2.DataFolder & Path.DirectorySeparatorChar & "Backup" & Path.DirectorySeparatorChar & Me.ListeBackup.SelectedItem.ToString() + ".bac", MainForm2.DataFolder & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875658445))
 
             ' Display message
             MessageBox.Show("Backup : " + Me.ListeBackup.SelectedItem.ToString() + " will be Deleted ", "DeleteBackup", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
@@ -73,7 +73,7 @@ Friend NotInheritable Class BackupForm
         Else
 
             'copy the data file to Backup folder
-            File.Copy(MainForm2.DataFolder & Path.DirectorySeparatorChar & "Cours.xml", MainForm2.DataFolder & Path.DirectorySeparatorChar & "Backup" & Path.DirectorySeparatorChar & Replace(DateTime.Now.ToShortDateString, "/", "_") + ".bac")
+            File.Copy(MainForm2.DataFolder & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875658445), MainForm2.DataFolder & Path.DirectorySeparatorChar & "Backup" & Path.DirectorySeparatorChar & Replace(DateTime.Now.ToShortDateString, "/", "_") + ".bac")
 
             'Add Item to ListBox
             ListeBackup.Items.Add(Replace(DateTime.Now.ToShortDateString, "/", "_"))

@@ -43,18 +43,18 @@ Partial Friend NotInheritable Class BudgetEntryForm
         End If
 
         Dim al As Food = New Food()
-        al.SetName(NameTextBox.Text)
+        al.Name = NameTextBox.Text
         ' The amount input has no decimal places and ranges from 1 to 5000, so the integer
         ' conversion keeps its value.
-        al.SetUnitWeight(Convert.ToInt32(AmountInput.Value))
+        al.Calories = Convert.ToInt32(AmountInput.Value)
         ' Rounding to 2 places matches the two decimals shown by the share inputs, which range
         ' from 0 to 1000.
-        al.SetFirstShare(Utilities.RoundTo(Convert.ToSingle(FirstShareInput.Value), 2))
-        al.SetSecondShare(Utilities.RoundTo(Convert.ToSingle(SecondShareInput.Value), 2))
-        al.SetThirdShare(Utilities.RoundTo(Convert.ToSingle(ThirdShareInput.Value), 2))
-        al.SetCategory(CategoryComboBox.SelectedItem.ToString())
+        al.Proteins = Utilities.RoundTo(Convert.ToSingle(FirstShareInput.Value), 2)
+        al.Carbohydrates = Utilities.RoundTo(Convert.ToSingle(SecondShareInput.Value), 2)
+        al.Lipids = Utilities.RoundTo(Convert.ToSingle(ThirdShareInput.Value), 2)
+        al.Category = CategoryComboBox.SelectedItem.ToString()
         ' The rate input shows one decimal, so it is rounded to 1 place.
-        al.SetRate(Utilities.RoundTo(Convert.ToSingle(RateInput.Value), 1))
+        al.Weight = Utilities.RoundTo(Convert.ToSingle(RateInput.Value), 1)
         FoodDataStore.AddFood(al, xmlDoc)
 
         ' The new item goes into the main list only when its category equals the name the form was
@@ -99,7 +99,7 @@ Partial Friend NotInheritable Class BudgetEntryForm
 
     Public Sub OpenSettings(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim imgsup As MessageDialog
-        imgsup = New MessageDialog(MessageDialog.DialogKind.Settings)
+        imgsup = New MessageDialog(MessageDialog.DialogKind.Aliment)
         imgsup.ShowDialog()
     End Sub
 

@@ -136,7 +136,7 @@ Partial Class CalendarForm
             End If
 
             ' Ici, on met les repas
-            Dim contenuRepasDuJour As DisplayMetrics = DietXmlStore.GetDayMeal(xdoc, monProcuSucre.ToShortDateString)
+            Dim contenuRepasDuJour As DisplayMetrics = DietXmlStore.xmlTraverser(xdoc, monProcuSucre.ToShortDateString)
 
             ' Certains jours, il n'y a pas de repas
             If Not contenuRepasDuJour Is Nothing Then

@@ -14,7 +14,7 @@ Friend NotInheritable Class CatalogForm
     Private doc As Xml.XmlDocument
 
     Private _recherche As New Food()
-    Private _actions As New CatalogStore()
+    Private _actions As New Catalog()
 
     Public Sub New(ByVal sourceList As List(Of String), ByVal document As Xml.XmlDocument)
 
@@ -57,7 +57,7 @@ Friend NotInheritable Class CatalogForm
 
         ListBox6.Items.AddRange(listeSource.ToArray())
 
-        Me.ItemGrid.DataSource = Me._actions.Ingredient
+        Me.ItemGrid.DataSource = Me._actions.Items
 
         Me.tableLayoutPanel3.ColumnStyles.Item(1).Width = 0.0F
 
@@ -88,7 +88,7 @@ Friend NotInheritable Class CatalogForm
                 ' "modified" tooltip.
                 If Me._tri Then
 
-                    tooltip.SetToolTip(ListBox6, "Modifié le " + e1.Kind())
+                    tooltip.SetToolTip(ListBox6, "Modifié le " + e1.Category)
 
                 Else
 
@@ -247,7 +247,7 @@ Friend NotInheritable Class CatalogForm
         If Me._actions IsNot Nothing Then
 
             ' Statistics open only when the catalog holds at least one ingredient.
-            If Me._actions.Ingredient.Count > 0 Then
+            If Me._actions.Items.Count > 0 Then
 
                 Dim p As New StatisticsForm(Me._actions)
 
@@ -285,7 +285,7 @@ Friend NotInheritable Class CatalogForm
 
                 If e.Index <> -1 Then
 
-                    If DirectCast(ListBox6.Items.Item(e.Index), Food).Kind().Equals("Recette") Then
+                    If DirectCast(ListBox6.Items.Item(e.Index), Food).Category.Equals("Recette") Then
 
                         e.Graphics.DrawImage(imageUne, e.Bounds.X + 2, e.Bounds.Y + 4, 12, 12)
 
@@ -334,9 +334,9 @@ Friend NotInheritable Class CatalogForm
 
         If Me.ItemGrid.SelectedRows.Count > 0 Then
 
-            ' Removes the grid's current row object, which must be a DayRecord, from the bound
+            ' Removes the grid's current row object, which must be a ActivityItem2, from the bound
             ' ingredient list.
-            Me._actions.Ingredient.Remove(CType(Me.ItemGrid.CurrentRow.DataBoundItem, DayRecord))
+            Me._actions.Items.Remove(CType(Me.ItemGrid.CurrentRow.DataBoundItem, ActivityItem2))
 
             Me.UpdatePropertys()
 
@@ -349,14 +349,14 @@ Friend NotInheritable Class CatalogForm
         Me._recherche.Code = Me._actions.Categorie
         Me._recherche.Prix = Me._actions.Prix
         Me._recherche.TVA = Me._actions.TVA
-        Me._recherche.Code = Me._actions.Nom
+        Me._recherche.Code = Me._actions.Name
 
     End Sub
 
     Public Sub OnSave(ByVal sender As Object, ByVal e As EventArgs)
 
         ' Without a valid licence, saving is allowed only while no catalog has been saved yet.
-        If Not HardwareIdentity.IsLicenseValid() AndAlso CatalogPersistence.GetCatalogs().Count > 0 Then
+        If Not HardwareIdentity.IsLicenseValid() AndAlso FoodDataStore.LoadRecipes(Me.doc).Count > 0 Then
 
             Call MessageBox.Show("Cette fonction nécessite un redémarrage..", "Avertissement", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
@@ -370,7 +370,7 @@ Friend NotInheritable Class CatalogForm
 
                 ' The name is stored before validation, so it stays set even when a later check
                 ' rejects the save.
-                Me._actions.Nom = Me.TextBox1.Text
+                Me._actions.Name = Me.TextBox1.Text
 
                 If Utilities.IsValidFileName(Me.TextBox1.Text) Then
 
@@ -384,7 +384,7 @@ Friend NotInheritable Class CatalogForm
 
                         ' The form closes only on a successful save; on failure it stays open with
                         ' its entries intact.
-                        If CatalogPersistence.Save(Me._actions) Then
+                        If FoodDataStore.AddRecipe(Me._actions, Me.doc) Then
 
                             MessageBox.Show("Sauvegarde Ok !", "Avertissement", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 

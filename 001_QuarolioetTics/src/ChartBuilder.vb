@@ -869,8 +869,8 @@ Public Module ChartBuilder
         For Each entry As WeightEntry In entries
             ' A measurement of 0 is not plotted, so entries without this value leave no point at
             ' zero.
-            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.ceb <> 0) Then
-                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.ceb.ToString))
+            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.Poitrine <> 0) Then
+                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.Poitrine.ToString))
             End If
         Next
 
@@ -893,7 +893,7 @@ Public Module ChartBuilder
     End Sub
 
     ''' <summary>
-    ''' This is the same as PlotMeasurementOne, for Mensurations.cec.
+    ''' This is the same as PlotMeasurementOne, for Mensurations.Ventre.
     ''' </summary>
     Public Sub PlotMeasurementTwo(ByVal chart As System.Windows.Forms.DataVisualization.Charting.Chart, ByVal area As System.Windows.Forms.DataVisualization.Charting.ChartArea, ByVal entries As List(Of WeightEntry), ByVal period As Integer, ByVal user As Quarolio_et_Tics.Utilisateur)
 
@@ -960,8 +960,8 @@ Public Module ChartBuilder
 
         ' Rajout des mesures
         For Each entry As WeightEntry In entries
-            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.cec <> 0) Then
-                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.cec.ToString))
+            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.Ventre <> 0) Then
+                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.Ventre.ToString))
             End If
         Next
 
@@ -983,7 +983,7 @@ Public Module ChartBuilder
     End Sub
 
     ''' <summary>
-    ''' This is the same as PlotMeasurementOne, for Mensurations.ced.
+    ''' This is the same as PlotMeasurementOne, for Mensurations.Cuisse.
     ''' </summary>
     Public Sub PlotMeasurementThree(ByVal chart As System.Windows.Forms.DataVisualization.Charting.Chart, ByVal area As System.Windows.Forms.DataVisualization.Charting.ChartArea, ByVal entries As List(Of WeightEntry), ByVal period As Integer, ByVal user As Quarolio_et_Tics.Utilisateur)
 
@@ -1050,8 +1050,8 @@ Public Module ChartBuilder
 
         ' Rajout des mesures
         For Each entry As WeightEntry In entries
-            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.ced <> 0) Then
-                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.ced.ToString))
+            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.Cuisse <> 0) Then
+                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.Cuisse.ToString))
             End If
         Next
 
@@ -1073,7 +1073,7 @@ Public Module ChartBuilder
     End Sub
 
     ''' <summary>
-    ''' This is the same as PlotMeasurementOne, for Mensurations.cee.
+    ''' This is the same as PlotMeasurementOne, for Mensurations.Bras.
     ''' </summary>
     Public Sub PlotMeasurementFour(ByVal chart As System.Windows.Forms.DataVisualization.Charting.Chart, ByVal area As System.Windows.Forms.DataVisualization.Charting.ChartArea, ByVal entries As List(Of WeightEntry), ByVal period As Integer, ByVal user As Quarolio_et_Tics.Utilisateur)
 
@@ -1140,8 +1140,8 @@ Public Module ChartBuilder
 
         ' Rajout des mesures
         For Each entry As WeightEntry In entries
-            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.cee <> 0) Then
-                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.cee.ToString))
+            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.Bras <> 0) Then
+                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.Bras.ToString))
             End If
         Next
 
@@ -1163,7 +1163,7 @@ Public Module ChartBuilder
     End Sub
 
     ''' <summary>
-    ''' This is the same as PlotMeasurementOne, for Mensurations.civ, with one fixed tooltip
+    ''' This is the same as PlotMeasurementOne, for Mensurations.TourTaille, with one fixed tooltip
     ''' whatever the height unit.
     ''' </summary>
     Public Sub PlotMeasurementFive(ByVal chart As System.Windows.Forms.DataVisualization.Charting.Chart, ByVal area As System.Windows.Forms.DataVisualization.Charting.ChartArea, ByVal entries As List(Of WeightEntry), ByVal period As Integer, ByVal user As Quarolio_et_Tics.Utilisateur)
@@ -1231,8 +1231,8 @@ Public Module ChartBuilder
 
         ' Rajout des mesures
         For Each entry As WeightEntry In entries
-            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.civ <> 0) Then
-                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.civ.ToString))
+            If (entry.DateP > startDate AndAlso entry.DateP <= endDate AndAlso entry.Mensurations.TourTaille <> 0) Then
+                ser1.Points.AddXY(entry.DateP, CDbl(entry.Mensurations.TourTaille.ToString))
             End If
         Next
 

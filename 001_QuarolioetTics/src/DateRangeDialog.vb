@@ -32,7 +32,7 @@ Friend NotInheritable Class DateRangeDialog
             xmlActivide.Save(MainForm2.CurrentUser.cheminActiviteXml)
             xmlBol.Save(MainForm2.CurrentUser.cheminBolXml.ToString)
 
-            DataSync.bal_Suivi(xmlBol, xmlActivide)
+            DataSync.Synchronize(xmlBol, xmlActivide)
             MessageBox.Show("La mise à jour a bien été effectuée ..", "Alerte", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Close()
         End If

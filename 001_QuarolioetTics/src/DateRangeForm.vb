@@ -1,6 +1,6 @@
 Friend NotInheritable Class DateRangeForm
 
-    Private client As DayRecord
+    Private client As ActivityItem2
     Private jour As String
     Private xmlDocMois As System.Xml.XmlDocument
     Private xmlDocAffichage As System.Xml.XmlDocument
@@ -17,7 +17,7 @@ Friend NotInheritable Class DateRangeForm
 
         InitializeComponent()
 
-        Dim c As DayRecord = EntryFactory.ga(idClient)
+        Dim c As ActivityItem2 = EntryFactory.FromText(idClient)
 
         Me.client = c
         Me.jour = jourDeLaSemaine
@@ -52,13 +52,13 @@ Friend NotInheritable Class DateRangeForm
         For i As Integer = nbAAfficher To nbEnTout Step nbAAfficher
 
             Dim maDate As Date = CDate(MainForm2.CurrentDate).AddDays(i)
-            DietXmlStore.lr(maDate.ToShortDateString, xmlDocMois)
+            DietXmlStore.xmlMettreValeurParDefaut(maDate.ToShortDateString, xmlDocMois)
 
-            DietXmlStore.lr(client, jour, maDate.ToShortDateString, MonEnumCrenau.LeCadre, xmlDocMois)
+            DietXmlStore.xmlAjouterAlimentSansSauvegarde(client, jour, maDate.ToShortDateString, MonEnumCrenau.LeCadre, xmlDocMois)
         Next
 
         xmlDocMois.Save(MainForm2.CurrentUser.cheminBolXml.ToString())
-        DataSync.cdp(xmlDocMois, xmlDocAffichage)
+        DataSync.Synchronize(xmlDocMois, xmlDocAffichage)
 
         MessageBox.Show("Ajout du client réalisé avec succès", "Ajout Client", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
         Me.Close()

@@ -43,7 +43,7 @@ Friend NotInheritable Class DateRangeForm3
             'Select the entire period
 
             For nbdy As Integer = 0 To Year
-                DietXmlStore.lr(nodeDate.Text, TimeStart.Value.AddDays(nbdy).ToShortDateString, man1)
+                DietXmlStore.xmlChangerValAliment(nodeDate.Text, TimeStart.Value.AddDays(nbdy).ToShortDateString, man1)
             Next
             ' Save the document
             man1.Save(MainForm2.CurrentUser.cheminBolXml.ToString())
@@ -54,8 +54,8 @@ Friend NotInheritable Class DateRangeForm3
                 ' Both bounds include the current date.
                 If (CDate(MainForm2.CurrentDate) <= Me.TimeEnd.Value.Date) Then
 
-                    CountEDT = DietXmlStore.lr(man1, MainForm2.CurrentDate)
-                    DietXmlStore.ls(MainForm2.CurrentDate, man1)
+                    CountEDT = DietXmlStore.xmlTraverser(man1, MainForm2.CurrentDate)
+                    DietXmlStore.xmlMettreLesValeurs(MainForm2.CurrentDate, man1)
 
                     nodeDate.Nodes.Clear()
 
@@ -63,7 +63,7 @@ Friend NotInheritable Class DateRangeForm3
             End If
 
             ' This runs only after man1 has been saved.
-            DataSync.cdp(man1, manager1)
+            DataSync.Synchronize(man1, manager1)
 
             MessageBox.Show("This period of EDT will be erased", "DeleteBackup", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
             Close()

@@ -21,15 +21,15 @@ Friend NotInheritable Class DateShiftDialog
             ' An earlier start date makes the step negative so the loop counts down.
             pas = -pas
         End If
-        Dim entree As DayRecord
+        Dim entree As ActivityItem2
         ' Starts at pas, so the current day is never written. 10 days with step 3 writes days 3, 6
         ' and 9; 0 days writes nothing, yet the file is still saved.
         For jour As Integer = pas To nbJours Step pas
             d = CDate(MainForm2.CurrentDate).AddDays(jour)
             For Count As Integer = Me.NoeudTraitement.Nodes.Count - 1 To 0 Step -1
-                DietXmlStore.WriteDay(d.ToShortDateString, Me.XmlTraitement)
-                entree = EntryFactory.FromName(Me.NoeudTraitement.Nodes(Count).Text)
-                DietXmlStore.WriteDay(entree, Me.NoeudTraitement.Nodes(Count).Parent.Text, d.ToShortDateString, CByte(1), Me.XmlTraitement)
+                DietXmlStore.xmlMettreValeurParDefaut(d.ToShortDateString, Me.XmlTraitement)
+                entree = EntryFactory.FromText(Me.NoeudTraitement.Nodes(Count).Text)
+                DietXmlStore.xmlAjouterAlimentSansSauvegarde(entree, Me.NoeudTraitement.Nodes(Count).Parent.Text, d.ToShortDateString, CByte(1), Me.XmlTraitement)
             Next
         Next
         Me.XmlTraitement.Save(MainForm2.CurrentUser.cheminBolXml.ToString)

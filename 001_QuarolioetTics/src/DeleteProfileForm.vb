@@ -11,7 +11,7 @@ Friend NotInheritable Class DeleteProfileForm
     End Sub
 
     Public Sub LoadProfiles(sender As Object, e As EventArgs)
-        txts.Text = food.GetName()
+        txts.Text = food.Name
         Dim count As Integer = Me.document.DocumentElement.ChildNodes.Count
         Dim names As String() = New String(count - 1) {}
         For i As Integer = 0 To count - 1
@@ -21,7 +21,7 @@ Friend NotInheritable Class DeleteProfileForm
         ' Drop entries that must not be offered, including the item's current category. Remove
         ' ignores values not in the list.
         Me.cmbs.Items.Remove(ResourceStrings.GetString(1875664127))
-        Me.cmbs.Items.Remove(Me.food.GetCategory())
+        Me.cmbs.Items.Remove(Me.food.Category)
         ' Throws if no other category remains.
         Me.cmbs.SelectedIndex = 0
 
@@ -34,7 +34,7 @@ Friend NotInheritable Class DeleteProfileForm
         Try
             ' The item leaves its old category before the new one is set and it is re-added.
             FoodDataStore.RemoveFood(Me.food, MainForm2.DataFolder, Me.document)
-            Me.food.SetCategory(Me.cmbs.SelectedItem.ToString())
+            Me.food.Category = Me.cmbs.SelectedItem.ToString()
             FoodDataStore.AddFood(Me.food, Me.document)
 
             ' The main list's selected row must be this item.

@@ -19,7 +19,7 @@ Partial Friend NotInheritable Class DietForm
 
         InitializeComponent()
 
-        ' The document is kept so SaveDiet can pass it to DietXmlStore.lr.
+        ' The document is kept so SaveDiet can pass it to DietXmlStore.xmlModifierObjectifs.
         cls_XMLProfilUtilisateur = xml
 
     End Sub
@@ -449,7 +449,7 @@ Partial Friend NotInheritable Class DietForm
                 Dim grammesGlu As Integer = pourcGlu * caloriesCibles \ 100 \ 4
                 Dim grammesLip As Integer = pourcLip * caloriesCibles \ 100 \ 9
 
-                DietXmlStore.lr(caloriesCibles, grammesProt, grammesGlu, grammesLip, Date.Today, cls_XMLProfilUtilisateur)
+                DietXmlStore.xmlModifierObjectifs(caloriesCibles, grammesProt, grammesGlu, grammesLip, Date.Today, cls_XMLProfilUtilisateur)
 
                 ' This maps the displayed item back to its caption constant. It is the reverse of
                 ' the reads in PopulateFields, and the three must stay in step.
@@ -603,7 +603,7 @@ Partial Friend NotInheritable Class DietForm
                 Dim ii_push_Gluci As Integer = CInt(CLng(Me.nud_Aut_Glu.Value * caloriesManuelles) \ 100 \ 4)
                 Dim ii_push_lip As Integer = CInt(CLng(Me.nud_Aut_Lip.Value * caloriesManuelles) \ 100 \ 9)
 
-                DietXmlStore.lr(caloriesManuelles, ii_push_Proteine, ii_push_Gluci, ii_push_lip, Date.Today, cls_XMLProfilUtilisateur)
+                DietXmlStore.xmlModifierObjectifs(caloriesManuelles, ii_push_Proteine, ii_push_Gluci, ii_push_lip, Date.Today, cls_XMLProfilUtilisateur)
 
                 Dim objectifManuel As String = Me.cbb_Objectif.SelectedItem.ToString()
 
@@ -961,7 +961,7 @@ Partial Friend NotInheritable Class DietForm
 
     Public Sub OpenSettings(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim dialogue As MessageDialog = New MessageDialog(MessageDialog.DialogKind.Settings)
+        Dim dialogue As MessageDialog = New MessageDialog(MessageDialog.DialogKind.Profil)
         dialogue.ShowDialog()
 
     End Sub
@@ -1114,7 +1114,7 @@ Partial Friend NotInheritable Class DietForm
 
         If reponse = System.Windows.Forms.DialogResult.Yes Then
 
-            DietXmlStore.lr()
+            DietXmlStore.supprimerXml()
 
             ActivityXmlStorage.CreateDefaultXmlFile()
 

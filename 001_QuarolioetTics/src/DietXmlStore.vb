@@ -288,17 +288,17 @@ Public Module DietXmlStore
         ' Values are per 100 g. Before dividing, the \ operator rounds the floating product to
         ' Long, then truncates the quotient. 150 g at 52 gives 7800 \ 100 = 78; 33.3 g at 52 gives
         ' 1731.6, rounded to 1732, then 17.
-        Dim pourCalorie As Integer = CInt(poids * aliment.GetCalorie() \ 100)
+        Dim pourCalorie As Integer = CInt(poids * aliment.Calories \ 100)
 
         ' Rounded to two decimals: 150 g at 3.4 gives 5.1.
-        Dim pourProteine As Single = Utilities.RoundTo(poids * aliment.GetProtide() / 100, 2)
-        Dim pourGlucide As Single = Utilities.RoundTo(poids * aliment.GetGlucide() / 100, 2)
-        Dim pourLipide As Single = Utilities.RoundTo(poids * aliment.GetLipide() / 100, 2)
+        Dim pourProteine As Single = Utilities.RoundTo(poids * aliment.Proteins / 100, 2)
+        Dim pourGlucide As Single = Utilities.RoundTo(poids * aliment.Carbohydrates / 100, 2)
+        Dim pourLipide As Single = Utilities.RoundTo(poids * aliment.Lipids / 100, 2)
         ' This text is the whole stored entry. xmlRetirerElementDuJour and xmlChangerValAliment
         ' pass it to EntryFactory to get the values back. Entries are also matched by exact text,
         ' so the layout and the number formatting must stay stable.
         Dim chaineAajouter As String = _
-        aliment.GetNom() & ResourceStrings.GetString(1875658674) & poids & ResourceStrings.GetString(1875658683) & pourCalorie.ToString() & ResourceStrings.GetString(1875658567) & pourProteine.ToString() & ResourceStrings.GetString(1875658577) & pourGlucide.ToString() & ResourceStrings.GetString(1875658594) & pourLipide.ToString() & ResourceStrings.GetString(1875658607)
+        aliment.Name & ResourceStrings.GetString(1875658674) & poids & ResourceStrings.GetString(1875658683) & pourCalorie.ToString() & ResourceStrings.GetString(1875658567) & pourProteine.ToString() & ResourceStrings.GetString(1875658577) & pourGlucide.ToString() & ResourceStrings.GetString(1875658594) & pourLipide.ToString() & ResourceStrings.GetString(1875658607)
 
         ' The element is created before the day is looked up. If no day matches, it is never
         ' attached, Nothing is returned and no balance changes.
@@ -412,7 +412,7 @@ Public Module DietXmlStore
     ''' Same as the per-100 g overload, but the values are taken from the record as already
     ''' computed, so nothing is scaled or rounded here.
     ''' </summary>
-    Public Function xmlAjouterAliment(ByVal enregistrement As DayRecord,
+    Public Function xmlAjouterAliment(ByVal enregistrement As ActivityItem2,
                                       ByVal typeElementAajouter As String,
                                       ByVal date_Tic_Repas As String,
                                       ByVal choixElement As Byte,
@@ -468,10 +468,10 @@ Public Module DietXmlStore
     End Function
 
     ''' <summary>
-    ''' Same as the DayRecord overload except that nothing is saved; the caller decides when to
+    ''' Same as the ActivityItem2 overload except that nothing is saved; the caller decides when to
     ''' write the document.
     ''' </summary>
-    Public Function xmlAjouterAlimentSansSauvegarde(ByVal enregistrement As DayRecord,
+    Public Function xmlAjouterAlimentSansSauvegarde(ByVal enregistrement As ActivityItem2,
                                                     ByVal typeElementAajouter As String,
                                                     ByVal date_Tic_Repas As String,
                                                     ByVal choixElement As Byte,
@@ -912,9 +912,9 @@ Public Module DietXmlStore
         Dim objectifBalance As Composants.BalanceToopStrip.Objectif
         If MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionOne) Then
             objectifBalance = Composants.BalanceToopStrip.Objectif.Perdre
-        ElseIf MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionThree) Then
-            objectifBalance = Composants.BalanceToopStrip.Objectif.Maintenir
         ElseIf MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionTwo) Then
+            objectifBalance = Composants.BalanceToopStrip.Objectif.Maintenir
+        ElseIf MainForm2.CurrentUser.objectif.Equals(StringResources.ButtonCaptions.CaptionThree) Then
             objectifBalance = Composants.BalanceToopStrip.Objectif.Prendre
         End If
 
@@ -927,10 +927,10 @@ Public Module DietXmlStore
         ' divided by Threshold. Eating more than the expenditure gives a negative estimate.
         Dim estimation As Single = CSng((depenseEnergetique - (xmlBal._row - xmlBal._column)) * 30 / StringResources.LimitValues.Threshold)
         Dim estimationAffichee As Single
-        ' The estimate goes through Utilities.PoundsToKilograms only when the user's unit equals
-        ' this resource string. Otherwise it is shown as computed.
+        ' The estimate is in kilograms; it goes through Utilities.KilogramsToPounds only when the
+        ' user's unit is the pound. Otherwise it is shown as computed.
         If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
-            estimationAffichee = Utilities.PoundsToKilograms(estimation)
+            estimationAffichee = Utilities.KilogramsToPounds(estimation)
         Else
             estimationAffichee = estimation
         End If
@@ -1409,7 +1409,7 @@ Public Module DietXmlStore
     ''' <summary>
     ''' Retourne la date correspondant au nom d'un noeud de jour.
     ''' </summary>
-    Private Function convertirNomEnDate(ByVal nom As String) As Date
+    Friend Function convertirNomEnDate(ByVal nom As String) As Date
         ' Day node names are one prefix character followed by eight date digits. Characters 1-2,
         ' 3-4 and 5-8 are the three date parts; the separator is put back between them and CDate
         ' parses the result under the current culture. A date written without zero padding shifts

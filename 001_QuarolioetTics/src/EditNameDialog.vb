@@ -45,7 +45,7 @@ Friend NotInheritable Class EditNameDialog
         modifierRep(listeDePaniers, nomDeRepasAAefacer, nouveauLibelle.Text)
         modifierRep(MainForm2.tous_Les_RepasUcl_A_Orienter, nomDeRepasAAefacer, nouveauLibelle.Text)
         modifierRep(MainForm2.tous_Les_RepasUcl_Que_Je_Mange, nomDeRepasAAefacer, nouveauLibelle.Text)
-        DietXmlStore.modification_Repas_Pratque_Dans_Profile_Utilisateur(nomDeRepasAAefacer, nouveauLibelle.Text, xmlBol)
+        DietXmlStore.xmlChangerNomAliment(nomDeRepasAAefacer, nouveauLibelle.Text, xmlBol)
         MessageBox.Show("Votre changement a été bien pris en compte .", "Alerte", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Me.Close()
     End Sub

@@ -10,14 +10,14 @@ Public NotInheritable Class EditValueDialog
         InitializeComponent()
         Me.xmldoc = xmlDoc
         pratique = p
-        ancienLibelle = pratique.name()
-        nouveauLibelle.Text = pratique.name()
+        ancienLibelle = pratique.Name
+        nouveauLibelle.Text = pratique.Name
     End Sub
 
     Public Sub OnConfirmClick(sender As Object, e As EventArgs) Handles closeModifierPicture.Click
         ' The object takes the new name first, so the old name captured at construction has to be
         ' passed to RenameRecipe separately.
-        pratique.name(nouveauLibelle.Text)
+        pratique.Name = nouveauLibelle.Text
         FoodDataStore.RenameRecipe(pratique, ancienLibelle, xmldoc)
         Me.Close()
     End Sub

@@ -71,7 +71,7 @@ Partial Friend NotInheritable Class MainForm
     End Sub
 
     Public Sub OnShowHelpTopic(ByVal sender As Object, ByVal e As EventArgs)
-        Dim info As New MessageDialog(MessageDialog.DialogKind.Maigrir)
+        Dim info As New MessageDialog(MessageDialog.DialogKind.Objectif)
         info.ShowDialog()
     End Sub
 
@@ -297,9 +297,9 @@ Partial Friend NotInheritable Class MainForm
             ActivityXmlStorage.EnsureDayNodeInFile(Date.Today.ToShortDateString, dataFolder & ResourceStrings.GetString(1875671052))
 
 
-            DietXmlStore.lr(dataFolder & ResourceStrings.GetString(1875671072), True)
+            DietXmlStore.creerFichierXml(dataFolder & ResourceStrings.GetString(1875671072), True)
 
-            DietXmlStore.lr(Date.Today.ToShortDateString, _dailyTarget, proteinGrams, carbGrams, fatGrams, dataFolder & ResourceStrings.GetString(1875671072))
+            DietXmlStore.xmlRecreerElementJourly(Date.Today.ToShortDateString, _dailyTarget, proteinGrams, carbGrams, fatGrams, dataFolder & ResourceStrings.GetString(1875671072))
 
 
             ' The goal is matched by its displayed text against the same resource ids that filled
@@ -378,8 +378,8 @@ Partial Friend NotInheritable Class MainForm
             ActivityXmlStorage.EnsureDayNodeInFile(Date.Today.ToShortDateString, dataFolder & ResourceStrings.GetString(1875671052))
 
 
-            DietXmlStore.lr(dataFolder & ResourceStrings.GetString(1875671072), True)
-            DietXmlStore.lr(Date.Today.ToShortDateString, CInt(numCustomCalories.Value), proteinGrams, carbGrams, fatGrams, dataFolder & ResourceStrings.GetString(1875671072))
+            DietXmlStore.creerFichierXml(dataFolder & ResourceStrings.GetString(1875671072), True)
+            DietXmlStore.xmlRecreerElementJourly(Date.Today.ToShortDateString, CInt(numCustomCalories.Value), proteinGrams, carbGrams, fatGrams, dataFolder & ResourceStrings.GetString(1875671072))
 
             Select Case cboGoal.SelectedItem.ToString()
                 Case ResourceStrings.GetString(1875669539)

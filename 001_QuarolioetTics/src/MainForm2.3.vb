@@ -318,7 +318,7 @@ Partial Friend NotInheritable Class MainForm2
                 libelleAlimList.Add(elem.Attributes(ResourceStrings.GetString(1875658226)).Value)
                 ' The favourites category is matched without regard to case, so an existing entry
                 ' in another casing is not added a second time below.
-                If elem.Attributes(ResourceStrings.GetString(1875658226)).Value.Equals(ResourceStrings.GetString(1875700801), StringComparison.OrdinalIgnoreCase) Then
+                If elem.Attributes(ResourceStrings.GetString(1875658226)).Value.Equals(ResourceStrings.GetString(1875664127), StringComparison.OrdinalIgnoreCase) Then
                     hasFavoris = True
                 End If
             Next
@@ -330,11 +330,11 @@ Partial Friend NotInheritable Class MainForm2
 
             ' If the favorite XML element is not present, add it
             If Not hasFavoris Then
-                XmlFileWriter.AddCategory(_settingsXml, ResourceStrings.GetString(1875700801))
-                _itemNames.Add(ResourceStrings.GetString(1875700801))
+                XmlFileWriter.AddCategory(_settingsXml, ResourceStrings.GetString(1875664127))
+                _itemNames.Add(ResourceStrings.GetString(1875664127))
 
-                CType(CategoryListBox(), ListBox).Items.Add(ResourceStrings.GetString(1875700801))
-                CType(ItemListBox(), ListBox).Items.Add(ResourceStrings.GetString(1875700801))
+                CType(CategoryListBox(), ListBox).Items.Add(ResourceStrings.GetString(1875664127))
+                CType(ItemListBox(), ListBox).Items.Add(ResourceStrings.GetString(1875664127))
             End If
 
         Catch xmlException As XmlException
@@ -362,7 +362,7 @@ Partial Friend NotInheritable Class MainForm2
         ' hold this key. Both strings come from ToShortDateString, so the comparison follows the
         ' current culture's date format.
         If Not bForDate.Equals(System.DateTime.Now.ToShortDateString()) Then
-            DietXmlStore.AddMissingDays(DateTime.Today.ToShortDateString(), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(DateTime.Today.ToShortDateString(), DataDocument)
             ActivityXmlStorage.EnsureDayEntryInMemory(DateTime.Today.ToShortDateString(), _archiveDocument)
             IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message12, DateTime.Now.ToShortDateString(), cheminUtilisateur)
             IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message03, ResourceStrings.GetString(1875657140), cheminUtilisateur)
@@ -380,16 +380,16 @@ Partial Friend NotInheritable Class MainForm2
 
         Dim firstOption As String = details(StringResources.MessageStrings.Message09)
         If Not String.IsNullOrEmpty(firstOption) AndAlso firstOption.Equals(ResourceStrings.GetString(1875671044)) Then
-            _chartSettings.FirstOptionEnabled = True
+            _chartSettings.ToolbarEnabled = True
         Else
-            _chartSettings.FirstOptionEnabled = False
+            _chartSettings.ToolbarEnabled = False
         End If
 
         Dim secondOption As String = details(StringResources.MessageStrings.Message10)
         If Not String.IsNullOrEmpty(secondOption) AndAlso secondOption.Equals(ResourceStrings.GetString(1875671044)) Then
-            _chartSettings.SecondOptionEnabled = True
+            _chartSettings.StartupEnabled = True
         Else
-            _chartSettings.SecondOptionEnabled = False
+            _chartSettings.StartupEnabled = False
         End If
 
         _calendarToolbar.Text = CurrentDate
@@ -603,7 +603,7 @@ Partial Friend NotInheritable Class MainForm2
 
             Else
 
-                DietXmlStore.UpdateFromNode(noeud, CurrentDate, DataDocument)
+                DietXmlStore.xmlRetirerElementDuJour(noeud, CurrentDate, DataDocument)
                 ' Si la dernière date est inférieure à aujourd'hui on met à jour des BOL
                 If (DateTime.Compare(CDate(CurrentDate), System.DateTime.Now) < 0) Then
 
@@ -639,7 +639,7 @@ Partial Friend NotInheritable Class MainForm2
                 ' foods from several categories are mixed.
                 If _hasSearched OrElse _isLoadingData Then
 
-                    _toolTip.SetToolTip(CType(ItemListBox(), ListBox), ResourceStrings.GetString(1875640671) & aliment.GetCategory())
+                    _toolTip.SetToolTip(CType(ItemListBox(), ListBox), ResourceStrings.GetString(1875640671) & aliment.Category)
 
                 Else
 
@@ -669,19 +669,19 @@ Partial Friend NotInheritable Class MainForm2
 
                             ' Favourites keep the food name in an attribute, while other
                             ' categories hold it as element text.
-                            .SetName(favorisElement.GetAttribute(ResourceStrings.GetString(1875658226)))
+                            .Name = favorisElement.GetAttribute(ResourceStrings.GetString(1875658226))
 
                             ' Calories, proteins, carbohydrates and lipids must be numeric. An
                             ' empty or missing attribute makes the conversion throw.
-                            .SetCalories(CInt(favorisElement.GetAttribute(ResourceStrings.GetString(1875658116))))
-                            .SetProteins(CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658735))))
-                            .SetCarbohydrates(CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658745))))
+                            .Calories = CInt(favorisElement.GetAttribute(ResourceStrings.GetString(1875658116)))
+                            .Proteins = CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658745)))
 
-                            .SetLipids(CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658635))))
-                            ' A missing fiber attribute reads as an empty string and counts as 0.
-                            .SetFiber(If(favorisElement.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), _
-                                0, CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658412)))))
-                            .SetCategory(CType(ItemListBox(), ListBox).SelectedItem.ToString())
+                            .Lipids = CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658635)))
+                            ' A missing unit-weight attribute reads as an empty string and counts as 0.
+                            .Weight = If(favorisElement.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), _
+                                0, CSng(favorisElement.GetAttribute(ResourceStrings.GetString(1875658412))))
+                            .Category = CType(ItemListBox(), ListBox).SelectedItem.ToString()
 
                         End With
 
@@ -700,16 +700,16 @@ Partial Friend NotInheritable Class MainForm2
 
                         With alim
 
-                            .SetName(aliment.InnerText)
+                            .Name = aliment.InnerText
 
-                            .SetCalories(CInt(aliment.GetAttribute(ResourceStrings.GetString(1875658116))))
-                            .SetProteins(CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658735))))
-                            .SetCarbohydrates(CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658745))))
-                            .SetLipids(CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658635))))
-                            .SetFiber(If(aliment.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), _
-                                0, CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658412)))))
+                            .Calories = CInt(aliment.GetAttribute(ResourceStrings.GetString(1875658116)))
+                            .Proteins = CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658745)))
+                            .Lipids = CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658635)))
+                            .Weight = If(aliment.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), _
+                                0, CSng(aliment.GetAttribute(ResourceStrings.GetString(1875658412))))
 
-                            .SetCategory(CType(ItemListBox(), ListBox).SelectedItem.ToString())
+                            .Category = CType(ItemListBox(), ListBox).SelectedItem.ToString()
 
                         End With
 

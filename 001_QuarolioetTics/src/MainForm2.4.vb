@@ -26,7 +26,7 @@ Partial Friend NotInheritable Class MainForm2
                     Dim liste As BindingList(Of ActivityItem2) = New BindingList(Of ActivityItem2)
                     _cacheState = New Catalog(nom, quantite, liste)
 
-                    FoodGrid.DataSource = _cacheState.ListeAliment()
+                    FoodGrid.DataSource = _cacheState.Items
 
                 End If
 
@@ -74,7 +74,7 @@ Partial Friend NotInheritable Class MainForm2
             If (_activityMode = StringResources.BooleanFlags.Enabled AndAlso FoodGrid.Rows.Count > 1) OrElse _activityMode = StringResources.BooleanFlags.Disabled Then
 
                 ' Only the current row is removed, even when several rows are selected.
-                _cacheState.ListeAliment().Remove(DirectCast(FoodGrid.CurrentRow.DataBoundItem, ActivityItem2))
+                _cacheState.Items.Remove(DirectCast(FoodGrid.CurrentRow.DataBoundItem, ActivityItem2))
 
                 ' Once the grid is empty the catalog is dropped, so the next EditSelectedItem
                 ' builds a new one from the current name. Only the Disabled mode can reach this,
@@ -168,7 +168,7 @@ Partial Friend NotInheritable Class MainForm2
         'efface la liste des resultats du dernier champ de recherche
         lbB.Items.Clear()
         'trouve la correspondance demandee
-        Dim CollectionReference As List(Of Object) = ItemSearch.ListofOccurrence(data, _itemNames, _settingsXml, _searchField.ParametreValue)
+        Dim CollectionReference As List(Of Food) = ItemSearch.Search(data, _itemNames, _settingsXml, _searchField.ParametreValue)
         ' rajout a la liste des resultats 
         lbB.Items.AddRange(CollectionReference.ToArray())
         ' enable la croix qui efface le dernier champ 
@@ -409,9 +409,9 @@ Partial Friend NotInheritable Class MainForm2
 
         ' Construire runs before Chercher and ChercherNoeud so that both find the day's data in
         ' DataDocument.
-        DietXmlStore.Construire(jour, DataDocument)
+        DietXmlStore.xmlMettreValeurParDefaut(jour, DataDocument)
         'retourne les totaux du journal du jour 
-        Dim LeJournal As DisplayMetrics = DietXmlStore.Chercher(DataDocument, jour)
+        Dim LeJournal As DisplayMetrics = DietXmlStore.xmlTraverser(DataDocument, jour)
         Dim JournalList As List(Of List(Of String))
         Dim noeudJournal As XmlNode
 
@@ -448,8 +448,8 @@ Partial Friend NotInheritable Class MainForm2
         _foodNames.Add(String.Empty)
 
         'retourne le journal du jour et ses listes d'aliments par moment
-        noeudJournal = DietXmlStore.ChercherNoeud(jour, DataDocument)
-        JournalList = DietXmlStore.Journal_vers_listeString(noeudJournal)
+        noeudJournal = DietXmlStore.xmlChercherElementJourParJour(jour, DataDocument)
+        JournalList = DietXmlStore.xmlObtenirNoeudActivites(noeudJournal)
 
         'petit dejeuner
         _foodNames.Add(ResourceStrings.GetString(1875700665))
@@ -566,7 +566,7 @@ Partial Friend NotInheritable Class MainForm2
             Else
                 ' Any other node is handed to TraiterNoeud with LabelOne as the target and the
                 ' current date.
-                DietXmlStore.TraiterNoeud(noeud, StringResources.LabelStrings.LabelOne, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud, StringResources.LabelStrings.LabelOne, CurrentDate, DataDocument)
             End If
 
         End If
@@ -597,7 +597,7 @@ Partial Friend NotInheritable Class MainForm2
             ElseIf noeud.Parent.Text.Equals(StringResources.LabelStrings.LabelTwo) Then
                 MessageBox.Show(ResourceStrings.GetString(1875700464), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
-                DietXmlStore.TraiterNoeud(noeud, StringResources.LabelStrings.LabelTwo, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud, StringResources.LabelStrings.LabelTwo, CurrentDate, DataDocument)
             End If
 
         End If
@@ -621,7 +621,7 @@ Partial Friend NotInheritable Class MainForm2
             ElseIf noeud.Parent.Text.Equals(StringResources.LabelStrings.LabelThree) Then
                 MessageBox.Show(ResourceStrings.GetString(1875700234), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
-                DietXmlStore.TraiterNoeud(noeud, StringResources.LabelStrings.LabelThree, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud, StringResources.LabelStrings.LabelThree, CurrentDate, DataDocument)
             End If
 
         End If
@@ -645,7 +645,7 @@ Partial Friend NotInheritable Class MainForm2
             ElseIf noeud.Parent.Text.Equals(StringResources.LabelStrings.LabelFour) Then
                 MessageBox.Show(ResourceStrings.GetString(1875703243), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
-                DietXmlStore.TraiterNoeud(noeud, StringResources.LabelStrings.LabelFour, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud, StringResources.LabelStrings.LabelFour, CurrentDate, DataDocument)
             End If
 
         End If

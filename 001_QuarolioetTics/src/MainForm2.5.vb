@@ -89,7 +89,7 @@ Partial Friend NotInheritable Class MainForm2
                 Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
                 ' An item whose status equals this marker cannot be deleted, but it can still be
                 ' copied, edited and tagged.
-                If aliment.GetStatus().Equals(ResourceStrings.GetString(1875658353)) Then
+                If aliment.Category.Equals(ResourceStrings.GetString(1875658353)) Then
                     _deleteEntryMenuItem.Enabled = False
                 Else
                     _deleteEntryMenuItem.Enabled = True
@@ -217,7 +217,7 @@ Partial Friend NotInheritable Class MainForm2
             ' Iterating from the end keeps the remaining indexes valid if a call removes a node
             ' from this collection.
             For i = noeud.Nodes.Count - 1 To 0 Step -1
-                DietXmlStore.SaveNode(noeud.Nodes(i), CurrentDate, DataDocument)
+                DietXmlStore.xmlRetirerElementDuJour(noeud.Nodes(i), CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml)
             ' CDate gives midnight of CurrentDate while Date.Now includes the time of day. Today
@@ -247,7 +247,7 @@ Partial Friend NotInheritable Class MainForm2
                     Exit Sub
                 End If
                 ' Each entry moves into the LabelOne group of the same day.
-                DietXmlStore.MoveNode(noeud.Nodes(i), StringResources.LabelStrings.LabelOne, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud.Nodes(i), StringResources.LabelStrings.LabelOne, CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml)
         End If
@@ -274,7 +274,7 @@ Partial Friend NotInheritable Class MainForm2
                     MessageBox.Show(ResourceStrings.GetString(1875702732), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
-                DietXmlStore.MoveNode(noeud.Nodes(i), StringResources.LabelStrings.LabelTwo, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud.Nodes(i), StringResources.LabelStrings.LabelTwo, CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
         End If
@@ -296,7 +296,7 @@ Partial Friend NotInheritable Class MainForm2
                     MessageBox.Show(ResourceStrings.GetString(1875702668), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
-                DietXmlStore.MoveNode(noeud.Nodes(i), StringResources.LabelStrings.LabelThree, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud.Nodes(i), StringResources.LabelStrings.LabelThree, CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
         End If
@@ -318,7 +318,7 @@ Partial Friend NotInheritable Class MainForm2
                     MessageBox.Show(ResourceStrings.GetString(1875702597), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
-                DietXmlStore.MoveNode(noeud.Nodes(i), StringResources.LabelStrings.LabelFour, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud.Nodes(i), StringResources.LabelStrings.LabelFour, CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
         End If
@@ -341,7 +341,7 @@ Partial Friend NotInheritable Class MainForm2
                     MessageBox.Show(ResourceStrings.GetString(1875702542), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
-                DietXmlStore.MoveNode(noeud.Nodes(i), StringResources.LabelStrings.LabelFive, CurrentDate, DataDocument)
+                DietXmlStore.xmlSupprimerElement(noeud.Nodes(i), StringResources.LabelStrings.LabelFive, CurrentDate, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
         End If
@@ -364,12 +364,12 @@ Partial Friend NotInheritable Class MainForm2
             dateDepart = CDate(CurrentDate)
             ecart = New TimeSpan(1, 0, 0, 0)
             ' The next day is added to the store before any record is written to it.
-            DietXmlStore.AddDate(CStr(dateDepart.Add(ecart)), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(CStr(dateDepart.Add(ecart)), DataDocument)
             ' The entries are copied, not moved. The current day keeps its records, and each copy
             ' goes into the meal group of the same name on the target day.
             For i = noeud.Nodes.Count - 1 To 0 Step -1
-                Dim enregistrement As DayRecord = EntryFactory.FromText(noeud.Nodes(i).Text)
-                DietXmlStore.AddRecord(enregistrement, noeud.Nodes(i).Parent.Text, CStr(dateDepart.Add(ecart)), 1, DataDocument)
+                Dim enregistrement As ActivityItem2 = EntryFactory.FromText(noeud.Nodes(i).Text)
+                DietXmlStore.xmlAjouterAlimentSansSauvegarde(enregistrement, noeud.Nodes(i).Parent.Text, CStr(dateDepart.Add(ecart)), 1, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
             ' The sync test uses the current date, not the day the entries were copied to.
@@ -394,12 +394,12 @@ Partial Friend NotInheritable Class MainForm2
             dateDepart = CDate(CurrentDate)
             ecart = New TimeSpan(1, 0, 0, 0)
             ' The day before is added to the store before any record is written to it.
-            DietXmlStore.AddDate(CStr(dateDepart.Subtract(ecart)), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(CStr(dateDepart.Subtract(ecart)), DataDocument)
             ' The entries are copied to the same meal group on the previous day, and the current
             ' day keeps them.
             For i = noeud.Nodes.Count - 1 To 0 Step -1
-                Dim enregistrement As DayRecord = EntryFactory.FromText(noeud.Nodes(i).Text)
-                DietXmlStore.AddRecord(enregistrement, noeud.Nodes(i).Parent.Text, CStr(dateDepart.Subtract(ecart)), 1, DataDocument)
+                Dim enregistrement As ActivityItem2 = EntryFactory.FromText(noeud.Nodes(i).Text)
+                DietXmlStore.xmlAjouterAlimentSansSauvegarde(enregistrement, noeud.Nodes(i).Parent.Text, CStr(dateDepart.Subtract(ecart)), 1, DataDocument)
             Next
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
             If Date.Compare(CDate(CurrentDate), Date.Now) < 0 Then
@@ -447,7 +447,7 @@ Partial Friend NotInheritable Class MainForm2
         If WeightList.SelectedIndex > -1 Then
             ' The menu text reflects whether the selected entry currently has the marker status,
             ' so the same item can add or remove the mark.
-            If CType(WeightList.SelectedItem, DiaryEntry).GetStatus().Equals(ResourceStrings.GetString(1875658353)) Then
+            If CType(WeightList.SelectedItem, DiaryEntry).Kind.Equals(ResourceStrings.GetString(1875658353)) Then
                 _menuItemTools.Text = ResourceStrings.GetString(1875702464)
             Else
                 _menuItemTools.Text = ResourceStrings.GetString(1875702492)
@@ -473,19 +473,19 @@ Partial Friend NotInheritable Class MainForm2
             document = New XmlDocument()
             document.XmlResolver = Nothing
             document.Load(DataFolder & System.IO.Path.DirectorySeparatorChar & ResourceStrings.GetString(1875658333))
-            If CType(WeightList.SelectedItem, DiaryEntry).GetStatus().Equals(ResourceStrings.GetString(1875658353)) Then
+            If CType(WeightList.SelectedItem, DiaryEntry).Kind.Equals(ResourceStrings.GetString(1875658353)) Then
                 ' Every element whose text matches is changed, so duplicate names toggle together.
                 For Each element In document.DocumentElement(ResourceStrings.GetString(1875658317)).ChildNodes
                     If element.InnerText.Equals(WeightList.SelectedItem.ToString()) Then
                         element.RemoveAttribute(ResourceStrings.GetString(1875658488))
-                        CType(WeightList.SelectedItem, DiaryEntry).SetStatus(String.Empty)
+                        CType(WeightList.SelectedItem, DiaryEntry).Kind = String.Empty
                     End If
                 Next
             Else
                 For Each autreElement In document.DocumentElement(ResourceStrings.GetString(1875658317)).ChildNodes
                     If autreElement.InnerText.Equals(WeightList.SelectedItem.ToString()) Then
                         autreElement.SetAttribute(ResourceStrings.GetString(1875658488), ResourceStrings.GetString(1875658353))
-                        CType(WeightList.SelectedItem, DiaryEntry).SetStatus(ResourceStrings.GetString(1875658353))
+                        CType(WeightList.SelectedItem, DiaryEntry).Kind = ResourceStrings.GetString(1875658353)
                     End If
                 Next
             End If
@@ -528,11 +528,11 @@ Partial Friend NotInheritable Class MainForm2
             For Each element In document.DocumentElement(ResourceStrings.GetString(1875658317)).ChildNodes
                 entree = New DiaryEntry()
                 With entree
-                    .SetName(element.InnerText)
+                    .Name = element.InnerText
                     ' GetAttribute returns an empty string when the attribute is absent, and CSng
                     ' of an empty string throws, so every entry must carry this attribute.
-                    .SetValue(CSng(element.GetAttribute(ResourceStrings.GetString(1875658116))))
-                    .SetStatus(element.GetAttribute(ResourceStrings.GetString(1875658488)))
+                    .Calories = CSng(element.GetAttribute(ResourceStrings.GetString(1875658116)))
+                    .Kind = element.GetAttribute(ResourceStrings.GetString(1875658488))
                 End With
                 elements(i) = entree
                 i += 1
@@ -545,11 +545,11 @@ Partial Friend NotInheritable Class MainForm2
             For Each autreElement In document.DocumentElement(ResourceStrings.GetString(1875658317)).ChildNodes
                 entreeFavorite = New DiaryEntry()
                 With entreeFavorite
-                    .SetName(autreElement.InnerText)
-                    .SetValue(CSng(autreElement.GetAttribute(ResourceStrings.GetString(1875658116))))
-                    .SetStatus(autreElement.GetAttribute(ResourceStrings.GetString(1875658488)))
+                    .Name = autreElement.InnerText
+                    .Calories = CSng(autreElement.GetAttribute(ResourceStrings.GetString(1875658116)))
+                    .Kind = autreElement.GetAttribute(ResourceStrings.GetString(1875658488))
                 End With
-                If entreeFavorite.GetStatus().Equals(ResourceStrings.GetString(1875658353)) Then
+                If entreeFavorite.Kind.Equals(ResourceStrings.GetString(1875658353)) Then
                     WeightList.Items.Add(entreeFavorite)
                 End If
             Next

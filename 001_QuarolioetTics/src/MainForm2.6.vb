@@ -27,7 +27,7 @@ Partial Class MainForm2
             If _comboBoxSearch.SelectedIndex > -1 Then
                 _cacheState = CType(_comboBoxSearch.SelectedItem, Catalog)
 
-                FoodGrid.DataSource = _cacheState.GetItems()
+                FoodGrid.DataSource = _cacheState.Items
             End If
 
             _activityMode = StringResources.BooleanFlags.Enabled
@@ -146,7 +146,7 @@ Partial Class MainForm2
             ' The six label texts are the top-level group nodes. They are never deleted, only the
             ' entries under them.
             If Not nodetext.Equals(StringResources.LabelStrings.LabelOne) AndAlso Not nodetext.Equals(StringResources.LabelStrings.LabelTwo) AndAlso Not nodetext.Equals(StringResources.LabelStrings.LabelThree) AndAlso Not nodetext.Equals(StringResources.LabelStrings.LabelFour) AndAlso Not nodetext.Equals(StringResources.LabelStrings.LabelFive) AndAlso Not nodetext.Equals(StringResources.LabelStrings.LabelSix) Then
-                DietXmlStore.RemoveNode(selectedNode, CurrentDate, DataDocument)
+                DietXmlStore.xmlRetirerElementDuJour(selectedNode, CurrentDate, DataDocument)
                 ' Only days before the current moment are synchronized into the archive. Because
                 ' DateTime.Now includes the time, today's date at 00:00 also compares as earlier.
                 If DateTime.Compare(CDate(CurrentDate), DateTime.Now) < 0 Then
@@ -172,7 +172,7 @@ Partial Class MainForm2
 
             ActivityXmlStorage.ApplyActivityTotalsAndSave(activiteatraiter, CurrentDate, DataDocument, True)
 
-            ActivityXmlStorage.RemoveActivityEntry(activiteatraiter.GetId(), CurrentDate, _archiveDocument)
+            ActivityXmlStorage.RemoveActivityEntry(activiteatraiter.GetLabel(), CurrentDate, _archiveDocument)
             If DateTime.Compare(CDate(CurrentDate), DateTime.Now) < 0 Then
                 DataSync.Synchronize(DataDocument, _archiveDocument)
             End If
@@ -187,7 +187,7 @@ Partial Class MainForm2
             ' In enabled mode the last remaining row cannot be deleted. In disabled mode any row
             ' can be.
             If (_activityMode = StringResources.BooleanFlags.Enabled AndAlso FoodGrid.Rows.Count > 1) OrElse _activityMode = StringResources.BooleanFlags.Disabled Then
-                _cacheState.GetItems().Remove(CType(FoodGrid.CurrentRow.DataBoundItem, ActivityItem2))
+                _cacheState.Items.Remove(CType(FoodGrid.CurrentRow.DataBoundItem, ActivityItem2))
 
                 ' Once the grid is empty the cache is cleared, so the statistics and meal export
                 ' handlers do nothing.
@@ -219,33 +219,33 @@ Partial Class MainForm2
 
             Dim selectedFood As Food = CType(ItemListBox().SelectedItem, Food)
 
-            CalorieLabel.Text = CStr(selectedFood.GetCalories())
-            _firstValueLabel.Text = selectedFood.GetProteins() & ResourceStrings.GetString(1875659979)
-            _labelSurplus.Text = selectedFood.GetCarbohydrates() & ResourceStrings.GetString(1875659979)
-            _labelWeight.Text = selectedFood.GetFats() & ResourceStrings.GetString(1875659979)
-            _labelDate.Text = selectedFood.GetQuantity() & ResourceStrings.GetString(1875702334)
+            CalorieLabel.Text = CStr(selectedFood.Calories)
+            _firstValueLabel.Text = selectedFood.Proteins & ResourceStrings.GetString(1875659979)
+            _labelSurplus.Text = selectedFood.Carbohydrates & ResourceStrings.GetString(1875659979)
+            _labelWeight.Text = selectedFood.Lipids & ResourceStrings.GetString(1875659979)
+            _labelDate.Text = selectedFood.Weight & ResourceStrings.GetString(1875702334)
 
             ' Notes are shown in the tooltip only after a search or while data is loading.
             ' Otherwise the tooltip is emptied.
             If _hasSearched OrElse _isLoadingData Then
-                _toolTip.SetToolTip(ItemListBox(), ResourceStrings.GetString(1875640671) & selectedFood.GetNotes())
+                _toolTip.SetToolTip(ItemListBox(), ResourceStrings.GetString(1875640671) & selectedFood.Category)
             Else
                 _toolTip.SetToolTip(ItemListBox(), String.Empty)
             End If
 
             Dim pieItems As New List(Of Composants.PieData)
 
-            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875664014), CSng(selectedFood.GetProteins()),
+            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875664014), CSng(selectedFood.Proteins),
                                                StringResources.StatusBrushes.BlueBrush))
 
-            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875661390), CSng(selectedFood.GetCarbohydrates()),
+            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875661390), CSng(selectedFood.Carbohydrates),
                                                StringResources.StatusBrushes.YellowBrush))
 
-            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875664022), CSng(selectedFood.GetFats()),
+            pieItems.Add(New Composants.PieData(ResourceStrings.GetString(1875664022), CSng(selectedFood.Lipids),
                                                StringResources.StatusBrushes.GreenBrush))
             _pieChart.SetList(pieItems)
 
-            _toolTip.SetToolTip(_pieChart, ResourceStrings.GetString(1875660143) & selectedFood.GetProteins() & ResourceStrings.GetString(1875705289) & selectedFood.GetCarbohydrates() & ResourceStrings.GetString(1875705314) & selectedFood.GetFats() & ResourceStrings.GetString(1875661390))
+            _toolTip.SetToolTip(_pieChart, ResourceStrings.GetString(1875660143) & selectedFood.Proteins & ResourceStrings.GetString(1875705289) & selectedFood.Carbohydrates & ResourceStrings.GetString(1875705314) & selectedFood.Lipids & ResourceStrings.GetString(1875661390))
         End If
 
     End Sub
@@ -299,7 +299,7 @@ Partial Class MainForm2
             Dim activity As ActivityRecord = CType(ActivityGrid.CurrentRow.DataBoundItem, ActivityRecord)
             Dim targetDate As DateTime = CDate(CurrentDate).AddDays(-1)
             ActivityXmlStorage.EnsureDayEntry(targetDate.ToShortDateString(), _archiveDocument)
-            DietXmlStore.EnsureDayNode(targetDate.ToShortDateString(), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(targetDate.ToShortDateString(), DataDocument)
             ActivityXmlStorage.ApplyActivityTotalsAndSave(activity, targetDate.ToShortDateString(), DataDocument, False)
             ActivityXmlStorage.AddActivityEntryAndSave(activity, targetDate.ToShortDateString(), _archiveDocument)
             ' The check compares the target day, not the current day.
@@ -319,7 +319,7 @@ Partial Class MainForm2
             Dim activity As ActivityRecord = CType(ActivityGrid.CurrentRow.DataBoundItem, ActivityRecord)
             Dim targetDate As DateTime = CDate(CurrentDate).AddDays(1)
             ActivityXmlStorage.EnsureDayEntry(targetDate.ToShortDateString(), _archiveDocument)
-            DietXmlStore.EnsureDayNode(targetDate.ToShortDateString(), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(targetDate.ToShortDateString(), DataDocument)
             ActivityXmlStorage.ApplyActivityTotalsAndSave(activity, targetDate.ToShortDateString(), DataDocument, False)
             ActivityXmlStorage.AddActivityEntryAndSave(activity, targetDate.ToShortDateString(), _archiveDocument)
             If DateTime.Compare(targetDate, DateTime.Now) < 0 Then
@@ -340,14 +340,14 @@ Partial Class MainForm2
             Return
         End If
 
-        Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Archive)
+        Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Activite)
         editor.ShowDialog()
 
     End Sub
 
     Public Sub OnExportPlanClick(ByVal e As System.Object, ByVal [as] As EventArgs)
 
-        Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Archive)
+        Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Activite)
         editor.ShowDialog()
 
     End Sub
@@ -402,7 +402,7 @@ Partial Class MainForm2
             With _saveDialog
                 .Filter = ResourceStrings.GetString(1875703678)
                 ' The suggested file name ends with the recipe's name.
-                .FileName = ResourceStrings.GetString(1875705791) & _cacheState.GetName()
+                .FileName = ResourceStrings.GetString(1875705791) & _cacheState.Name
             End With
 
             If _saveDialog.FileName <> String.Empty AndAlso _saveDialog.ShowDialog() = DialogResult.OK Then
@@ -535,7 +535,7 @@ Partial Class MainForm2
         ' vbYes has the same value as DialogResult.Yes, so the Integer comparison matches the Yes
         ' button.
         If (resultat = vbYes) Then
-            DietXmlStore.RestoreDay(CurrentDate, ActivityController, DataDocument)
+            DietXmlStore.xmlReinitialiserJour(CurrentDate, ActivityController, DataDocument)
         End If
 
     End Sub
@@ -615,9 +615,9 @@ Partial Class MainForm2
                     NoteTree().Nodes.Remove(_dragSource)
 
                     parentNode.Nodes.Insert(indexInsert, nodeCopy)
-                    DietXmlStore.ReorderNodes(parentNode, CurrentDate, DataDocument)
+                    DietXmlStore.xmlReecrireCategorie(parentNode, CurrentDate, DataDocument)
                 Else
-                    DietXmlStore.MoveNode(_dragSource, _dropTarget.Parent.Text, CurrentDate, DataDocument)
+                    DietXmlStore.xmlSupprimerElement(_dragSource, _dropTarget.Parent.Text, CurrentDate, DataDocument)
                 End If
 
             Else
@@ -638,7 +638,7 @@ Partial Class MainForm2
                             Return
                         End If
                     End If
-                    DietXmlStore.MoveNode(_dragSource, _dropTarget.Text, CurrentDate, DataDocument)
+                    DietXmlStore.xmlSupprimerElement(_dragSource, _dropTarget.Text, CurrentDate, DataDocument)
                 End If
 
             End If
@@ -696,10 +696,10 @@ Partial Class MainForm2
             If _comboBoxSearch.SelectedIndex > -1 Then
                 Dim vartemp As Catalog
                 Dim graphe As Catalog = CType(_comboBoxSearch.SelectedItem, Catalog)
-                vartemp = FoodDataStore.LoadRecipe(graphe.GetName(), _settingsXml)
-                graphe.SetItems(vartemp.GetItems())
+                vartemp = FoodDataStore.LoadRecipe(graphe.Name, _settingsXml)
+                graphe.Items = vartemp.Items
 
-                FoodGrid.DataSource = graphe.GetItems()
+                FoodGrid.DataSource = graphe.Items
             Else
 
                 FoodGrid.DataSource = New BindingList(Of ActivityItem2)
@@ -819,13 +819,13 @@ Partial Class MainForm2
             today = DateTime.Today
             ' CStr of today's date at midnight gives the date without a time part, the same text
             ' that ToShortDateString gives in OnTreeDeleteClick.
-            DietXmlStore.AddDay(CStr(today), DataDocument)
+            DietXmlStore.xmlMettreValeurParDefaut(CStr(today), DataDocument)
 
             ' Every entry of the group is copied to today, walking from the last node to the
             ' first.
             For index = parentNode.Nodes.Count - 1 To 0 Step -1
-                Dim entry As DayRecord = EntryFactory.FromText(parentNode.Nodes(index).Text)
-                DietXmlStore.AddEntry(entry, parentNode.Nodes(index).Parent.Text, CStr(today), 1, DataDocument)
+                Dim entry As ActivityItem2 = EntryFactory.FromText(parentNode.Nodes(index).Text)
+                DietXmlStore.xmlAjouterAlimentSansSauvegarde(entry, parentNode.Nodes(index).Parent.Text, CStr(today), 1, DataDocument)
             Next
 
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
@@ -844,11 +844,11 @@ Partial Class MainForm2
             If nodetext.Equals(StringResources.LabelStrings.LabelOne) OrElse nodetext.Equals(StringResources.LabelStrings.LabelTwo) OrElse nodetext.Equals(StringResources.LabelStrings.LabelThree) OrElse nodetext.Equals(StringResources.LabelStrings.LabelFour) OrElse nodetext.Equals(StringResources.LabelStrings.LabelFive) OrElse nodetext.Equals(StringResources.LabelStrings.LabelSix) Then
                 MessageBox.Show(ResourceStrings.GetString(1875701348), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
-                Dim entry As DayRecord
+                Dim entry As ActivityItem2
                 Dim today As DateTime = DateTime.Today
-                DietXmlStore.AddDay(today.ToShortDateString(), DataDocument)
+                DietXmlStore.xmlMettreValeurParDefaut(today.ToShortDateString(), DataDocument)
                 entry = EntryFactory.FromText(selectedNode.Text)
-                DietXmlStore.AddEntry(entry, selectedNode.Parent.Text, CStr(today), 1, DataDocument)
+                DietXmlStore.xmlAjouterAlimentSansSauvegarde(entry, selectedNode.Parent.Text, CStr(today), 1, DataDocument)
                 DataDocument.Save(CurrentUser.cheminBolXml)
             End If
         End If

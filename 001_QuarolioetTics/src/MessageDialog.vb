@@ -1,14 +1,14 @@
 Partial Class MessageDialog
 
     ''' <summary>
-    ''' Values are explicit and 4 is unassigned, so a new kind needs a number that no other member
-    ''' already uses.
+    ''' Values are explicit, so a new kind needs a number that no other member already uses.
     ''' </summary>
     Enum DialogKind
         Aucun = 0
         Mdp = 1
         Utilisateur = 2
         Fichier = 3
+        Muscu = 4
         Taille = 5
         Age = 6
         Sexe = 7
@@ -24,6 +24,13 @@ Partial Class MessageDialog
         Repas = 17
         Objectif = 18
         Profil = 19
+        Fermeable = 20
+        DailyIntake = 21
+        Recipes = 22
+        Information = 23
+        ComparerRepas = 24
+        ComparerDatesCTV = 25
+        ComparerPlages = 26
     End Enum
 
     ''' <summary>
@@ -73,7 +80,7 @@ Partial Class MessageDialog
                 Text = ResourceStrings.GetString(1875645333)
                 _messageLabel.Text = ResourceStrings.GetString(1875645363)
 
-            Case DialogKind.Activite
+            Case DialogKind.Activite, DialogKind.Muscu, DialogKind.Fermeable
                 Text = ResourceStrings.GetString(1875644966)
                 _messageLabel.Text = ResourceStrings.GetString(1875647939)
 
@@ -113,7 +120,7 @@ Partial Class MessageDialog
                 ' messages.
                 _messageLabel.Text = ResourceStrings.GetString(1875647177) & MainForm2.CurrentUser.unitePoids & ResourceStrings.GetString(1875646767)
 
-            Case DialogKind.Repas
+            Case DialogKind.Repas, DialogKind.DailyIntake, DialogKind.Recipes, DialogKind.Information, DialogKind.ComparerRepas, DialogKind.ComparerDatesCTV, DialogKind.ComparerPlages
                 Text = ResourceStrings.GetString(1875647003)
                 _messageLabel.Text = ResourceStrings.GetString(1875647035)
 

@@ -77,8 +77,7 @@ Friend NotInheritable Class NutritionForm
         ' Déclaration des variables locales
         Dim tata As New NutrientTotals
         ' tata, titi, toto and tutu each keep six meal sums for one lookup: tata from
-        ' positionFood, titi from positionAliementHypo, toto from positionAliementAcid, tutu from
-        ' positionAliementNeurotran.
+        ' GetCalorie, titi from GetProtide, toto from GetGlucide, tutu from GetLipide.
         Dim titi As New NutrientTotals
         Dim toto As New NutrientTotals
         Dim tutu As New NutrientTotals
@@ -101,10 +100,10 @@ Friend NotInheritable Class NutritionForm
             For Each myNode2 As TreeNode In myNode1.Nodes
                 ' Each food node is looked up by its text four times, once per total. A food
                 ' listed twice in a meal is counted twice.
-                cendre = EntryFactory.positionFood(myNode2.Text)
-                vitamine = EntryFactory.positionAliementHypo(myNode2.Text)
-                eau = EntryFactory.positionAliementAcid(myNode2.Text)
-                fibre = EntryFactory.positionAliementNeurotran(myNode2.Text)
+                cendre = EntryFactory.GetCalorie(myNode2.Text)
+                vitamine = EntryFactory.GetProtide(myNode2.Text)
+                eau = EntryFactory.GetGlucide(myNode2.Text)
+                fibre = EntryFactory.GetLipide(myNode2.Text)
                 ' Meal headings are compared exactly and case-sensitively. A top-level node with
                 ' any other text still goes through the four lookups, but its values are added to
                 ' nothing.
@@ -233,7 +232,7 @@ Friend NotInheritable Class NutritionForm
         End If
 
         ' Cherche la valeur de l'objectif
-        Dim metrics As DisplayMetrics = DietXmlStore.calculTotalCalorieObjectif(myXmlDoc, Me.nomProfil)
+        Dim metrics As DisplayMetrics = DietXmlStore.xmlTraverser(myXmlDoc, Me.nomProfil)
         ' The goal figures come from these DisplayMetrics fields. _column, _weight, _ratio and
         ' _margin are subtracted from them in the calorie split.
         Dim ObjpCalorie As Integer = metrics._row

@@ -46,7 +46,7 @@ Friend Class PageCatalogForm
         AddHandler Champ_Recherche1.OnRecherche, AddressOf ApplySearch
         AddHandler Champ_Recherche1.OnParametre, AddressOf OnSearchParameter
         listBox6.Items.AddRange(_ListeTampons.ToArray())
-        PageGrid.DataSource = _TamponControle.cjf()
+        PageGrid.DataSource = _TamponControle.Items
         ' Width 0 hides the clear-search icon column, and width 30 shows it again.
         TableLayoutPanel7.ColumnStyles(1).Width = 0
         ' A tri value of 0 means the batch names are shown sorted. Any other value keeps the
@@ -68,7 +68,7 @@ Friend Class PageCatalogForm
             If TypeOf listBox6.SelectedItem Is Food Then
                 Dim Selection As Food = DirectCast(listBox6.SelectedItem, Food)
                 If _MaJBd = True Then
-                    ToolTip1.SetToolTip(listBox6, ResourceStrings.GetString(1875640671) & Selection.chc())
+                    ToolTip1.SetToolTip(listBox6, ResourceStrings.GetString(1875640671) & Selection.Category)
                 Else
                     ToolTip1.SetToolTip(listBox6, String.Empty)
                 End If
@@ -86,16 +86,16 @@ Friend Class PageCatalogForm
                     For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode("Calendrier_Histo/" & listBox6.SelectedItem.ToString & "/Controles").ChildNodes
                         Dim NouvelElement As New Food()
                         With NouvelElement
-                            .fh(Noeud.GetAttribute("Element"))
-                            .fh(CInt(Noeud.GetAttribute("Quantite")))
-                            .fi(CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735))))
-                            .fj(CSng(Noeud.GetAttribute("Alerte")))
-                            .fh(CSng(Noeud.GetAttribute("login")))
+                            .Name = Noeud.GetAttribute("Element")
+                            .Calories = CInt(Noeud.GetAttribute("Quantite"))
+                            .Proteins = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(Noeud.GetAttribute("Alerte"))
+                            .Lipids = CSng(Noeud.GetAttribute("login"))
                             ' GetAttribute returns an empty string when the attribute is absent,
                             ' so a missing or empty uncertainty becomes 0. The other numeric
                             ' attributes have no such fallback.
-                            .fk(If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude"))))
-                            .fi(listBox6.SelectedItem.ToString)
+                            .Weight = If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude")))
+                            .Category = listBox6.SelectedItem.ToString
                         End With
                         Ps(Index) = NouvelElement
                         Index += 1
@@ -104,13 +104,13 @@ Friend Class PageCatalogForm
                     For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode("Calendrier_Histo/" & listBox6.SelectedItem.ToString & "/Controles").ChildNodes
                         Dim NouvelElement As New Food()
                         With NouvelElement
-                            .fh(Noeud.InnerText)
-                            .fh(CInt(Noeud.GetAttribute("Quantite")))
-                            .fi(CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735))))
-                            .fj(CSng(Noeud.GetAttribute("Alerte")))
-                            .fh(CSng(Noeud.GetAttribute("login")))
-                            .fk(If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude"))))
-                            .fi(listBox6.SelectedItem.ToString)
+                            .Name = Noeud.InnerText
+                            .Calories = CInt(Noeud.GetAttribute("Quantite"))
+                            .Proteins = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(Noeud.GetAttribute("Alerte"))
+                            .Lipids = CSng(Noeud.GetAttribute("login"))
+                            .Weight = If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude")))
+                            .Category = listBox6.SelectedItem.ToString
                         End With
                         Ps(Index) = NouvelElement
                         Index += 1
@@ -150,7 +150,7 @@ Friend Class PageCatalogForm
     Public Sub ApplySearch(sender As Object, p_Texte As String)
         TableLayoutPanel7.ColumnStyles(1).Width = 30
         listBox6.Items.Clear()
-        Dim Resultats As List(Of Food) = ItemSearch.mf(p_Texte, _ListeTampons, _DocumentXml, Champ_Recherche1.ParametreValue)
+        Dim Resultats As List(Of Food) = ItemSearch.Search(p_Texte, _ListeTampons, _DocumentXml, Champ_Recherche1.ParametreValue)
         listBox6.Items.AddRange(Resultats.ToArray())
         ClearSearchIcon.Visible = True
         ' Marks the list as search results. This flag is read by the tooltip logic and by
@@ -185,7 +185,7 @@ Friend Class PageCatalogForm
                 e.Graphics.DrawImage(AbsenceControle, (e.Bounds.X + 2), (e.Bounds.Y + 4), 12, 12)
                 e.Graphics.DrawString(listBox6.Items(e.Index).ToString(), listBox6.Font, Brushes.Black, e.Bounds.X + 16, e.Bounds.Y + 2, StringFormat.GenericDefault)
             ElseIf (e.Index <> -1) Then
-                If DirectCast(listBox6.Items(e.Index), Food).chc().Equals(ResourceStrings.GetString(1875658353)) = True Then
+                If DirectCast(listBox6.Items(e.Index), Food).Category.Equals(ResourceStrings.GetString(1875658353)) = True Then
                     e.Graphics.DrawImage(PresenceControle, (e.Bounds.X + 2), (e.Bounds.Y + 4), 12, 12)
                     e.Graphics.DrawString(listBox6.Items(e.Index).ToString(), listBox6.Font, MainForm2.BrushAccent, e.Bounds.X + 16, e.Bounds.Y + 2, StringFormat.GenericDefault)
                 Else
@@ -223,17 +223,17 @@ Friend Class PageCatalogForm
         ' At least two rows must remain, so the last line of the batch can never be removed. With
         ' full-row selection and no multi-select, CurrentRow is the selected row.
         If (PageGrid.SelectedRows.Count > 0 AndAlso PageGrid.Rows.Count > 1) Then
-            _TamponControle.cjf().Remove(DirectCast(PageGrid.CurrentRow.DataBoundItem, ActivityItem2))
+            _TamponControle.Items.Remove(DirectCast(PageGrid.CurrentRow.DataBoundItem, ActivityItem2))
             ' Copies the batch totals into the planning entry after the change.
             UpdateSummary()
         End If
     End Sub
 
     Private Sub UpdateSummary()
-        _Planning.fh(_TamponControle.cjg())
-        _Planning.fi(_TamponControle.cff())
-        _Planning.fj(_TamponControle.cfg())
-        _Planning.fh(_TamponControle.cfh())
+        _Planning.Calories = _TamponControle.Calories
+        _Planning.Proteins = _TamponControle.Proteins
+        _Planning.Carbohydrates = _TamponControle.Carbohydrates
+        _Planning.Lipids = _TamponControle.Lipids
     End Sub
 
 End Class

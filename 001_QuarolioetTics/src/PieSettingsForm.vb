@@ -23,16 +23,16 @@ Friend NotInheritable Class PieSettingsForm : Inherits System.Windows.Forms.Form
     End Sub
 
     Public Sub LoadValues(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        PartTextBoxBorder1.Text = SelectedFood.NomClass()
+        PartTextBoxBorder1.Text = SelectedFood.Name
         ' Setting Value outside Minimum (0) and Maximum (5000 here, 1000 for the next three)
         ' throws, so stored values must fit these ranges.
-        NumNBStockIngredient.Value = SelectedFood.PpIngr()
+        NumNBStockIngredient.Value = SelectedFood.Calories
         ' Each of these three assignments raises ValueChanged when the value differs, which
         ' redraws the chart with the loaded values.
-        NumNBCoutIngredient.Value = SelectedFood.StockKg()
-        NumNBMoyenneIngredient.Value = SelectedFood.CoutKg()
-        NumNBStockMinIng.Value = SelectedFood.StockMoy()
-        NumNBQuantite.Value = SelectedFood.UnitLib()
+        NumNBCoutIngredient.Value = SelectedFood.Proteins
+        NumNBMoyenneIngredient.Value = SelectedFood.Carbohydrates
+        NumNBStockMinIng.Value = SelectedFood.Lipids
+        NumNBQuantite.Value = SelectedFood.Weight
         KeyListener.HookKeyDown(Me)
         KeyListener.SetKeyTarget(Pb_addBesoin)
         ' Enter runs the same save as clicking the picture box.
@@ -51,18 +51,18 @@ Friend NotInheritable Class PieSettingsForm : Inherits System.Windows.Forms.Form
         Dim NoError As Boolean = FoodDataStore.UpdateFood(SelectedFood, PartTextBoxBorder1.Text, CInt(NumNBStockIngredient.Value), CSng(NumNBCoutIngredient.Value), CSng(NumNBMoyenneIngredient.Value), CSng(NumNBStockMinIng.Value), CSng(NumNBQuantite.Value), AddProd)
 
         If NoError = True Then
-            SelectedFood.SetNomClass(PartTextBoxBorder1.Text)
-            SelectedFood.SetPpIngre(CInt(NumNBStockIngredient.Value))
+            SelectedFood.Name = PartTextBoxBorder1.Text
+            SelectedFood.Calories = CInt(NumNBStockIngredient.Value)
             ' Rounding matches each input's DecimalPlaces: two places here and for the next two,
             ' one place for NumNBQuantite.
-            SelectedFood.SetStockKg(Utilities.RoundTo(Convert.ToSingle(NumNBCoutIngredient.Value), 2))
-            SelectedFood.SetCoutKg(Utilities.RoundTo(Convert.ToSingle(NumNBMoyenneIngredient.Value), 2))
-            SelectedFood.SetStockAlerte(Utilities.RoundTo(Convert.ToSingle(NumNBStockMinIng.Value), 2))
-            SelectedFood.SetUnitLib(Utilities.RoundTo(Convert.ToSingle(NumNBQuantite.Value), 1))
+            SelectedFood.Proteins = Utilities.RoundTo(Convert.ToSingle(NumNBCoutIngredient.Value), 2)
+            SelectedFood.Carbohydrates = Utilities.RoundTo(Convert.ToSingle(NumNBMoyenneIngredient.Value), 2)
+            SelectedFood.Lipids = Utilities.RoundTo(Convert.ToSingle(NumNBStockMinIng.Value), 2)
+            SelectedFood.Weight = Utilities.RoundTo(Convert.ToSingle(NumNBQuantite.Value), 1)
 
-            ' The main window's counter shows PpIngr, which holds the whole-number value from
+            ' The main window's counter shows Calories, which holds the whole-number value from
             ' NumNBStockIngredient.
-            MainForm2.CalorieLabel.Text = SelectedFood.PpIngr().ToString
+            MainForm2.CalorieLabel.Text = SelectedFood.Calories.ToString
             MessageBox.Show("Le produit à bien été rajouter à votre recette.", "M@TEO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Close()
         Else

@@ -38,21 +38,21 @@ Friend NotInheritable Class PieSplitForm
         Me.combobox.SelectedIndex = 0
 
         ' With nothing left, total mode would multiply by zero, so its entry is removed.
-        If aliment.GetOzLeft() = 0 Then
+        If aliment.Weight = 0 Then
             Me.combobox.Items.RemoveAt(1)
         End If
 
-        TotalValueLabel.Text = aliment.GetServinGramSize().ToString()
+        TotalValueLabel.Text = aliment.Calories.ToString()
 
         pieDatas.Clear()
-        pieDatas.Add(New PieData("Fats", aliment.GetFatsDecimal(), StringResources.StatusBrushes.BlueBrush))
-        pieDatas.Add(New PieData("Carbs nets", aliment.GetCarbsNetsDecimal(), StringResources.StatusBrushes.YellowBrush))
-        pieDatas.Add(New PieData("Proteins", aliment.GetProteinsDecimal(), StringResources.StatusBrushes.GreenBrush))
+        pieDatas.Add(New PieData("Fats", aliment.Proteins, StringResources.StatusBrushes.BlueBrush))
+        pieDatas.Add(New PieData("Carbs nets", aliment.Carbohydrates, StringResources.StatusBrushes.YellowBrush))
+        pieDatas.Add(New PieData("Proteins", aliment.Lipids, StringResources.StatusBrushes.GreenBrush))
         Me.Pie6.SetList(pieDatas)
-        Me.labelFats.Text = aliment.GetFatsDecimal().ToString()
+        Me.labelFats.Text = aliment.Proteins.ToString()
         ' labelCalories holds net carbs and label4 proteins, in pie order.
-        Me.labelCalories.Text = aliment.GetCarbsNetsDecimal().ToString()
-        Me.label4.Text = aliment.GetProteinsDecimal().ToString()
+        Me.labelCalories.Text = aliment.Carbohydrates.ToString()
+        Me.label4.Text = aliment.Lipids.ToString()
 
         ' Enter on the form runs ConfirmClick, like a click on imageSave.
         keyListener.HookKeyDown(Me)
@@ -67,13 +67,13 @@ Friend NotInheritable Class PieSplitForm
             serving = Utilities.RoundTo(Convert.ToSingle(Me.labelServingSizeGf.Value), 1)
         Else
             ' Total mode scales the remaining amount: 250 left with a value of 0.5 gives 125.
-            serving = Utilities.RoundTo(aliment.GetOzLeft() * Convert.ToSingle(Me.labelServingSizeGf.Value), 1)
+            serving = Utilities.RoundTo(aliment.Weight * Convert.ToSingle(Me.labelServingSizeGf.Value), 1)
         End If
 
         ' CLng rounds before the integer division: serving 150 and size 20 give 3000 \ 100 = 30
         ' calories. Macros scale per 100, so 150 with fats 10 gives 15.
-        meal = New ActivityItem2(aliment.GetCommercialName(), serving, CInt(CLng(serving * aliment.GetServinGramSize()) \ 100L), serving * aliment.GetFatsDecimal() / 100, serving * aliment.GetCarbsNetsDecimal() / 100, serving * aliment.GetProteinsDecimal() / 100)
-        catalogue.GetMealList().Add(meal)
+        meal = New ActivityItem2(aliment.Name, serving, CInt(CLng(serving * aliment.Calories) \ 100L), serving * aliment.Proteins / 100, serving * aliment.Carbohydrates / 100, serving * aliment.Lipids / 100)
+        catalogue.Items.Add(meal)
         Me.Close()
     End Sub
     Public Sub ModeChanged(ByVal sender As Object, ByVal e As EventArgs)

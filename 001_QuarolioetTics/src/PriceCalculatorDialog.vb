@@ -49,12 +49,12 @@ Friend NotInheritable Class PriceCalculatorDialog
     'Charger les informations de l'aliment à partir du texte du node
     Public Function LoadProductValues(ByVal v As String) As Boolean
 
-        nomAliment = EntryFactory.chh(v)
-        energieAlimKcal = EntryFactory.chf(v)
-        energieAlimKj = EntryFactory.chg(v)
-        proteines = EntryFactory.gb(v)
-        glycides = EntryFactory.gc(v)
-        lipides = EntryFactory.gd(v)
+        nomAliment = EntryFactory.GetName(v)
+        energieAlimKcal = EntryFactory.GetQuantity(v)
+        energieAlimKj = EntryFactory.GetCalorie(v)
+        proteines = EntryFactory.GetProtide(v)
+        glycides = EntryFactory.GetGlucide(v)
+        lipides = EntryFactory.GetLipide(v)
 
         ' Always True, whatever the text held.
         Return True
@@ -78,14 +78,14 @@ Friend NotInheritable Class PriceCalculatorDialog
                 If m.InnerText.Equals(nomAliment) Then
                     existeDeja = True
                     With alimentUtilisable
-                        .fh(m.InnerText)
+                        .Name = m.InnerText
                         ' A missing attribute reads as an empty string, which CInt and CSng
                         ' reject. Only the last attribute has a fallback to 0.
-                        .fh(CInt(m.GetAttribute(ResourceStrings.GetString(1875658116))))
-                        .fi(CSng(m.GetAttribute(ResourceStrings.GetString(1875658735))))
-                        .fj(CSng(m.GetAttribute(ResourceStrings.GetString(1875658745))))
-                        .fh(CSng(m.GetAttribute(ResourceStrings.GetString(1875658635))))
-                        .fk(If(m.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0, CSng(m.GetAttribute(ResourceStrings.GetString(1875658412)))))
+                        .Calories = CInt(m.GetAttribute(ResourceStrings.GetString(1875658116)))
+                        .Proteins = CSng(m.GetAttribute(ResourceStrings.GetString(1875658735)))
+                        .Carbohydrates = CSng(m.GetAttribute(ResourceStrings.GetString(1875658745)))
+                        .Lipids = CSng(m.GetAttribute(ResourceStrings.GetString(1875658635)))
+                        .Weight = If(m.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0, CSng(m.GetAttribute(ResourceStrings.GetString(1875658412))))
                     End With
                     ' This leaves only the inner loop. A later entry with the same name overwrites
                     ' alimentUtilisable, so the last match wins.
@@ -96,10 +96,10 @@ Friend NotInheritable Class PriceCalculatorDialog
 
         'L'aliment n'est pas dans la base des aliments personnels
         If Not existeDeja Then
-            ' Item 1 is the second unit. It is offered only for a personal food whose che() factor
+            ' Item 1 is the second unit. It is offered only for a personal food whose Weight
             ' is nonzero.
             cbxUnite.Items.RemoveAt(1)
-        ElseIf alimentUtilisable.che() = 0 Then
+        ElseIf alimentUtilisable.Weight = 0 Then
             cbxUnite.Items.RemoveAt(1)
         End If
 
@@ -129,10 +129,10 @@ Friend NotInheritable Class PriceCalculatorDialog
 
         If existeDeja Then
 
-            Dim prixAlim As Integer = alimentUtilisable.cha()
-            Dim proteineAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.fi()), 2)
-            Dim glucideAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.fj()), 2)
-            Dim lipideAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.chb()), 2)
+            Dim prixAlim As Integer = alimentUtilisable.Calories
+            Dim proteineAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.Proteins), 2)
+            Dim glucideAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.Carbohydrates), 2)
+            Dim lipideAlim As Single = Utilities.RoundTo(CSng(alimentUtilisable.Lipids), 2)
 
             If cbxUnite.SelectedIndex = 0 Then
 
@@ -140,8 +140,8 @@ Friend NotInheritable Class PriceCalculatorDialog
 
             Else
 
-                ' The second-unit count times che() gives the quantity. E.g. 2 × 30 = 60.0.
-                quantiteAlimentRecalculer = Utilities.RoundTo(alimentUtilisable.che() * NumericUpDownBorder1.Value, 1)
+                ' The second-unit count times Weight gives the quantity. E.g. 2 × 30 = 60.0.
+                quantiteAlimentRecalculer = Utilities.RoundTo(alimentUtilisable.Weight * NumericUpDownBorder1.Value, 1)
 
             End If
 
@@ -155,7 +155,7 @@ Friend NotInheritable Class PriceCalculatorDialog
 
             ' This must run before the node text is overwritten below, because the old text and
             ' its parent identify the entry. It targets the tree's selected node, not nodeCourant.
-            DietXmlStore.lr(nomAliment & ResourceStrings.GetString(1875658674) & quantiteAlimentRecalculer & ResourceStrings.GetString(1875658683) & CLng(prixAlim * quantiteAlimentRecalculer) \ 100 & ResourceStrings.GetString(1875658567) &
+            DietXmlStore.xmlModifierAliment(nomAliment & ResourceStrings.GetString(1875658674) & quantiteAlimentRecalculer & ResourceStrings.GetString(1875658683) & CLng(prixAlim * quantiteAlimentRecalculer) \ 100 & ResourceStrings.GetString(1875658567) &
                 Utilities.RoundTo(proteineAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658577) & Utilities.RoundTo(glucideAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658594) &
                 Utilities.RoundTo(lipideAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658607), _
                 MainForm2.NoteTree.SelectedNode.Text, MainForm2.NoteTree.SelectedNode.Parent.Text, _
@@ -183,7 +183,7 @@ Friend NotInheritable Class PriceCalculatorDialog
             glucidesRecalculer = Utilities.RoundTo(glucideAlim * quantiteAlimentRecalculer / 100 - glycides, 2)
             lipidesRecalculer = Utilities.RoundTo(lipideAlim * quantiteAlimentRecalculer / 100 - lipides, 2)
 
-            DietXmlStore.lr(nomAliment & ResourceStrings.GetString(1875658674) & quantiteAlimentRecalculer & ResourceStrings.GetString(1875658683) & CLng(prixAlim * quantiteAlimentRecalculer) \ 100 & ResourceStrings.GetString(1875658567) &
+            DietXmlStore.xmlModifierAliment(nomAliment & ResourceStrings.GetString(1875658674) & quantiteAlimentRecalculer & ResourceStrings.GetString(1875658683) & CLng(prixAlim * quantiteAlimentRecalculer) \ 100 & ResourceStrings.GetString(1875658567) &
                 Utilities.RoundTo(proteineAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658577) & Utilities.RoundTo(glucideAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658594) &
                 Utilities.RoundTo(lipideAlim * quantiteAlimentRecalculer / 100, 2) & ResourceStrings.GetString(1875658607), _
                MainForm2.NoteTree.SelectedNode.Text, MainForm2.NoteTree.SelectedNode.Parent.Text, _
@@ -198,7 +198,7 @@ Friend NotInheritable Class PriceCalculatorDialog
         'Si la date du calendrier est passée, synchronisation des bases de données
         If MainForm2.CurrentDate < Date.Now Then
             ' Date.Now carries the time of day, so a date earlier today also counts as past.
-            DataSync.cdp(utilisateur_bdd, locales_bdd)
+            DataSync.Synchronize(utilisateur_bdd, locales_bdd)
         End If
 
         'Fermer la fênetre actuelle
@@ -222,9 +222,9 @@ Friend NotInheritable Class PriceCalculatorDialog
             ' index 0 re-enters this handler and restores the quantity.
             If HardwareIdentity.IsLicenseValid() Then
 
-                ' This converts the quantity into a second-unit count. A che() of 0 falls back to
+                ' This converts the quantity into a second-unit count. A Weight of 0 falls back to
                 ' 1.
-                NumericUpDownBorder1.Value = If(alimentUtilisable.che() = 0, 1, energieAlimKcal / alimentUtilisable.che())
+                NumericUpDownBorder1.Value = If(alimentUtilisable.Weight = 0, 1, energieAlimKcal / alimentUtilisable.Weight)
             Else
                 MessageBox.Show(ResourceStrings.GetString(1875660896), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 cbxUnite.SelectedIndex = 0

@@ -21,18 +21,18 @@ Partial Friend NotInheritable Class ReadingsForm
         ' Exact, case-sensitive match; any other unit setting takes the second suffix.
         If MainForm2.CurrentUser.uniteTaille.Equals(ResourceStrings.GetString(1875657040)) Then
             ' A zero shows the replacement text, and the unit suffix is still appended to it.
-            LP.Text = If(apportCal.getPcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getPcal().ToString()) & ResourceStrings.GetString(1875679381)
-            CP.Text = If(apportCal.getLcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getLcal().ToString()) & ResourceStrings.GetString(1875679381)
-            TP.Text = If(apportCal.getFcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getFcal().ToString()) & ResourceStrings.GetString(1875679381)
-            FP.Text = If(apportCal.getIcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getIcal().ToString()) & ResourceStrings.GetString(1875679381)
+            LP.Text = If(apportCal.Poitrine = 0, ResourceStrings.GetString(1875679369), apportCal.Poitrine.ToString()) & ResourceStrings.GetString(1875679381)
+            CP.Text = If(apportCal.Ventre = 0, ResourceStrings.GetString(1875679369), apportCal.Ventre.ToString()) & ResourceStrings.GetString(1875679381)
+            TP.Text = If(apportCal.Cuisse = 0, ResourceStrings.GetString(1875679369), apportCal.Cuisse.ToString()) & ResourceStrings.GetString(1875679381)
+            FP.Text = If(apportCal.Bras = 0, ResourceStrings.GetString(1875679369), apportCal.Bras.ToString()) & ResourceStrings.GetString(1875679381)
         Else
-            LP.Text = If(apportCal.getPcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getPcal().ToString()) & ResourceStrings.GetString(1875679398)
-            CP.Text = If(apportCal.getLcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getLcal().ToString()) & ResourceStrings.GetString(1875679398)
-            TP.Text = If(apportCal.getFcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getFcal().ToString()) & ResourceStrings.GetString(1875679398)
-            FP.Text = If(apportCal.getIcal() = 0, ResourceStrings.GetString(1875679369), apportCal.getIcal().ToString()) & ResourceStrings.GetString(1875679398)
+            LP.Text = If(apportCal.Poitrine = 0, ResourceStrings.GetString(1875679369), apportCal.Poitrine.ToString()) & ResourceStrings.GetString(1875679398)
+            CP.Text = If(apportCal.Ventre = 0, ResourceStrings.GetString(1875679369), apportCal.Ventre.ToString()) & ResourceStrings.GetString(1875679398)
+            TP.Text = If(apportCal.Cuisse = 0, ResourceStrings.GetString(1875679369), apportCal.Cuisse.ToString()) & ResourceStrings.GetString(1875679398)
+            FP.Text = If(apportCal.Bras = 0, ResourceStrings.GetString(1875679369), apportCal.Bras.ToString()) & ResourceStrings.GetString(1875679398)
         End If
 
         ' Takes its own suffix whatever unit the user chose.
-        FT.Text = If(apportCal.getHbracal() = 0, ResourceStrings.GetString(1875679369), apportCal.getHbracal().ToString()) & ResourceStrings.GetString(1875679411)
+        FT.Text = If(apportCal.TourTaille = 0, ResourceStrings.GetString(1875679369), apportCal.TourTaille.ToString()) & ResourceStrings.GetString(1875679411)
     End Sub
 End Class

@@ -31,7 +31,7 @@ Public Module ReportHelper
     Private Function ChargementDonneeSoir(ByRef e(,) As String, ByVal as1 As String) As Boolean
         Dim by As Integer = 0
         Dim var As String = EntryFactory.GetName(as1)
-        Dim i As Integer = EntryFactory.GetValue(as1)
+        Dim i As Integer = EntryFactory.GetCalorie(as1)
         While Not e(by, 0).Equals(var) AndAlso Not e(by, 0).Equals("") AndAlso by <> 199
             by = by + 1
         End While
@@ -54,7 +54,7 @@ Public Module ReportHelper
         For i As Integer = 0 To e.Count - 1
             ' Changes the caller's list in place so each entry matches a day element name. Passing
             ' the same list twice adds the prefix twice.
-            e(i) = "Date" & e(i).Replace("-", Nothing)
+            e(i) = ResourceStrings.GetString(1875657767) & e(i).Replace(ResourceStrings.GetString(1875657775), Nothing)
         Next
         Dim var(,) As String
         ' Rows 0 to 199 start as empty strings, which the row search treats as free slots.
@@ -108,7 +108,7 @@ Public Module ReportHelper
             sorted = True
 
             For i As Integer = 0 To 198
-                If CInt(var(i, 1)) < CInt(var(i + 1, 1)) Then
+                If Val(var(i, 1)) < Val(var(i + 1, 1)) Then
 
                     Dim temp As String = var(i, 1)
                     var(i, 1) = var(i + 1, 1)
@@ -135,7 +135,7 @@ Public Module ReportHelper
         Dim Elm As XmlElement
         Dim Elm2 As XmlElement
         For i As Integer = 0 To e.Count - 1
-            e(i) = "Date" & e(i).Replace("-", Nothing)
+            e(i) = ResourceStrings.GetString(1875657767) & e(i).Replace(ResourceStrings.GetString(1875657775), Nothing)
         Next
         Dim var(,) As String
         ReDim var(200, 2)

@@ -6,6 +6,15 @@ Public NotInheritable Class SelectionForm
 
 #Region " Variables "
 
+    ''' <summary>
+    ''' The three choices of the combo, in its order. NutritionForm reads them as display modes.
+    ''' </summary>
+    Public Enum ViewMode
+        Percentage
+        Calories
+        Grams
+    End Enum
+
     Private keyListener As EnterKeyListener = New EnterKeyListener()
 
     ''' <summary>
@@ -41,11 +50,11 @@ Public NotInheritable Class SelectionForm
     Public Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
         ' A Choice other than these three leaves the combo with no selection.
         Select Case choix_afficher_tableau_private.Choice
-            Case ViewMode.derniers_7_jours
+            Case ViewMode.Percentage
                 ComboBoxBorder1.SelectedIndex = 0
-            Case ViewMode.derniers_15_jours
+            Case ViewMode.Calories
                 ComboBoxBorder1.SelectedIndex = 1
-            Case ViewMode.dernier_mois
+            Case ViewMode.Grams
                 ComboBoxBorder1.SelectedIndex = 2
         End Select
 
@@ -57,11 +66,11 @@ Public NotInheritable Class SelectionForm
     Public Sub OnConfirmClick(ByVal sender As Object, ByVal e As EventArgs)
         ' With no selection, Choice keeps its old value, and the form closes either way.
         If ComboBoxBorder1.SelectedIndex = 0 Then
-            choix_afficher_tableau_private.Choice = ViewMode.derniers_7_jours
+            choix_afficher_tableau_private.Choice = ViewMode.Percentage
         ElseIf ComboBoxBorder1.SelectedIndex = 1 Then
-            choix_afficher_tableau_private.Choice = ViewMode.derniers_15_jours
+            choix_afficher_tableau_private.Choice = ViewMode.Calories
         ElseIf ComboBoxBorder1.SelectedIndex = 2 Then
-            choix_afficher_tableau_private.Choice = ViewMode.dernier_mois
+            choix_afficher_tableau_private.Choice = ViewMode.Grams
         End If
 
         Me.Close()

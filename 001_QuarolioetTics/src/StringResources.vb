@@ -18,7 +18,7 @@ Public NotInheritable Class StringResources
 		Public Shared ReadOnly CodeFour As Integer = 4
 		Public Shared ReadOnly CodeFive As Integer = 5
 		Public Shared ReadOnly CodeSix As Integer = 6
-		Public Shared ReadOnly CodeSeven As Integer = 6
+		Public Shared ReadOnly CodeSeven As Integer = 7
 	End Class
 
 	Public NotInheritable Class LimitValues
@@ -26,6 +26,8 @@ Public NotInheritable Class StringResources
 	End Class
 
 	Public NotInheritable Class PathStrings
+		' The date attribute of a weighing in the weights file, named like WeightEntry.DateP.
+		Public Shared ReadOnly DateP As String = "DateP"
 		Public Shared ReadOnly TextOne As String = ResourceStrings.GetString(1875656792)
 		Public Shared ReadOnly TextTwo As String = ResourceStrings.GetString(1875656801)
 		Public Shared ReadOnly TextThree As String = ResourceStrings.GetString(1875656814)

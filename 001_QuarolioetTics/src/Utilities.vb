@@ -83,7 +83,7 @@ Public Module Utilities
             pouce = CInt(val)
         End If
 
-        Return CDec(pied & "." & val)
+        Return pied + pouce / 100D
     End Function
 
     ''' <summary>
@@ -180,7 +180,7 @@ Public Module Utilities
             codeT = CInt(taille)
         End If
 
-        If conversionPoids.Equals(SexeAndCoeff.Kg) Then
+        If conversionPoids.Equals(ResourceStrings.GetString(1875658525)) Then
             codeP = PoundsToKilograms(poids)
         Else
             codeP = poids
@@ -222,7 +222,7 @@ Public Module Utilities
         ' Holds centimetres, truncated to a whole number.
         Dim metre As Integer
 
-        If convPoids.Equals(SexeAndCoeff.Kg) Then
+        If convPoids.Equals(ResourceStrings.GetString(1875658525)) Then
             kilo = PoundsToKilograms(poids)
         Else
             kilo = poids

@@ -20,14 +20,14 @@ Friend NotInheritable Class WeightConverterForm
 
     Public Sub AddEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim n As New DiaryEntry
-        n.Valeur_ = _inputTextBox.Text
+        n.Calories = _inputTextBox.Text
         n.Unite_ = ""
         If MainForm2.CurrentUser.unitePoids.Equals("lbs") Then
             ' The factor is applied before the pound conversion and before rounding to one
             ' decimal.
-            n.Valeur_ = CSng(Math.Round(poids / facteur_conversion * Utilities.KilogramsToPounds(1.0F), 1))
+            n.Calories = CSng(Math.Round(poids / facteur_conversion * Utilities.KilogramsToPounds(1.0F), 1))
         Else
-            n.Valeur_ = CSng(Math.Round(poids / facteur_conversion, 1))
+            n.Calories = CSng(Math.Round(poids / facteur_conversion, 1))
         End If
         FoodDataStore.AddDiaryEntryToFile(n)
         CType(MainForm2.WeightList(), ListBox).Items.Add(n)

@@ -54,12 +54,12 @@ Partial Friend NotInheritable Class WeightEntryForm
             'sinon on continue
             Dim doub As Single = Utilities.RoundTo(CType(Me.numTaille.Value, Single), 2)
             Dim enrg As New WeightEntry(Me.dateTimePicker1.Value, doub)
-            enrg.Mensurations.Epaule = Utilities.RoundTo(CType(Me.numPoids.Value, Single), 2)
-            enrg.Mensurations.Bras = Utilities.RoundTo(CType(Me.numEpaule.Value, Single), 2)
-            enrg.Mensurations.AvantBras = Utilities.RoundTo(CType(Me.numBras.Value, Single), 2)
-            enrg.Mensurations.Poitrine = Utilities.RoundTo(CType(Me.numAvantBras.Value, Single), 2)
+            enrg.Mensurations.Poitrine = Utilities.RoundTo(CType(Me.numPoids.Value, Single), 2)
+            enrg.Mensurations.Ventre = Utilities.RoundTo(CType(Me.numEpaule.Value, Single), 2)
+            enrg.Mensurations.Cuisse = Utilities.RoundTo(CType(Me.numBras.Value, Single), 2)
+            enrg.Mensurations.Bras = Utilities.RoundTo(CType(Me.numAvantBras.Value, Single), 2)
             ' CInt rounds half to even: 80.5 gives 80 and 81.5 gives 82.
-            enrg.Mensurations.Taille = CInt(Utilities.RoundTo(CType(Me.numPoitrine.Value, Single), 2))
+            enrg.Mensurations.TourTaille = CInt(Utilities.RoundTo(CType(Me.numPoitrine.Value, Single), 2))
             list.Add(enrg)
             Dim compareur As IComparer(Of WeightEntry) = New EntryComparer()
             list.Sort(compareur)

@@ -35,7 +35,7 @@ Friend NotInheritable Class WeightForm
 
         mEntry = pAliment
 
-        lab_Special.Text = pAliment.el()
+        lab_Special.Text = pAliment.Name
 
         Dim x As String = Nothing
 
@@ -69,21 +69,21 @@ Friend NotInheritable Class WeightForm
     ''' <param name="e">Information sur l'évènement</param>
     Public Sub ConfirmAndClose(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        ' The original is removed first. A copy carrying its el and em values is written back
+        ' The original is removed first. A copy carrying its name and kind is written back
         ' below.
         FoodDataStore.RemoveDiaryEntry(mEntry)
 
         Dim ValeurStocker As DiaryEntry = New DiaryEntry()
-        ValeurStocker.el(mEntry.el())
-        ValeurStocker.em(mEntry.em())
+        ValeurStocker.Name = mEntry.Name
+        ValeurStocker.Kind = mEntry.Kind
 
         If MainForm2.CurrentUser.unitePoids.Equals("Kg") Then
-            mEntry.el(CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids * Utilities.KilogramsToPounds(1.0F), 1)))
+            mEntry.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids * Utilities.KilogramsToPounds(1.0F), 1))
         Else
-            mEntry.el(CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids, 1)))
+            mEntry.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids, 1))
         End If
 
-        mEntry.el(ValeurStocker.cgw())
+        mEntry.Calories = ValeurStocker.Calories
 
         FoodDataStore.AddDiaryEntryToFile(ValeurStocker)
 

@@ -34,10 +34,10 @@ Friend NotInheritable Class WeightForm2
         ' raise ValueChanged, so without a licence a stored non-zero thigh or forearm shows the
         ' message on load and is reset to 0.
         PoidsMensurationPoitrine.Value = Me._personneAModifier.Mensurations.Poitrine
-        PoidsMensurationBassin.Value = Me._personneAModifier.Mensurations.Bassin
-        PoidsMensurationBiceps.Value = Me._personneAModifier.Mensurations.Biceps
-        PoidsMensurationCuisse.Value = Me._personneAModifier.Mensurations.Cuisse
-        PoidsMensurationAvantBras.Value = Me._personneAModifier.Mensurations.AvantBras
+        PoidsMensurationBassin.Value = Me._personneAModifier.Mensurations.Ventre
+        PoidsMensurationBiceps.Value = Me._personneAModifier.Mensurations.Cuisse
+        PoidsMensurationCuisse.Value = Me._personneAModifier.Mensurations.Bras
+        PoidsMensurationAvantBras.Value = Me._personneAModifier.Mensurations.TourTaille
 
         'On place l'unité de poids choisie par l'utilisateur
         Label31.Text = MainForm2.CurrentUser.unitePoids
@@ -64,11 +64,11 @@ Friend NotInheritable Class WeightForm2
         'On sauvegarde toutes les mensurations de la personnes
         _personneAModifier.Poids = Utilities.RoundTo(CSng(PoidsMensurationPoids.Value), 2)
         _personneAModifier.Mensurations.Poitrine = Utilities.RoundTo(CSng(PoidsMensurationPoitrine.Value), 2)
-        _personneAModifier.Mensurations.Bassin = Utilities.RoundTo(CSng(PoidsMensurationBassin.Value), 2)
-        _personneAModifier.Mensurations.Biceps = Utilities.RoundTo(CSng(PoidsMensurationBiceps.Value), 2)
-        _personneAModifier.Mensurations.Cuisse = Utilities.RoundTo(CSng(PoidsMensurationCuisse.Value), 2)
+        _personneAModifier.Mensurations.Ventre = Utilities.RoundTo(CSng(PoidsMensurationBassin.Value), 2)
+        _personneAModifier.Mensurations.Cuisse = Utilities.RoundTo(CSng(PoidsMensurationBiceps.Value), 2)
+        _personneAModifier.Mensurations.Bras = Utilities.RoundTo(CSng(PoidsMensurationCuisse.Value), 2)
         ' Forearm is stored as a whole number. CInt rounds halves to even, so 24.5 becomes 24.
-        _personneAModifier.Mensurations.AvantBras = CInt(Utilities.RoundTo(CSng(PoidsMensurationAvantBras.Value), 2))
+        _personneAModifier.Mensurations.TourTaille = CInt(Utilities.RoundTo(CSng(PoidsMensurationAvantBras.Value), 2))
 
         ' The file is rewritten from every item in the summary list, so the edited entry is saved
         ' only if it is one of those items.

@@ -70,11 +70,11 @@ Partial Friend NotInheritable Class WeightListForm : Inherits System.Windows.For
 
                 If exist = False Then
                     Dim classe As New DiaryEntry
-                    classe.el_nom(node.InnerText)
+                    classe.Name = node.InnerText
                     ' The weight attribute is converted with the current culture; a missing or
                     ' non-numeric value throws and ends the whole refresh in the error message
                     ' below.
-                    classe.el_poids(CType(node.GetAttribute(ResourceStrings.GetString(1875658116)), Single))
+                    classe.Calories = CType(node.GetAttribute(ResourceStrings.GetString(1875658116)), Single)
                     _listClass.Add(classe)
 
                 End If
@@ -96,12 +96,12 @@ Partial Friend NotInheritable Class WeightListForm : Inherits System.Windows.For
 
         If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
             For Each l As DiaryEntry In list
-                ListView1.Items.Add(New ListViewItem(New String() {StrConv(l.el_nom, VbStrConv.ProperCase), Math.Round(l.eg_poids * Utilities.PoundsToKilograms(1), 1)}))
+                ListView1.Items.Add(New ListViewItem(New String() {StrConv(l.Name, VbStrConv.ProperCase), Math.Round(l.Calories * Utilities.PoundsToKilograms(1), 1)}))
                 System.Windows.Forms.Application.DoEvents()
             Next
         Else
             For Each l As DiaryEntry In list
-                ListView1.Items.Add(New ListViewItem(New String() {StrConv(l.el_nom, VbStrConv.ProperCase), l.eg_poids}))
+                ListView1.Items.Add(New ListViewItem(New String() {StrConv(l.Name, VbStrConv.ProperCase), l.Calories}))
                 System.Windows.Forms.Application.DoEvents()
             Next
         End If
@@ -116,7 +116,7 @@ Partial Friend NotInheritable Class WeightListForm : Inherits System.Windows.For
             Dim newList As New List(Of DiaryEntry)
             For Each l As DiaryEntry In _listClass
                 ' Empty search text matches every entry.
-                If l.el_nom.ToLower().Contains(TextBoxBorder1.Text.ToLower()) Then
+                If l.Name.ToLower().Contains(TextBoxBorder1.Text.ToLower()) Then
                     newList.Add(l)
                 End If
             Next
@@ -140,13 +140,13 @@ Partial Friend NotInheritable Class WeightListForm : Inherits System.Windows.For
                 Dim c_List As New DiaryEntry
                 ' The stored name is the proper-cased text shown in the list, not the source's own
                 ' spelling.
-                c_List.el_nom(k.SubItems.Item(0).Text)
+                c_List.Name = k.SubItems.Item(0).Text
                 If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
                     ' This undoes the display conversion on a value already rounded to one
                     ' decimal, so the stored weight can differ slightly from the source value.
-                    c_List.el_poids(CSng(Math.Round(CSng(k.SubItems.Item(1).Text) * Utilities.KilogramsToPounds(1), 1)))
+                    c_List.Calories = CSng(Math.Round(CSng(k.SubItems.Item(1).Text) * Utilities.KilogramsToPounds(1), 1))
                 Else
-                    c_List.el_poids(CType(k.SubItems.Item(1).Text, Single))
+                    c_List.Calories = CType(k.SubItems.Item(1).Text, Single)
                 End If
 
                 FoodDataStore.AddDiaryEntry(c_List, _XMLserveur)

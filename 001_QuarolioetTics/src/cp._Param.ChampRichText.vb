@@ -2,6 +2,14 @@ Imports System.Xml
 
 Partial Friend NotInheritable Class XmlTextEditorForm
 
+    ''' <summary>
+    ''' Which day note the form edits: the diary's or the activity file's.
+    ''' </summary>
+    Public Enum EditTarget
+        Bassin_Versant
+        Activite
+    End Enum
+
     Private m_xmlDoc As XmlDocument
     Private m_option As EditTarget
     Dim ChampRecherche As EnterKeyListener = New EnterKeyListener
@@ -30,7 +38,7 @@ Partial Friend NotInheritable Class XmlTextEditorForm
             End Try
         ElseIf m_option = EditTarget.Activite Then
             Try
-                RichTextBoxBorder1.Text = XmlStorage.ReadXmlEntry(MainForm2.CurrentDate, m_xmlDoc)
+                RichTextBoxBorder1.Text = XmlStorage.ReadXmlField(MainForm2.CurrentDate, m_xmlDoc)
             Catch
                 isOK = False
             End Try
@@ -54,7 +62,7 @@ Partial Friend NotInheritable Class XmlTextEditorForm
                 MainForm2.PictureSpinner.Visible = False
             End If
         ElseIf m_option = EditTarget.Activite Then
-            XmlStorage.WriteXmlEntry(MainForm2.CurrentUser.cheminActiviteXml, MainForm2.CurrentDate, RichTextBoxBorder1.Text, isOK, m_xmlDoc)
+            XmlStorage.WriteXmlField(MainForm2.CurrentUser.cheminActiviteXml, MainForm2.CurrentDate, RichTextBoxBorder1.Text, isOK, m_xmlDoc)
             MessageBox.Show("Sauvegarde effectuée", Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             If RichTextBoxBorder1.Text.Length > 0 Then
                 MainForm2.PictureStatus.Visible = True

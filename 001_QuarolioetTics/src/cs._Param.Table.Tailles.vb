@@ -14,14 +14,14 @@ Partial Friend NotInheritable Class DecimalValueForm 'classe apres réglage des 
 
         ' Ajoutez une initialisation quelconque après l'appel InitializeComponent()
         m_table = TableauParam
-        ' Throws if cje() is outside the control's range of 0 to 10000.
-        NumericUpDownBorder1.Value = New Decimal(m_table.cje())
+        ' Throws if Weight is outside the control's range of 0 to 10000.
+        NumericUpDownBorder1.Value = New Decimal(m_table.Weight)
     End Sub
 
     Public Sub OnOkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The value is converted to Single and passed to RoundTo with 1, in line with the
         ' control's one decimal place.
-        m_table.cfe(Utilities.RoundTo(CSng(NumericUpDownBorder1.Value), 1))
+        m_table.Weight = Utilities.RoundTo(CSng(NumericUpDownBorder1.Value), 1)
         m_valid = True
         Me.Close()
     End Sub
