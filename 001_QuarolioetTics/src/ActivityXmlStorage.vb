@@ -118,7 +118,7 @@ Module ActivityXmlStorage
     Public Function ImportPendingActivities(ByVal day As String, ByRef xmlactivite As XmlDocument, ByRef xmlempty As XmlDocument) As Boolean
 
         ' Activities are moved only when comptabiliseActivites is 0. Otherwise nothing moves, and
-        ' only the current date is passed to addMonitoring.
+        ' only the current date is passed to xmlMettreLesValeurs.
         If (MainForm2.CurrentUser.comptabiliseActivites = 0) Then
             Dim JOUR = ResourceStrings.GetString(1875657767) + day.Replace(ResourceStrings.GetString(1875657775), Nothing)
 
@@ -399,7 +399,7 @@ Module ActivityXmlStorage
                     End If
 
                     ' The document is written to the current user's cheminBolXml path, not to
-                    ' cheminActiviteXml. It is saved before addMonitoring, so monitoring sees the
+                    ' cheminActiviteXml. It is saved before xmlMettreLesValeurs, so monitoring sees the
                     ' updated totals.
                     xmlDocument.Save(MainForm2.CurrentUser.cheminBolXml.ToString)
                     If Not (day.Equals(MainForm2.CurrentDate)) Then
