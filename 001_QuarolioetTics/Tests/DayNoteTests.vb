@@ -2,24 +2,14 @@ Imports System.Xml
 
 ''' <summary>The day note, written where the diary's note indicator reads it.</summary>
 Public Class DayNoteTests
-	Implements IDisposable
+	Inherits DataFileTest
 
-	Private ReadOnly _culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-	Private ReadOnly _file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
-
-	Public Sub New()
-		CultureSetup.ApplyInvariantCulture()
-	End Sub
-
-	Public Sub Dispose() Implements IDisposable.Dispose
-		Threading.Thread.CurrentThread.CurrentCulture = _culture
-		If File.Exists(_file) Then File.Delete(_file)
-	End Sub
+	Private ReadOnly _file As String = Path.Combine(Dossier, "journal.xml")
 
 	<Fact>
 	Public Sub NoteIsWrittenUnderTheDayAndReadBack()
 		Dim jour As String = New Date(2024, 3, 9).ToShortDateString()
-		Dim nomJour As String = ResourceStrings.GetString(1875657767) & jour.Replace(ResourceStrings.GetString(1875657775), "")
+		Dim nomJour As String = R(1875657767) & jour.Replace(R(1875657775), "")
 		Dim doc As New XmlDocument
 		doc.LoadXml("<Racine><" & nomJour & "/></Racine>")
 
@@ -29,7 +19,7 @@ Public Class DayNoteTests
 		Dim relu As New XmlDocument
 		relu.Load(_file)
 		Assert.Equal(1, relu.DocumentElement(nomJour).ChildNodes.Count)
-		Assert.NotEqual("", relu.DocumentElement(nomJour)(ResourceStrings.GetString(1875658644)).InnerText)
+		Assert.NotEqual("", relu.DocumentElement(nomJour)(R(1875658644)).InnerText)
 		Assert.Equal("Reste : une pomme", XmlStorage.ReadXmlField(jour, relu))
 		Assert.Equal("", XmlStorage.ReadXmlField(New Date(2024, 3, 10).ToShortDateString(), relu))
 	End Sub

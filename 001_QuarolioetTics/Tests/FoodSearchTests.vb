@@ -3,23 +3,7 @@ Imports System.Xml
 
 ''' <summary>The food search and the recipe export, on a food catalog the test writes.</summary>
 Public Class FoodSearchTests
-	Implements IDisposable
-
-	Private ReadOnly _culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-	Private ReadOnly _file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
-
-	Public Sub New()
-		CultureSetup.ApplyInvariantCulture()
-	End Sub
-
-	Public Sub Dispose() Implements IDisposable.Dispose
-		Threading.Thread.CurrentThread.CurrentCulture = _culture
-		If File.Exists(_file) Then File.Delete(_file)
-	End Sub
-
-	Private Shared Function R(ByVal id As Integer) As String
-		Return ResourceStrings.GetString(id)
-	End Function
+	Inherits DataFileTest
 
 	''' <summary>A catalog of one category and the recipes category, as MainForm2 loads it.</summary>
 	Private Function Catalogue() As XmlDocument
@@ -41,8 +25,8 @@ Public Class FoodSearchTests
 		Dim recettes As XmlElement = doc.CreateElement(R(1875658488))
 		recettes.SetAttribute(R(1875658226), R(1875664127))
 		doc.DocumentElement.AppendChild(recettes)
-		doc.Save(_file)
-		doc.Load(_file)
+		doc.Save(Path.Combine(Dossier, "catalogue.xml"))
+		doc.Load(Path.Combine(Dossier, "catalogue.xml"))
 		Return doc
 	End Function
 

@@ -2,21 +2,7 @@ Imports System.Xml
 
 ''' <summary>The ranking of the foods eaten over the last days, on a diary the test writes.</summary>
 Public Class ReportHelperTests
-	Implements IDisposable
-
-	Private ReadOnly _culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-
-	Public Sub New()
-		CultureSetup.ApplyInvariantCulture()
-	End Sub
-
-	Public Sub Dispose() Implements IDisposable.Dispose
-		Threading.Thread.CurrentThread.CurrentCulture = _culture
-	End Sub
-
-	Private Shared Function R(ByVal id As Integer) As String
-		Return ResourceStrings.GetString(id)
-	End Function
+	Inherits DataFileTest
 
 	''' <summary>A diary entry's text, laid out as DietXmlStore.xmlAjouterAliment writes it.</summary>
 	Private Shared Function Entree(ByVal nom As String, ByVal grammes As Single) As String
