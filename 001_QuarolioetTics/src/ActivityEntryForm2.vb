@@ -34,7 +34,7 @@ Friend NotInheritable Class ActivityEntryForm2
 
         InitializeComponent() ' Initialiser
         Dim quantité As String = Nothing ' Variable pour stocker l'unite de quantité du client.
-        IniFile.ReadIniValue(ResourcesNames.unite_cal, StringResources.MessageStrings.Message02, String.Empty, quantité, AppPaths.Config & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ConfigClient.extenFich) ' Récupérer l'unite de quantité
+        IniFile.ReadIniValue(ResourcesNames.unite_cal, StringResources.MessageStrings.Message02, String.Empty, quantité, AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ConfigClient.extenFich) ' Récupérer l'unite de quantité
         ' An empty or non-numeric value makes this conversion throw. unite_cal divides every
         ' displayed value, so it must be set before 321.
         unite_cal = CType(quantité, Single)

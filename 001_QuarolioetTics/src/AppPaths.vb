@@ -91,6 +91,7 @@ Partial Friend NotInheritable Class AppPaths
             If Not HardwareIdentity._licenseChecked Then
                 MessageBox.Show(ResourceStrings.GetString(1875643389))
                 Me.Close()
+                Exit Sub
             End If
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             With New MainForm2(id)

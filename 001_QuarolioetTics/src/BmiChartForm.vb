@@ -26,7 +26,7 @@ Friend NotInheritable Class BmiChartForm
         Dim weights, heights As List(Of Single)
         Dim weightStep, heightStep, column, row, cellColumn, cellRow As Integer
         Dim value As String = CStr(userWeight)
-        IniFile.ReadIniValue(section, key, defaultValue, value, AppPaths.DataFolder & IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(section, key, defaultValue, value, AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         userWeight = CSng(value)
         userHeight = CInt(MainForm2.CurrentUser.taille)
 

@@ -81,7 +81,7 @@ Partial Friend NotInheritable Class DietForm
         lbl_Sexe_Valeur.Text = MainForm2.CurrentUser.sexe
         poids = Nothing
         ' The current weight is read from the profile INI rather than from CurrentUser.
-        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, poids, AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, poids, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         taille = MainForm2.CurrentUser.taille
 
         lbl_CalAutorisees_Valeur.Text = CStr(MainForm2.CurrentUser.calorieAutorise) & ResourceStrings.GetString(1875673416)
@@ -148,7 +148,7 @@ Partial Friend NotInheritable Class DietForm
 
         objectifSauve = Nothing
 
-        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message24, String.Empty, objectifSauve, AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message24, String.Empty, objectifSauve, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         ' If nothing matches, cbb_Objectif stays at -1. SaveDiet then refuses to save until an
         ' objective is picked.
@@ -169,7 +169,7 @@ Partial Friend NotInheritable Class DietForm
 
         couleurs = Nothing
 
-        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message25, String.Empty, couleurs, AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message25, String.Empty, couleurs, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         ' In VB, comparing a String to Nothing with = is also True for an empty string. An empty
         ' INI value therefore falls back to the default colour codes as well.
@@ -222,7 +222,7 @@ Partial Friend NotInheritable Class DietForm
 
         ' -- Aliment choisi
 
-        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message11, 0, aliment, AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message11, 0, aliment, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         ' The index must lie within the five food items, or the assignment throws. When the key is
         ' missing, the default read is 0.
@@ -951,7 +951,7 @@ Partial Friend NotInheritable Class DietForm
         End If
 
         IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message11, _
-                        Me.cbb_Aliment.SelectedItem.ToString(), AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+                        Me.cbb_Aliment.SelectedItem.ToString(), AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         MessageBox.Show(ResourceStrings.GetString(1875673924), ResourceStrings.GetString(1875668932) _
                         , MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)

@@ -817,6 +817,7 @@ Partial Class MainForm
         Me.cboGoal.Name = ResourceStrings.GetString(1875669556)
         Me.cboGoal.Size = New System.Drawing.Size(113, 24)
         Me.cboGoal.TabIndex = 74
+        AddHandler Me.cboGoal.SelectedIndexChanged, AddressOf Me.OnScaleChanged
         '
         'lblGoal
         '

@@ -255,7 +255,7 @@ Partial Friend NotInheritable Class MainForm
             Dim carbGrams As Integer = CInt(Convert.ToInt64(CDec(numCarbPercent.Value) * _dailyTarget) \ 100 \ 4)
             Dim fatGrams As Integer = CInt(Convert.ToInt64(CDec(numFatPercent.Value) * _dailyTarget) \ 100 \ 9)
 
-            Dim iniPath As String = AppPaths.ahr & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text) & ResourceStrings.GetString(1875662838)
+            Dim iniPath As String = AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text) & ResourceStrings.GetString(1875662838)
 
             ' WriteAllText creates or overwrites the file with its first line before any
             ' WriteIniValue call. Moving it after them would wipe every key written.
@@ -289,9 +289,9 @@ Partial Friend NotInheritable Class MainForm
                 IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message33, ResourceStrings.GetString(1875671044), iniPath)
             End If
 
-            ' The per-user data folder sits beside the executable, while the ini file lives under
-            ' AppPaths.ahr. Both are built from the name passed through CyrillicToAscii.
-            Dim dataFolder As String = IO.Path.GetDirectoryName(Application.ExecutablePath) & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text)
+            ' The profile's data files sit beside its ini file, in AppPaths.ApplicationFolder. Both are
+            ' built from the name passed through CyrillicToAscii.
+            Dim dataFolder As String = AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text)
             ActivityXmlStorage.CreateXmlFile(dataFolder & ResourceStrings.GetString(1875671052), True)
 
             ActivityXmlStorage.EnsureDayNodeInFile(Date.Today.ToShortDateString, dataFolder & ResourceStrings.GetString(1875671052))
@@ -341,7 +341,7 @@ Partial Friend NotInheritable Class MainForm
             carbGrams = CInt(Convert.ToInt64(CDec(numCarbPercent.Value) * CDec(numCustomCalories.Value)) \ 100 \ 4)
             fatGrams = CInt(Convert.ToInt64(CDec(numFatPercent.Value) * CDec(numCustomCalories.Value)) \ 100 \ 9)
 
-            Dim iniPath As String = AppPaths.ahr & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text) & ResourceStrings.GetString(1875662838)
+            Dim iniPath As String = AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text) & ResourceStrings.GetString(1875662838)
 
             IO.File.WriteAllText(iniPath, ResourceStrings.GetString(1875671137) & CStr(numCustomCalories.Value) & ResourceStrings.GetString(1875671162) & Date.Now.ToShortDateString)
 
@@ -372,7 +372,7 @@ Partial Friend NotInheritable Class MainForm
                 IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message33, ResourceStrings.GetString(1875671044), iniPath)
             End If
 
-            Dim dataFolder As String = IO.Path.GetDirectoryName(Application.ExecutablePath) & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text)
+            Dim dataFolder As String = AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & Utilities.CyrillicToAscii(txtName.Text)
             ActivityXmlStorage.CreateXmlFile(dataFolder & ResourceStrings.GetString(1875671052), True)
 
             ActivityXmlStorage.EnsureDayNodeInFile(Date.Today.ToShortDateString, dataFolder & ResourceStrings.GetString(1875671052))
@@ -556,7 +556,9 @@ Partial Friend NotInheritable Class MainForm
 
     Public Sub OnMetricSelected(ByVal sender As Object, ByVal e As EventArgs)
         ' The radio buttons have AutoCheck off, so these handlers set both states by hand and
-        ' convert the displayed value to the new unit.
+        ' convert the displayed value to the new unit. The unit in force is read from the other
+        ' radio (Mono toggles the clicked one before Click): clicking it again converts nothing.
+        If Not rbPounds.Checked Then rbKilograms.Checked = True : Exit Sub
         rbKilograms.Checked = True
         rbPounds.Checked = False
         lblWeightUnit.Text = ResourceStrings.GetString(1875665817)
@@ -581,6 +583,7 @@ Partial Friend NotInheritable Class MainForm
     End Sub
 
     Public Sub OnImperialSelected(ByVal sender As Object, ByVal e As EventArgs)
+        If Not rbKilograms.Checked Then rbPounds.Checked = True : Exit Sub
         rbKilograms.Checked = False
         rbPounds.Checked = True
         lblWeightUnit.Text = ResourceStrings.GetString(1875658525)
@@ -601,6 +604,7 @@ Partial Friend NotInheritable Class MainForm
     End Sub
 
     Public Sub OnMonthsSelected(ByVal sender As Object, ByVal e As EventArgs)
+        If Not rbHeightFeet.Checked Then rbHeightCm.Checked = True : Exit Sub
         rbHeightCm.Checked = True
         rbHeightFeet.Checked = False
 
@@ -626,6 +630,7 @@ Partial Friend NotInheritable Class MainForm
     End Sub
 
     Public Sub OnYearsSelected(ByVal sender As Object, ByVal e As EventArgs)
+        If Not rbHeightCm.Checked Then rbHeightFeet.Checked = True : Exit Sub
         rbHeightCm.Checked = False
         rbHeightFeet.Checked = True
 

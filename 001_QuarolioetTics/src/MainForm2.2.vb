@@ -83,7 +83,7 @@ Partial Friend NotInheritable Class MainForm2
         Dim sommeCalories As Integer
 
         Dim poidsTexte As String = CStr(poidsActuel)
-        IniFile.ReadIniValue(section, cle, defaut, poidsTexte, AppPaths.UserDataFolder & IO.Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(section, cle, defaut, poidsTexte, AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838))
         poidsActuel = CSng(poidsTexte)
         InfoBox.InfoText = poidsActuel.ToString()
 

@@ -45,7 +45,7 @@ Partial Friend NotInheritable Class MainForm2
 
         _toolbarDropDownProfile.DropDownItems.Add(New ToolStripControlHost(BalanceToolbar))
 
-        Dim cheminUtilisateur As String = AppPaths.BasePath & Path.DirectorySeparatorChar & _
+        Dim cheminUtilisateur As String = AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & _
                                             CurrentUser.nom & _
                                             ResourceStrings.GetString(1875662838)
 
@@ -224,9 +224,9 @@ Partial Friend NotInheritable Class MainForm2
         End If
 
         If CurrentUser.sexe.Equals(ResourceStrings.GetString(1875657028)) Then
-            _pictureWarning.Image = AppPaths.AvatarOne
+            _pictureWarning.Image = AppPaths.PrimaryIcon
         Else
-            _pictureWarning.Image = AppPaths.AvatarTwo
+            _pictureWarning.Image = AppPaths.SecondaryIcon
         End If
         _labelHint.Text = CurrentUser.nom
 

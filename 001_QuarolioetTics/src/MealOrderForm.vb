@@ -159,7 +159,7 @@ Friend NotInheritable Class MealOrderForm
     Public Sub LoadOrder(ByVal sender As Object, ByVal e As System.EventArgs) 'initialisation du formulaire
         Dim defaultSetting As String = Nothing
         ' The value is read from the per-user settings file, with String.Empty as the default.
-        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, String.Empty, defaultSetting, AppPaths.ahr & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, String.Empty, defaultSetting, AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         ' Any other value leaves the checkbox unchecked and the controls in their designer state.
         If defaultSetting.Equals(ResourceStrings.GetString(1875657140)) Then
 
@@ -206,14 +206,14 @@ Friend NotInheritable Class MealOrderForm
             Me.lstCategories.Enabled = False
             Me.picMoveUp.Enabled = False
             Me.picMoveDown.Enabled = False
-            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, ResourceStrings.GetString(1875657140), AppPaths.ahr & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, ResourceStrings.GetString(1875657140), AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         Else
 
             Me.lstCategories.Enabled = True
             Me.picMoveUp.Enabled = True
             Me.picMoveDown.Enabled = True
-            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, ResourceStrings.GetString(1875671044), AppPaths.ahr & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message06, ResourceStrings.GetString(1875671044), AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         End If
     End Sub
 End Class

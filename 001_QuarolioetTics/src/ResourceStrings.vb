@@ -6,16 +6,39 @@
 ''' </summary>
 Friend NotInheritable Class ResourceStrings
 
+	' The maker's web site and licence server: the .config setting ServerAddress, which points at this machine.
+	Private Shared ReadOnly ServerAddress As String = Configuration.ConfigurationManager.AppSettings("ServerAddress")
+
 	Private Shared ReadOnly Values As New Dictionary(Of Integer, String) From {
 		{1875657783, "="},             ' IniFile.vb:121, the INI key/value separator
 		{1875667406, ""},              ' CultureSetup.vb:12-13, the invariant culture
 		{1875661902, "dd/MM/yyyy"},    ' CultureSetup.vb:16-18, day-node names are read back as dd MM yyyy
 		{1875657775, "/"},             ' CultureSetup.vb:19, the date separator
-		{1875657148, ","}              ' CultureSetup.vb:21, the decimal separator (MainForm2.3.vb:120 splits with ","c)
+		{1875657148, ","},             ' CultureSetup.vb:21, the decimal separator (MainForm2.3.vb:120 splits with ","c)
+		{1875643225, OnServer(1875643225)},    ' AppPaths.vb:107 (the web-site link) and RemoteClient.vb:9, the web site
+		{1875660194, OnServer(1875660194)},    ' Utilities.vb:249, the web site opened after a profile is saved (MainForm.vb:400)
+		{1875682907, OnServer(1875682907)},    ' RemoteClient.vb:55, the licence server's activation address
+		{1875682867, OnServer(1875682867)},    ' RemoteClient.vb:100,138, its registration and verification address
+		{1875651691, "POST"},          ' RemoteClient.vb:61,104,142, the HTTP method of the licence requests
+		{1875671087, "R71087.xml"},    ' AppPaths.vb:43-45, the weights-file suffix: 6 characters cut from the name, then an extension
+		{1875659703, "xdg-open"},      ' AppPaths.vb:109, the program that opens an address when the shell cannot (Mono cannot)
+		{1875644181, "22"}             ' HardwareIdentity.vb:74,86, the licence key length read with CInt (line 56 ensures 22 characters)
 	}
+
+	' MainForm.vb:262,346 write a new profile INI's first lines in one text: its section header and the keys Message15
+	' (read at MainForm2.3.vb:61) and Message12 (MainForm2.3.vb:358), through the other ids' values.
+	Shared Sub New()
+		Values.Add(1875671137, "[" & GetString(1875662820) & "]" & vbCrLf & GetString(1875657658) & "=")
+		Values.Add(1875671162, vbCrLf & GetString(1875658134) & "=")
+	End Sub
 
 	Private Sub New()
 	End Sub
+
+	''' <summary>An address on the server of the setting, named by the id's placeholder.</summary>
+	Private Shared Function OnServer(ByVal id As Integer) As String
+		Return ServerAddress & "R" & id.ToString(Globalization.CultureInfo.InvariantCulture)
+	End Function
 
 	Friend Shared Function GetString(ByVal id As Integer) As String
 		Dim value As String = Nothing

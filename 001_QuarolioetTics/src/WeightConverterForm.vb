@@ -7,7 +7,7 @@ Friend NotInheritable Class WeightConverterForm
         InitializeComponent()
         'récupérer le facteur de conversion
         Dim return_namelist As System.String = Nothing
-        IniFile.ReadIniValue("ConversionDesFormules", StringResources.MessageStrings.Message02, String.Empty, return_namelist, AppPaths.Dossier_Preferences + System.IO.Path.DirectorySeparatorChar + MainForm2.CurrentUser.nom + "_formules.ini")
+        IniFile.ReadIniValue("ConversionDesFormules", StringResources.MessageStrings.Message02, String.Empty, return_namelist, AppPaths.ApplicationFolder + System.IO.Path.DirectorySeparatorChar + MainForm2.CurrentUser.nom + "_formules.ini")
         ' The stored value must convert to a Single. Every shown and saved weight is divided by
         ' it.
         facteur_conversion = CSng(return_namelist)

@@ -39,7 +39,7 @@ Friend NotInheritable Class WeightForm
 
         Dim x As String = Nothing
 
-        IniFile.ReadIniValue("POIDS", StringResources.MessageStrings.Message02, String.Empty, x, AppPaths.ahr & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ".ini")
+        IniFile.ReadIniValue("POIDS", StringResources.MessageStrings.Message02, String.Empty, x, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ".ini")
         ' The value read must parse as a number, or CSng throws and the dialog is never built.
         mfloat_CoeffPoids = CSng(x)
 
