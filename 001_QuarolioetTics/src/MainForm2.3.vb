@@ -49,7 +49,7 @@ Partial Friend NotInheritable Class MainForm2
         ' separator (DietXmlStore.vb:301, PriceCalculatorDialog.vb:166).
         NoteTree.MySeparator = ResourceStrings.GetString(1875658674)
 
-        Dim cheminUtilisateur As String = AppPaths.BasePath & Path.DirectorySeparatorChar & _
+        Dim cheminUtilisateur As String = AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & _
                                             CurrentUser.nom & _
                                             ResourceStrings.GetString(1875662838)
 
@@ -228,9 +228,9 @@ Partial Friend NotInheritable Class MainForm2
         End If
 
         If CurrentUser.sexe.Equals(ResourceStrings.GetString(1875657028)) Then
-            _pictureWarning.Image = AppPaths.AvatarOne
+            _pictureWarning.Image = AppPaths.PrimaryIcon
         Else
-            _pictureWarning.Image = AppPaths.AvatarTwo
+            _pictureWarning.Image = AppPaths.SecondaryIcon
         End If
         _labelHint.Text = CurrentUser.nom
 
