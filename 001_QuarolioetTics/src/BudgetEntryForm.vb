@@ -61,7 +61,7 @@ Partial Friend NotInheritable Class BudgetEntryForm
         ' opened with. When that name is Nothing, Equals is always false and the list is left
         ' alone.
         If CategoryComboBox.SelectedItem.ToString().Equals(Me._alimName) Then
-            MainForm2.GetFoodList().Items.Add(al)
+            MainForm2.ItemListBox.Items.Add(al)
         End If
 
         MessageBox.Show(ResourceStrings.GetString(1875664169), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)

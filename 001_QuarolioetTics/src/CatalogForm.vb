@@ -62,7 +62,7 @@ Friend NotInheritable Class CatalogForm
         Me.tableLayoutPanel3.ColumnStyles.Item(1).Width = 0.0F
 
         ' A tri preference of 0 means alphabetical order; any other value keeps the source order.
-        If MainForm2.Preferences.tri = 0 Then
+        If MainForm2.CurrentUser.tri = 0 Then
 
             ListBox6.Sorted = True
 
@@ -188,7 +188,7 @@ Friend NotInheritable Class CatalogForm
 
         Me.tableLayoutPanel3.ColumnStyles.Item(1).Width = 0.0F
 
-        If MainForm2.Preferences.tri = 0 Then
+        If MainForm2.CurrentUser.tri = 0 Then
 
             ListBox6.Sorted = True
 

@@ -38,7 +38,7 @@ Friend NotInheritable Class DeleteProfileForm
             FoodDataStore.AddFood(Me.food, Me.document)
 
             ' The main list's selected row must be this item.
-            MainForm2.FoodList.Items.RemoveAt(MainForm2.FoodList.SelectedIndex)
+            MainForm2.ItemListBox.Items.RemoveAt(MainForm2.ItemListBox.SelectedIndex)
             MessageBox.Show("L'intéret a été enregistré dans votre base de données.", "Ami", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
             Me.Close()

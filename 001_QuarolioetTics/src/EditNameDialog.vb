@@ -43,8 +43,8 @@ Friend NotInheritable Class EditNameDialog
         ' The lists are renamed one after another. If a call throws partway, the earlier lists are
         ' already renamed while the later lists and the profile keep the old name.
         modifierRep(listeDePaniers, nomDeRepasAAefacer, nouveauLibelle.Text)
-        modifierRep(MainForm2.tous_Les_RepasUcl_A_Orienter, nomDeRepasAAefacer, nouveauLibelle.Text)
-        modifierRep(MainForm2.tous_Les_RepasUcl_Que_Je_Mange, nomDeRepasAAefacer, nouveauLibelle.Text)
+        modifierRep(MainForm2.CategoryListBox, nomDeRepasAAefacer, nouveauLibelle.Text)
+        modifierRep(MainForm2.ItemListBox, nomDeRepasAAefacer, nouveauLibelle.Text)
         DietXmlStore.modification_Repas_Pratque_Dans_Profile_Utilisateur(nomDeRepasAAefacer, nouveauLibelle.Text, xmlBol)
         MessageBox.Show("Votre changement a été bien pris en compte .", "Alerte", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Me.Close()

@@ -27,7 +27,7 @@ Partial Friend NotInheritable Class MainForm2
     Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
     Private WithEvents _groupBox6 As GroupBox
     Private WithEvents _labelCalorie As Label
-    Public Shared WithEvents _listBox2 As Composants.TouchListBox
+    Public Shared WithEvents CategoryListBox As Composants.TouchListBox
     Public Shared WithEvents NoteTree As Composants.MyTreeView
     Private WithEvents _label32 As Label
     Public Shared WithEvents SummaryLabel As Label
@@ -35,7 +35,7 @@ Partial Friend NotInheritable Class MainForm2
     Private WithEvents _label20 As Label
     Private WithEvents _label12 As Label
     Private WithEvents _groupBox9 As GroupBox
-    Public Shared WithEvents _listBox6 As Composants.TouchListBox
+    Public Shared WithEvents ItemListBox As Composants.TouchListBox
     Private WithEvents _label41 As Label
     Private WithEvents _groupBox8 As GroupBox
     Private WithEvents _textBoxNomRecette As Composants.TextBoxBorder
@@ -83,7 +83,7 @@ Partial Friend NotInheritable Class MainForm2
         Dim sommeCalories As Integer
 
         Dim poidsTexte As String = CStr(poidsActuel)
-        IniFile.ReadIniValue(section, cle, defaut, poidsTexte, AppPaths.UserDataFolder & IO.Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838))
+        IniFile.ReadIniValue(section, cle, defaut, poidsTexte, DataFolder & IO.Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838))
         poidsActuel = CSng(poidsTexte)
         InfoBox.InfoText = poidsActuel.ToString()
 

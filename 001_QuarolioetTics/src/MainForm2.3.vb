@@ -45,7 +45,7 @@ Partial Friend NotInheritable Class MainForm2
 
         _toolbarDropDownProfile.DropDownItems.Add(New ToolStripControlHost(BalanceToolbar))
 
-        Dim cheminUtilisateur As String = AppPaths.BasePath & Path.DirectorySeparatorChar & _
+        Dim cheminUtilisateur As String = DataFolder & Path.DirectorySeparatorChar & _
                                             CurrentUser.nom & _
                                             ResourceStrings.GetString(1875662838)
 
@@ -117,8 +117,8 @@ Partial Friend NotInheritable Class MainForm2
                 If tailles.Equals(ResourceStrings.GetString(1875670452)) Then
                     WindowState = FormWindowState.Maximized
                 Else
-                    Dim largeur As Integer = CInt(tailles.Split(","c)(0))
-                    Dim hauteur As Integer = CInt(tailles.Split(","c)(1))
+                    Dim largeur As Integer = CInt(tailles.Split(CChar(ResourceStrings.GetString(1875657148)))(0))
+                    Dim hauteur As Integer = CInt(tailles.Split(CChar(ResourceStrings.GetString(1875657148)))(1))
                     Me.Size = New Size(largeur, hauteur)
                 End If
             End If
@@ -130,8 +130,8 @@ Partial Friend NotInheritable Class MainForm2
                 ' right and bottom edges stay on the virtual screen. For example, with a screen
                 ' 1920 wide and a window 800 wide, a stored X of 1500 becomes 1120. This runs
                 ' after the size is applied, so the clamp uses the restored size.
-                Dim positionX As Integer = Math.Max(CInt(coords.Split(","c)(0)), 0)
-                Dim positionY As Integer = Math.Max(CInt(coords.Split(","c)(1)), 0)
+                Dim positionX As Integer = Math.Max(CInt(coords.Split(CChar(ResourceStrings.GetString(1875657148)))(0)), 0)
+                Dim positionY As Integer = Math.Max(CInt(coords.Split(CChar(ResourceStrings.GetString(1875657148)))(1)), 0)
                 positionX = Math.Min(SystemInformation.VirtualScreen.Width - Me.Size.Width, positionX)
                 positionY = Math.Min(SystemInformation.VirtualScreen.Height - Me.Size.Height, positionY)
                 Me.Location = New Point(positionX, positionY)
@@ -210,10 +210,10 @@ Partial Friend NotInheritable Class MainForm2
         _filterToggle.Init(_filterToggleAll, False)
 
         AddHandler _searchField.OnRecherche, New Composants.ChampRecherche.RechercheEventHandler(AddressOf LoadSearchResults)
-        AddHandler _searchField.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf LoadSearchResults)
+        AddHandler _searchField.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf OpenSearch)
 
         AddHandler _searchFieldFood.OnRecherche, New Composants.ChampRecherche.RechercheEventHandler(AddressOf LoadFoodSearchResults)
-        AddHandler _searchFieldFood.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf LoadFoodSearchResults)
+        AddHandler _searchFieldFood.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf OpenSearch)
 
         ' objectif and sexe are dereferenced here without a check, so the profile must contain
         ' both keys.
@@ -224,9 +224,9 @@ Partial Friend NotInheritable Class MainForm2
         End If
 
         If CurrentUser.sexe.Equals(ResourceStrings.GetString(1875657028)) Then
-            _pictureWarning.Image = AppPaths.AvatarOne
+            _pictureWarning.Image = AppPaths.PrimaryIcon
         Else
-            _pictureWarning.Image = AppPaths.AvatarTwo
+            _pictureWarning.Image = AppPaths.SecondaryIcon
         End If
         _labelHint.Text = CurrentUser.nom
 
@@ -380,16 +380,16 @@ Partial Friend NotInheritable Class MainForm2
 
         Dim firstOption As String = details(StringResources.MessageStrings.Message09)
         If Not String.IsNullOrEmpty(firstOption) AndAlso firstOption.Equals(ResourceStrings.GetString(1875671044)) Then
-            _chartSettings.FirstOptionEnabled = True
+            _chartSettings.ToolbarEnabled = True
         Else
-            _chartSettings.FirstOptionEnabled = False
+            _chartSettings.ToolbarEnabled = False
         End If
 
         Dim secondOption As String = details(StringResources.MessageStrings.Message10)
         If Not String.IsNullOrEmpty(secondOption) AndAlso secondOption.Equals(ResourceStrings.GetString(1875671044)) Then
-            _chartSettings.SecondOptionEnabled = True
+            _chartSettings.StartupEnabled = True
         Else
-            _chartSettings.SecondOptionEnabled = False
+            _chartSettings.StartupEnabled = False
         End If
 
         _calendarToolbar.Text = CurrentDate
@@ -574,9 +574,9 @@ Partial Friend NotInheritable Class MainForm2
 
     Private Sub ExitClick(ByVal sender As Object, ByVal e As EventArgs)
         _isInitialized = False
-        Me.Dispose()
-
         Me.Close()
+
+        Me.Dispose()
     End Sub
 
 

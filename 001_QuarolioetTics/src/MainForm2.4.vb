@@ -11,17 +11,17 @@ Partial Friend NotInheritable Class MainForm2
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub EditSelectedItem()
-        ' Nothing happens unless a food is selected in lbA.
-        If lbA.SelectedIndex > -1 Then
+        ' Nothing happens unless a food is selected in CategoryListBox.
+        If CategoryListBox.SelectedIndex > -1 Then
             ' nouveau
             If _activityMode = StringResources.BooleanFlags.Disabled Then
 
                 ' The catalog is created lazily on the first edit, with the name typed in
-                ' TextBoxNom, quantity 0 and an empty list. The grid is bound to that list so
+                ' _textBoxNomRecette, quantity 0 and an empty list. The grid is bound to that list so
                 ' items added through PieSplitForm show in it.
                 If IsNothing(_cacheState) Then
 
-                    Dim nom As String = TextBoxNom.Text
+                    Dim nom As String = _textBoxNomRecette.Text
                     Dim quantite As Single = 0
                     Dim liste As BindingList(Of ActivityItem2) = New BindingList(Of ActivityItem2)
                     _cacheState = New Catalog(nom, quantite, liste)
@@ -30,7 +30,7 @@ Partial Friend NotInheritable Class MainForm2
 
                 End If
 
-                Dim UnAliment As Food = DirectCast(lbA.SelectedItem, Food)
+                Dim UnAliment As Food = DirectCast(CategoryListBox.SelectedItem, Food)
 
                 Dim FenetreModif As PieSplitForm = New PieSplitForm(UnAliment, _cacheState)
 
@@ -43,7 +43,7 @@ Partial Friend NotInheritable Class MainForm2
                 ' information message is shown.
                 If _comboBoxSearch.SelectedIndex > -1 Then
 
-                    Dim UnAliment As Food = DirectCast(lbA.SelectedItem, Food)
+                    Dim UnAliment As Food = DirectCast(CategoryListBox.SelectedItem, Food)
 
                     Dim fenetreModif As PieSplitForm = New PieSplitForm(UnAliment, _cacheState)
                     fenetreModif.ShowDialog()
@@ -166,11 +166,11 @@ Partial Friend NotInheritable Class MainForm2
         ' reduit la collone du tableau
         _layoutPanel.ColumnStyles(1).Width = 30
         'efface la liste des resultats du dernier champ de recherche
-        lbB.Items.Clear()
+        ItemListBox.Items.Clear()
         'trouve la correspondance demandee
         Dim CollectionReference As List(Of Object) = ItemSearch.ListofOccurrence(data, _itemNames, _settingsXml, _searchField.ParametreValue)
         ' rajout a la liste des resultats 
-        lbB.Items.AddRange(CollectionReference.ToArray())
+        ItemListBox.Items.AddRange(CollectionReference.ToArray())
         ' enable la croix qui efface le dernier champ 
         PictureMacros.Visible = True
 
@@ -197,6 +197,18 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     ''' <summary>
+    ''' va afficher les donnees de la recherche des aliments des repas types
+    ''' </summary>
+    Private Sub LoadFoodSearchResults(ByVal e As Object, ByVal data As String)
+
+        CategoryListBox.Items.Clear()
+        Dim CollectionReference As List(Of Object) = ItemSearch.ListofOccurrence(data, _itemNames, _settingsXml, _searchFieldFood.ParametreValue)
+        CategoryListBox.Items.AddRange(CollectionReference.ToArray())
+        _searchFieldFood.Informer(CollectionReference.Count)
+
+    End Sub
+
+    ''' <summary>
     '''  affiche la recherche 
     ''' </summary>
     ''' <param name="e"></param>
@@ -204,9 +216,9 @@ Partial Friend NotInheritable Class MainForm2
     Private Sub OpenSearch(ByVal e As Object)
 
         'show la fenetre de recherhe
-        Dim RechercheFenetre As New SearchModeForm(_searchField)
-        ' SearchModeForm gets the search field itself, and LoadSearchResults later reads that
-        ' field's ParametreValue.
+        Dim RechercheFenetre As New SearchModeForm(CType(e, Composants.ChampRecherche))
+        ' SearchModeForm gets the search field that raised the event, and the search routine of
+        ' that field later reads its ParametreValue.
         RechercheFenetre.ShowDialog()
 
     End Sub
@@ -313,9 +325,9 @@ Partial Friend NotInheritable Class MainForm2
             s.Graphics.DrawString(message, policeGrasse, New SolidBrush(Color.Black), (s.PageBounds.Width) / 2, margetop, alignementTitre)
 
             ' image du graphique
-            Dim imageGraphique As New Bitmap(GraphiqueCalories.Size.Width, GraphiqueCalories.Size.Height)
-            GraphiqueCalories.DrawToBitmap(imageGraphique, New Rectangle(0, 0, GraphiqueCalories.Size.Width, GraphiqueCalories.Size.Height))
-            s.Graphics.DrawImage(imageGraphique, 0, bottomMargin + 25, s.PageBounds.Width, GraphiqueNutriments.Size.Height)
+            Dim imageGraphique As New Bitmap(CalorieChart.Size.Width, CalorieChart.Size.Height)
+            CalorieChart.DrawToBitmap(imageGraphique, New Rectangle(0, 0, CalorieChart.Size.Width, CalorieChart.Size.Height))
+            s.Graphics.DrawImage(imageGraphique, 0, bottomMargin + 25, s.PageBounds.Width, CInt(CDbl(CalorieChart.Size.Height) * s.PageBounds.Width / CalorieChart.Size.Width))
 
         ElseIf _copyCount = StringResources.StatusCodes.CodeFive Then
 
@@ -332,11 +344,11 @@ Partial Friend NotInheritable Class MainForm2
             s.Graphics.DrawString(message, policeGrasse, New SolidBrush(Color.Black), (s.PageBounds.Width) / 2, margetop, alignementTitre)
 
             ' image TABLEAU COMPARAISON
-            Dim imageTableauComparaison As New Bitmap(GraphiqueNutriments.Size.Width, GraphiqueNutriments.Size.Height)
-            GraphiqueNutriments.DrawToBitmap(imageTableauComparaison, New Rectangle(0, 0, GraphiqueNutriments.Size.Width, GraphiqueNutriments.Size.Height))
+            Dim imageTableauComparaison As New Bitmap(WeightChart.Size.Width, WeightChart.Size.Height)
+            WeightChart.DrawToBitmap(imageTableauComparaison, New Rectangle(0, 0, WeightChart.Size.Width, WeightChart.Size.Height))
             ' This scales the image to the full page width while keeping its aspect ratio. An
             ' 800x400 chart on an 850-wide page is drawn 425 high.
-            s.Graphics.DrawImage(imageTableauComparaison, 0, bottomMargin + 25, s.PageBounds.Width, CInt(CDbl(GraphiqueNutriments.Size.Height) * s.PageBounds.Width / GraphiqueNutriments.Size.Width))
+            s.Graphics.DrawImage(imageTableauComparaison, 0, bottomMargin + 25, s.PageBounds.Width, CInt(CDbl(WeightChart.Size.Height) * s.PageBounds.Width / WeightChart.Size.Width))
 
         ElseIf _copyCount = StringResources.StatusCodes.CodeSix Then
 

@@ -17,27 +17,27 @@ Partial Friend NotInheritable Class MainForm2
         If _comboBoxFrom.SelectedIndex > -1 Then
             _animatedLoaderTwo.Visible = True
             _animatedLoaderTwo.AnimateImage()
-            MainChart.Visible = True
+            CalorieChart.Visible = True
             ' Old series are cleared before plotting so each chart type starts empty. A chart type
             ' outside 0 to 5 leaves the chart blank but enabled.
-            MainChart.Series.Clear()
+            CalorieChart.Series.Clear()
             _chartArea.RecalculateAxesScale()
             If _chartTypeBox.SelectedIndex = 0 Then
                 ' Every chart is built from the entries currently in SummaryListBox, which must
                 ' all be WeightEntry items for the cast to succeed.
-                ChartBuilder.PlotWeightWithGoals(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, _chartSettings.ToolbarEnabled, _chartSettings.StartupEnabled, CurrentUser)
+                ChartBuilder.PlotWeightWithGoals(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, _chartSettings.ToolbarEnabled, _chartSettings.StartupEnabled, CurrentUser)
             ElseIf _chartTypeBox.SelectedIndex = 1 Then
-                ChartBuilder.PlotMeasurementOne(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
+                ChartBuilder.PlotMeasurementOne(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
             ElseIf _chartTypeBox.SelectedIndex = 2 Then
-                ChartBuilder.PlotMeasurementTwo(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
+                ChartBuilder.PlotMeasurementTwo(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
             ElseIf _chartTypeBox.SelectedIndex = 3 Then
-                ChartBuilder.PlotMeasurementThree(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
+                ChartBuilder.PlotMeasurementThree(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
             ElseIf _chartTypeBox.SelectedIndex = 4 Then
-                ChartBuilder.PlotMeasurementFour(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
+                ChartBuilder.PlotMeasurementFour(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
             ElseIf _chartTypeBox.SelectedIndex = 5 Then
-                ChartBuilder.PlotMeasurementFive(MainChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
+                ChartBuilder.PlotMeasurementFive(CalorieChart, _chartArea, SummaryListBox.Items.Cast(Of WeightEntry)().ToList(), _comboBoxFrom.SelectedIndex, CurrentUser)
             End If
-            MainChart.Enabled = True
+            CalorieChart.Enabled = True
             _animatedLoaderTwo.StopImage()
             _animatedLoaderTwo.Visible = False
         End If
@@ -81,9 +81,9 @@ Partial Friend NotInheritable Class MainForm2
     Const WS_EX_LAYERED As Int32 = &H80000
 
     ''' <summary>
-    ''' This runs as the FormClosing handler.
+    ''' This runs as the Opening handler of the food list's context menu.
     ''' </summary>
-    Public Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
+    Public Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
         If ItemListBox.SelectedIndex <> -1 Then
             If TypeOf ItemListBox.SelectedItem Is Food Then
                 Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
@@ -566,7 +566,7 @@ Partial Friend NotInheritable Class MainForm2
     Public Sub SelectOverviewTab(ByVal sender As Object, ByVal e As MouseEventArgs)
         ' Each handler selects its own page by index and clears the highlight on the other tabs
         ' shown here.
-        TabsControl.SelectTab(0)
+        TabControl1.SelectTab(0)
         _tabDetails.unselected()
         _tabCharts.unselected()
         _tabRecipes.unselected()
@@ -575,7 +575,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Public Sub SelectDetailsTab(ByVal sender As Object, ByVal e As MouseEventArgs)
-        TabsControl.SelectTab(1)
+        TabControl1.SelectTab(1)
         _tabOverview.unselected()
         _tabCharts.unselected()
         _tabRecipes.unselected()
@@ -584,7 +584,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Public Sub SelectChartsTab(ByVal sender As Object, ByVal e As MouseEventArgs)
-        TabsControl.SelectTab(2)
+        TabControl1.SelectTab(2)
         _tabOverview.unselected()
         _tabDetails.unselected()
         _tabRecipes.unselected()
@@ -595,7 +595,7 @@ Partial Friend NotInheritable Class MainForm2
     Public Sub SelectTablesTab(ByVal sender As Object, ByVal e As MouseEventArgs)
         ' Index 3 pairs with _tabRecipes, which this handler leaves as it is while clearing the
         ' others.
-        TabsControl.SelectTab(3)
+        TabControl1.SelectTab(3)
         _tabOverview.unselected()
         _tabDetails.unselected()
         _tabCharts.unselected()
@@ -604,7 +604,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Public Sub SelectExportsTab(ByVal sender As Object, ByVal e As MouseEventArgs)
-        TabsControl.SelectTab(4)
+        TabControl1.SelectTab(4)
         _tabOverview.unselected()
         _tabDetails.unselected()
         _tabCharts.unselected()

@@ -33,7 +33,7 @@ Partial Class MainForm2
             _activityMode = StringResources.BooleanFlags.Enabled
 
             _comboBoxSearch.Visible = True
-            DeleteButtonPanel().Visible = False
+            DetailsPanel.Visible = False
 
             _addButton.Visible = False
             _buttonAddFood.Visible = True
@@ -288,6 +288,18 @@ Partial Class MainForm2
 #End Region
 
 #Region "dates/Types"
+
+    ''' <summary>
+    ''' Shows the day picked in the toolbar. Its activities are loaded first, because the balances
+    ''' shown with the journal tree include them.
+    ''' </summary>
+    Public Sub OnCalendarDateChanged(ByVal e As System.Object, ByVal [as] As EventArgs)
+
+        CurrentDate = _calendarToolbar.DateTimePickerControl.Value.ToShortDateString()
+        ActivityXmlStorage.LoadDayActivitiesIntoState(CurrentDate, _archiveDocument)
+        DietXmlStore.xmlMettreValeurUnJourAvecRapportAuTick(CurrentDate, DataDocument)
+
+    End Sub
 
     ''' <summary>
     ''' Copies the selected activity to the day before the current day. The current day keeps its
@@ -744,6 +756,40 @@ Partial Class MainForm2
     Public Sub OnListMouseLeave(ByVal e As Object, ByVal [as] As MouseEventArgs)
 
         Me.EditSelectedItem()
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens the window that adds the food selected in the list to a meal of the day shown.
+    ''' </summary>
+    Public Sub ShowListPreview()
+
+        If TypeOf ItemListBox.SelectedItem Is Food Then
+            Dim allocation As New AllocationForm(CType(ItemListBox.SelectedItem, Food), DataDocument, _archiveDocument)
+            allocation.ShowDialog()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Removes the food or recipe selected in the list from the food file, then from the list. A
+    ''' food with the marker status stays, as its delete menu item is disabled.
+    ''' </summary>
+    Public Sub DeleteSelectedItem()
+
+        If TypeOf ItemListBox.SelectedItem Is Food Then
+            Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
+            If Not aliment.GetStatus().Equals(ResourceStrings.GetString(1875658353)) AndAlso FoodDataStore.RemoveFood(aliment, DataFolder, _settingsXml) Then
+                ItemListBox.Items.Remove(aliment)
+            End If
+        ElseIf TypeOf ItemListBox.SelectedItem Is Catalog Then
+            Dim repas As Catalog = CType(ItemListBox.SelectedItem, Catalog)
+            If FoodDataStore.RemoveRecipe(repas.GetName(), DataFolder, _settingsXml) Then
+                ItemListBox.Items.Remove(repas)
+                _comboBoxSearch.Items.Clear()
+                _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())
+            End If
+        End If
 
     End Sub
 

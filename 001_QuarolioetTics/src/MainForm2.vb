@@ -206,7 +206,7 @@ Partial Friend NotInheritable Class MainForm2
     Private _buttonPrevious As System.Windows.Forms.Button
     Friend WithEvents CalorieChart As System.Windows.Forms.DataVisualization.Charting.Chart
     Private _menuItemPreferences As System.Windows.Forms.ToolStripMenuItem
-    Private _menuItemAccount As System.Windows.Forms.ToolStripMenuItem
+    Private MenuItemShowBalanceManager As System.Windows.Forms.ToolStripMenuItem
     Private _toolbarButtonReload As System.Windows.Forms.ToolStripButton
     Private _linkHelp As System.Windows.Forms.LinkLabel
     Private _pictureMenu As System.Windows.Forms.PictureBox
@@ -265,7 +265,7 @@ Partial Friend NotInheritable Class MainForm2
     Public Shared StatusClock As System.Windows.Forms.ToolStripLabel
     Private _toolStripLabelDate As System.Windows.Forms.ToolStripLabel
     Private _toolStripLabelTime As System.Windows.Forms.ToolStripLabel
-    Private _viewToggle As Composants.ToggleButton
+    Private _filterToggleAll As Composants.ToggleButton
     Private _filterToggle As Composants.ToggleButton
     Private _comboBoxSearch As Composants.ComboBoxBorder
     Private _pictureItemOne As System.Windows.Forms.PictureBox
