@@ -1367,7 +1367,6 @@ Partial Class MainForm2
         '
         'CalorieChart
         '
-        chartArea1.Name = "ChartArea1"
         Me.CalorieChart.ChartAreas.Add(chartArea1)
         Me.CalorieChart.Dock = System.Windows.Forms.DockStyle.Fill
         Me.CalorieChart.Name = "CalorieChart"
