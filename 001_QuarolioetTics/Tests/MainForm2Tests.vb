@@ -158,20 +158,26 @@ Public Class MainForm2Tests
 		Assert.Equal("550", MainForm2.StatusClock.Text)
 	End Sub
 
-	''' <summary>Quitting from the menu, with the window shown modally as the chooser shows it.</summary>
+	''' <summary>Quitting from the menu, with the window shown modally as the chooser shows it; the next opening
+	''' takes the size and position back.</summary>
 	<Fact>
-	Public Sub QuittingClosesTheWindowAndSavesItsSizeAndPosition()
-		_form = New MainForm2(NewUser(NewJournal()))
+	Public Sub QuittingClosesTheWindowAndTheNextOpeningRestoresItsSizeAndPosition()
+		Dim journal = NewJournal()
+		_form = New MainForm2(NewUser(journal))
 		Dim quitter = _form.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.OfType(Of ToolStripMenuItem)()) _
 			.SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)()).Single(Function(i) i.Name = "_menuItemQuit")
 		Dim ferme As Boolean = False
 		AddHandler _form.FormClosed, Sub() ferme = True
-		AddHandler _form.Shown, Sub() _form.BeginInvoke(New Action(AddressOf quitter.PerformClick))
+		AddHandler _form.Shown, Sub()
+			_form.WindowState = FormWindowState.Normal
+			_form.Bounds = New Rectangle(30, 40, 820, 610)
+			_form.BeginInvoke(New Action(AddressOf quitter.PerformClick))
+		End Sub
 		_form.ShowDialog()
-
 		Assert.True(ferme)
-		Dim section = IniFile.ReadIniSection(ProfilePath(), ResourceStrings.GetString(1875662820))
-		Assert.NotNull(section(StringResources.MessageStrings.Message27))
-		Assert.NotNull(section(StringResources.MessageStrings.Message26))
+
+		OpenForm(journal)
+		Assert.Equal(FormWindowState.Normal, _form.WindowState)
+		Assert.Equal(New Rectangle(30, 40, 820, 610), _form.Bounds)
 	End Sub
 End Class

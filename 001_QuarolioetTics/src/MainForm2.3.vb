@@ -117,8 +117,8 @@ Partial Friend NotInheritable Class MainForm2
                 If tailles.Equals(ResourceStrings.GetString(1875670452)) Then
                     WindowState = FormWindowState.Maximized
                 Else
-                    Dim largeur As Integer = CInt(tailles.Split(CChar(ResourceStrings.GetString(1875657148)))(0))
-                    Dim hauteur As Integer = CInt(tailles.Split(CChar(ResourceStrings.GetString(1875657148)))(1))
+                    Dim largeur As Integer = CInt(Strings.Split(tailles, ResourceStrings.GetString(1875657148))(0))
+                    Dim hauteur As Integer = CInt(Strings.Split(tailles, ResourceStrings.GetString(1875657148))(1))
                     Me.Size = New Size(largeur, hauteur)
                 End If
             End If
@@ -130,8 +130,8 @@ Partial Friend NotInheritable Class MainForm2
                 ' right and bottom edges stay on the virtual screen. For example, with a screen
                 ' 1920 wide and a window 800 wide, a stored X of 1500 becomes 1120. This runs
                 ' after the size is applied, so the clamp uses the restored size.
-                Dim positionX As Integer = Math.Max(CInt(coords.Split(CChar(ResourceStrings.GetString(1875657148)))(0)), 0)
-                Dim positionY As Integer = Math.Max(CInt(coords.Split(CChar(ResourceStrings.GetString(1875657148)))(1)), 0)
+                Dim positionX As Integer = Math.Max(CInt(Strings.Split(coords, ResourceStrings.GetString(1875657148))(0)), 0)
+                Dim positionY As Integer = Math.Max(CInt(Strings.Split(coords, ResourceStrings.GetString(1875657148))(1)), 0)
                 positionX = Math.Min(SystemInformation.VirtualScreen.Width - Me.Size.Width, positionX)
                 positionY = Math.Min(SystemInformation.VirtualScreen.Height - Me.Size.Height, positionY)
                 Me.Location = New Point(positionX, positionY)
