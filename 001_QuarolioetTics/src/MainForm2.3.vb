@@ -49,7 +49,7 @@ Partial Friend NotInheritable Class MainForm2
         ' separator (DietXmlStore.vb:301, PriceCalculatorDialog.vb:166).
         NoteTree.MySeparator = ResourceStrings.GetString(1875658674)
 
-        Dim cheminUtilisateur As String = AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & _
+        Dim cheminUtilisateur As String = DataFolder & Path.DirectorySeparatorChar & _
                                             CurrentUser.nom & _
                                             ResourceStrings.GetString(1875662838)
 
@@ -121,8 +121,8 @@ Partial Friend NotInheritable Class MainForm2
                 If tailles.Equals(ResourceStrings.GetString(1875670452)) Then
                     WindowState = FormWindowState.Maximized
                 Else
-                    Dim largeur As Integer = CInt(tailles.Split(","c)(0))
-                    Dim hauteur As Integer = CInt(tailles.Split(","c)(1))
+                    Dim largeur As Integer = CInt(Strings.Split(tailles, ResourceStrings.GetString(1875657148))(0))
+                    Dim hauteur As Integer = CInt(Strings.Split(tailles, ResourceStrings.GetString(1875657148))(1))
                     Me.Size = New Size(largeur, hauteur)
                 End If
             End If
@@ -134,8 +134,8 @@ Partial Friend NotInheritable Class MainForm2
                 ' right and bottom edges stay on the virtual screen. For example, with a screen
                 ' 1920 wide and a window 800 wide, a stored X of 1500 becomes 1120. This runs
                 ' after the size is applied, so the clamp uses the restored size.
-                Dim positionX As Integer = Math.Max(CInt(coords.Split(","c)(0)), 0)
-                Dim positionY As Integer = Math.Max(CInt(coords.Split(","c)(1)), 0)
+                Dim positionX As Integer = Math.Max(CInt(Strings.Split(coords, ResourceStrings.GetString(1875657148))(0)), 0)
+                Dim positionY As Integer = Math.Max(CInt(Strings.Split(coords, ResourceStrings.GetString(1875657148))(1)), 0)
                 positionX = Math.Min(SystemInformation.VirtualScreen.Width - Me.Size.Width, positionX)
                 positionY = Math.Min(SystemInformation.VirtualScreen.Height - Me.Size.Height, positionY)
                 Me.Location = New Point(positionX, positionY)
@@ -214,10 +214,10 @@ Partial Friend NotInheritable Class MainForm2
         _filterToggle.Init(_filterToggleAll, False)
 
         AddHandler _searchField.OnRecherche, New Composants.ChampRecherche.RechercheEventHandler(AddressOf LoadSearchResults)
-        AddHandler _searchField.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf LoadSearchResults)
+        AddHandler _searchField.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf OpenSearch)
 
         AddHandler _searchFieldFood.OnRecherche, New Composants.ChampRecherche.RechercheEventHandler(AddressOf LoadFoodSearchResults)
-        AddHandler _searchFieldFood.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf LoadFoodSearchResults)
+        AddHandler _searchFieldFood.OnParametre, New Composants.ChampRecherche.ParametreEventHandler(AddressOf OpenSearch)
 
         ' objectif and sexe are dereferenced here without a check, so the profile must contain
         ' both keys.
@@ -578,9 +578,9 @@ Partial Friend NotInheritable Class MainForm2
 
     Private Sub ExitClick(ByVal sender As Object, ByVal e As EventArgs)
         _isInitialized = False
-        Me.Dispose()
-
         Me.Close()
+
+        Me.Dispose()
     End Sub
 
 
