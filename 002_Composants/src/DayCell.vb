@@ -135,7 +135,7 @@ Public Class DayCell
 			Return
 		End If
 
-		Dim textColor As Color = Me.Style.ForeColor
+		Dim textColor As Color = cellStyle.ForeColor
 		Dim text As [String]
 		If StartTime.[Date] = System.DateTime.Today Then
 			Using fillBrush As SolidBrush = New SolidBrush(CalendarColors.DayCellTodayBackColorDark)
@@ -212,7 +212,7 @@ Public Class DayCell
 	Protected Overrides Sub OnMouseDown(e As DataGridViewCellMouseEventArgs)
 		MyBase.OnMouseDown(e)
 
-		Dim index As Int32 = 0
+		Dim index As Int32 = 1
 		For Each evt As Information In GetAppointmentsInTimeRange()
 			' e.Location is relative to the cell, so slot rectangles are tested without
 			' offsetting.
