@@ -83,7 +83,7 @@ Partial Class CalendarForm
         ' Vérification de la licence de l'utilisateur
         If Not HardwareIdentity.IsLicenseValid() Then
             ' Si la date du calendarPicker ne tombe pas sur le mois d'aujourd'hui
-            If Me.CalendarMoisAnnee_bu.Value.Month <> DateTime.Today.Month Then
+            If Me.CalendarMoisAnnee_bu.Value.Month <> DateTime.Today.Month OrElse Me.CalendarMoisAnnee_bu.Value.Year <> DateTime.Today.Year Then
                 ' Setting Value here raises ValueChanged again. That nested call sees the current
                 ' month, sets the grid date and refills the grid, so this call only shows the
                 ' message and leaves.
@@ -136,7 +136,7 @@ Partial Class CalendarForm
             End If
 
             ' Ici, on met les repas
-            Dim contenuRepasDuJour As DisplayMetrics = DietXmlStore.GetDayMeal(xdoc, monProcuSucre.ToShortDateString)
+            Dim contenuRepasDuJour As DisplayMetrics = DietXmlStore.xmlTraverser(xdoc, monProcuSucre.ToShortDateString)
 
             ' Certains jours, il n'y a pas de repas
             If Not contenuRepasDuJour Is Nothing Then
@@ -229,12 +229,11 @@ Partial Class CalendarForm
     Private Sub ImprimerBoutton_bu_impressionCalendrier()
 
         ' L'image affiche juste le calendrier (Il ne doit pas avoir les boutons)
-        Dim graph As Graphics = Me.CreateGraphics
         Dim w As Integer = Me.Size.Width
         Dim h As Integer = Me.Size.Height
         ' Only the grid is drawn, at the bitmap origin, so the button panel is left out of the
         ' print.
-        imageAImprimer = New Bitmap(w, h, graph)
+        imageAImprimer = New Bitmap(w, h)
         bu_tableau_calendrier.DrawToBitmap(imageAImprimer, New Rectangle(0, 0, bu_tableau_calendrier.Width, bu_tableau_calendrier.Height))
 
     End Sub
@@ -249,6 +248,8 @@ Partial Class CalendarForm
         Dim hPageA4 As Integer = 0
 
         Dim boundsPrint As RectangleF = e.PageSettings.PrintableArea
+        ' Mono leaves PrintableArea empty; the paper size, also in portrait, stands in for it.
+        If boundsPrint.IsEmpty Then boundsPrint = New RectangleF(0, 0, e.PageSettings.PaperSize.Width, e.PageSettings.PaperSize.Height)
 
         If e.PageSettings.Landscape = False Then
             ' Pour retourner l'image
