@@ -55,16 +55,15 @@ Public Class MainForm2Tests
 		Next
 	End Sub
 
-	''' <summary>The food file: one category; the recipes node carries a name like the categories.</summary>
+	''' <summary>The food file: one category, and the recipes category 1875664127, both category elements.</summary>
 	Private Sub WriteFoods()
 		Dim doc As New XmlDocument()
 		doc.AppendChild(doc.CreateElement("Aliments"))
-		Dim categorie = doc.CreateElement("Categorie")
-		categorie.SetAttribute(ResourceStrings.GetString(1875658226), "Fruits")
-		doc.DocumentElement.AppendChild(categorie)
-		Dim recettes = doc.CreateElement(ResourceStrings.GetString(1875658375))
-		recettes.SetAttribute(ResourceStrings.GetString(1875658226), "Recettes")
-		doc.DocumentElement.AppendChild(recettes)
+		For Each nom In {"Fruits", ResourceStrings.GetString(1875664127)}
+			Dim categorie = doc.CreateElement(ResourceStrings.GetString(1875658488))
+			categorie.SetAttribute(ResourceStrings.GetString(1875658226), nom)
+			doc.DocumentElement.AppendChild(categorie)
+		Next
 		doc.Save(Path.Combine(_folder, ResourceStrings.GetString(1875658445)))
 	End Sub
 
@@ -113,10 +112,16 @@ Public Class MainForm2Tests
 		Return user
 	End Function
 
+	''' <summary>Opens the window; its load must end without an error (Windows Forms reports one as a thread exception).</summary>
 	Private Function OpenForm(journal As XmlDocument) As MainForm2
+		Dim erreur As Exception = Nothing
+		Dim surErreur As Threading.ThreadExceptionEventHandler = Sub(s, e) erreur = e.Exception
+		AddHandler Application.ThreadException, surErreur
 		_form = New MainForm2(NewUser(journal))
 		_form.Show()
 		Application.DoEvents()
+		RemoveHandler Application.ThreadException, surErreur
+		Assert.Null(erreur)
 		Return _form
 	End Function
 

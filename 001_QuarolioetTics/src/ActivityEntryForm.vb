@@ -46,7 +46,7 @@ Friend Class ActivityEntryForm
 
             ' Days from MainForm2.CurrentDate to the picked date. The loop starts at offset 0, the
             ' current date itself.
-            Dim difference_semaine As Integer = DateDiff(DateInterval.Day, MainForm2.CurrentDate, DateTimePicker1.Value.Date, FirstDayOfWeek.Sunday)
+            Dim difference_semaine As Integer = DateDiff(DateInterval.Day, CDate(MainForm2.CurrentDate), DateTimePicker1.Value.Date, FirstDayOfWeek.Sunday)
 
                 ' The picked date must be at least one day after MainForm2.CurrentDate.
                 If difference_semaine < 1 Then

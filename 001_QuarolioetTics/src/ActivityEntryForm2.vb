@@ -69,7 +69,7 @@ Friend NotInheritable Class ActivityEntryForm2
             Dim aliment_To_Add As DiaryEntry = New DiaryEntry() ' Aliment à ajouter
 
             aliment_To_Add.Name = txt_Aliment.Text ' Ajouter le nom spécifié
-            aliment_To_Add.setImages(String.Empty) ' Aucune images
+            aliment_To_Add.Kind = String.Empty ' Aucune images
 
             ' Vérifier l'unite de quantité du client.
             If MainForm2.CurrentUser.unitePoids.Equals(VariablesGlobales.kgl) Then

@@ -62,12 +62,15 @@ Friend NotInheritable Class AllocationForm
         objetAliment = New Food
 
         objetAliment.Name = p_Aliment.Name
-        objetAliment.setIdAliment(p_Aliment.getIdAliment())
-        objetAliment.setTypeAliment(p_Aliment.getTypeAliment())
-        objetAliment.setRepas(p_Aliment.getRepas())
-        objetAliment.setCategorie(p_Aliment.getCategorie())
-        objetAliment.setTypeMesure(ResourceStrings.GetString(1875664127))
-        objetAliment.setValeur(p_Aliment.getValeur())
+        ' A recipe is a food of the recipes category: one portion is the whole recipe, and its
+        ' values are given for 100 g like every food's.
+        Dim pour100g As Single = If(p_Aliment.Weight > 0, 100.0F / p_Aliment.Weight, 1.0F)
+        objetAliment.Category = ResourceStrings.GetString(1875664127)
+        objetAliment.Weight = p_Aliment.Weight
+        objetAliment.Calories = CInt(p_Aliment.Calories * pour100g)
+        objetAliment.Proteins = p_Aliment.Proteins * pour100g
+        objetAliment.Carbohydrates = p_Aliment.Carbohydrates * pour100g
+        objetAliment.Lipids = p_Aliment.Lipids * pour100g
 
 
         txtAliment.Text = objetAliment.Name

@@ -104,8 +104,8 @@ Partial Friend NotInheritable Class BudgetEntryForm
     End Sub
 
     Public Sub OpenHistory(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        Dim suppr As HistoryDialog
-        suppr = New HistoryDialog(xmlDoc)
+        Dim suppr As FormSupprimerRepasType
+        suppr = New FormSupprimerRepasType(xmlDoc)
         suppr.ShowDialog()
     End Sub
 
@@ -162,7 +162,7 @@ Partial Friend NotInheritable Class BudgetEntryForm
     End Sub
 
     Public Sub OpenAbout(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        Dim imgsup As AboutDialog = New AboutDialog()
+        Dim imgsup As AboutForm = New AboutForm()
         imgsup.ShowDialog()
     End Sub
 

@@ -120,15 +120,15 @@ Friend NotInheritable Class CatalogForm
                         'Recupere les données 1 par 1
                         With Obj
 
-                            .Code = recette.GetAttribute("Code")
-                            .NDB = CInt(recette.GetAttribute("NDB"))
-                            .Prix = CSng(recette.GetAttribute("Prix"))
-                            .TVA = CSng(recette.GetAttribute("TVA"))
-                            .Temps = CSng(recette.GetAttribute("Temps"))
+                            .Name = recette.GetAttribute("Code")
+                            .Calories = CInt(recette.GetAttribute("NDB"))
+                            .Proteins = CSng(recette.GetAttribute("Prix"))
+                            .Carbohydrates = CSng(recette.GetAttribute("TVA"))
+                            .Lipids = CSng(recette.GetAttribute("Temps"))
                             ' An empty NbPersonne attribute becomes 0 instead of reaching CSng,
                             ' which would throw on an empty string.
-                            .NbPersonne = If(recette.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(recette.GetAttribute("NbPersonne")))
-                            .Logiciel = ListBox6.SelectedItem.ToString()
+                            .Weight = If(recette.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(recette.GetAttribute("NbPersonne")))
+                            .Category = ListBox6.SelectedItem.ToString()
 
                         End With
 
@@ -150,13 +150,13 @@ Friend NotInheritable Class CatalogForm
 
                             ' Outside the "Recettes" category the code comes from the element text
                             ' rather than a Code attribute.
-                            .Code = Ingredient.InnerText
-                            .NDB = CInt(Ingredient.GetAttribute("NDB"))
-                            .Prix = CSng(Ingredient.GetAttribute("Prix"))
-                            .TVA = CSng(Ingredient.GetAttribute("TVA"))
-                            .Temps = CSng(Ingredient.GetAttribute("Temps"))
-                            .NbPersonne = If(Ingredient.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(Ingredient.GetAttribute("NbPersonne")))
-                            .Logiciel = ListBox6.SelectedItem.ToString()
+                            .Name = Ingredient.InnerText
+                            .Calories = CInt(Ingredient.GetAttribute("NDB"))
+                            .Proteins = CSng(Ingredient.GetAttribute("Prix"))
+                            .Carbohydrates = CSng(Ingredient.GetAttribute("TVA"))
+                            .Lipids = CSng(Ingredient.GetAttribute("Temps"))
+                            .Weight = If(Ingredient.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(Ingredient.GetAttribute("NbPersonne")))
+                            .Category = ListBox6.SelectedItem.ToString()
 
                         End With
 
@@ -346,10 +346,10 @@ Friend NotInheritable Class CatalogForm
 
     Private Sub UpdatePropertys()
 
-        Me._recherche.Code = Me._actions.Categorie
-        Me._recherche.Prix = Me._actions.Prix
-        Me._recherche.TVA = Me._actions.TVA
-        Me._recherche.Code = Me._actions.Name
+        Me._recherche.Category = ResourceStrings.GetString(1875664127)
+        Me._recherche.Proteins = Me._actions.Proteins
+        Me._recherche.Carbohydrates = Me._actions.Carbohydrates
+        Me._recherche.Name = Me._actions.Name
 
     End Sub
 

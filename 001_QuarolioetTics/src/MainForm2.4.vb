@@ -202,7 +202,7 @@ Partial Friend NotInheritable Class MainForm2
     Private Sub LoadFoodSearchResults(ByVal e As Object, ByVal data As String)
 
         CategoryListBox.Items.Clear()
-        Dim CollectionReference As List(Of Object) = ItemSearch.ListofOccurrence(data, _itemNames, _settingsXml, _searchFieldFood.ParametreValue)
+        Dim CollectionReference As List(Of Food) = ItemSearch.Search(data, _itemNames, _settingsXml, _searchFieldFood.ParametreValue)
         CategoryListBox.Items.AddRange(CollectionReference.ToArray())
         _searchFieldFood.Informer(CollectionReference.Count)
 

@@ -446,8 +446,10 @@ Partial Class MainForm2
 
     Public Sub OnDeleteRepasTypeClick(ByVal e As System.Object, ByVal [as] As EventArgs)
 
-        Dim deleteWindow As New FormSupprimerRepasType()
+        Dim deleteWindow As New FormSupprimerRepasType(_settingsXml)
         deleteWindow.ShowDialog()
+        _comboBoxSearch.Items.Clear()
+        _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())
 
     End Sub
 
@@ -779,12 +781,12 @@ Partial Class MainForm2
 
         If TypeOf ItemListBox.SelectedItem Is Food Then
             Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
-            If Not aliment.GetStatus().Equals(ResourceStrings.GetString(1875658353)) AndAlso FoodDataStore.RemoveFood(aliment, DataFolder, _settingsXml) Then
+            If Not aliment.Category.Equals(ResourceStrings.GetString(1875658353)) AndAlso FoodDataStore.RemoveFood(aliment, DataFolder, _settingsXml) Then
                 ItemListBox.Items.Remove(aliment)
             End If
         ElseIf TypeOf ItemListBox.SelectedItem Is Catalog Then
             Dim repas As Catalog = CType(ItemListBox.SelectedItem, Catalog)
-            If FoodDataStore.RemoveRecipe(repas.GetName(), DataFolder, _settingsXml) Then
+            If FoodDataStore.RemoveRecipe(repas.Name, DataFolder, _settingsXml) Then
                 ItemListBox.Items.Remove(repas)
                 _comboBoxSearch.Items.Clear()
                 _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())

@@ -2029,7 +2029,7 @@ Partial Class MainForm2
         Me._helpProvider.SetShowHelp(Me, True)
         Me.MinimumSize = New System.Drawing.Size(800, 600)
         Me.Name = "MainForm2"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         AddHandler Me.Load, AddressOf Me.OnFormLoad
         AddHandler Me.FormClosing, AddressOf Me.OnFormClosing2
         Me._toolStripMain.ResumeLayout(False)

@@ -14,7 +14,7 @@ Friend NotInheritable Class ResourceStrings
 		{1875667406, ""},              ' CultureSetup.vb:12-13, the invariant culture
 		{1875661902, "dd/MM/yyyy"},    ' CultureSetup.vb:16-18, day-node names are read back as dd MM yyyy
 		{1875657775, "/"},             ' CultureSetup.vb:19, the date separator
-		{1875657148, ","},             ' CultureSetup.vb:21, the decimal separator (MainForm2.3.vb:120 splits with ","c)
+		{1875657148, ","},             ' CultureSetup.vb:21, the decimal separator (also the size and position separator, MainForm2.6.vb:574,588 and MainForm2.3.vb:124-138)
 		{1875658226, "Nom"},           ' MainForm2.3.vb:153,174, DataPropertyName: ActivityRecord.Nom, ActivityItem2.Nom
 		{1875658281, "Poids"},         ' MainForm2.3.vb:179, DataPropertyName: ActivityItem2.Poids
 		{1875658116, "Calorie"},       ' MainForm2.3.vb:163,184, DataPropertyName: ActivityRecord.Calorie, ActivityItem2.Calorie
@@ -33,7 +33,10 @@ Friend NotInheritable Class ResourceStrings
 		{1875651691, "POST"},          ' RemoteClient.vb:61,104,142, the HTTP method of the licence requests
 		{1875671087, "R71087.xml"},    ' AppPaths.vb:43-45, the weights-file suffix: 6 characters cut from the name, then an extension
 		{1875659703, "xdg-open"},      ' AppPaths.vb:109, the program that opens an address when the shell cannot (Mono cannot)
-		{1875644181, "22"}             ' HardwareIdentity.vb:74,86, the licence key length read with CInt (line 56 ensures 22 characters)
+		{1875644181, "22"},           ' HardwareIdentity.vb:74,86, the licence key length read with CInt (line 56 ensures 22 characters)
+		{1875657140, "0"},             ' MainForm.vb:287,370 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
+		{1875671044, "1"},             ' MainForm.vb:289,372 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
+		{1875700906, "2"}              ' MainForm2.3.vb:272 writes it as the Message11 default that the next opening reads with CDbl (line 275)
 	}
 
 	' MainForm.vb:262,346 write a new profile INI's first lines in one text: its section header and the keys Message15

@@ -245,9 +245,17 @@ Public Module Utilities
     ''' </summary>
     Sub OpenWebsiteAndExit()
 
-        ' The default browser opens the page; Application.Exit then closes every open form.
-        System.Diagnostics.Process.Start(StringResources.DefaultText)
+        ' The default browser opens the page, or, where the shell cannot open an address (Mono), the
+        ' program 1875659703 as AppPaths' link does; Application.Exit then closes every open form.
+        ' Called from a dialog, Mono's Application.Exit ends only that dialog's loop, so the
+        ' process is ended here.
+        Try
+            System.Diagnostics.Process.Start(StringResources.DefaultText)
+        Catch
+            System.Diagnostics.Process.Start(ResourceStrings.GetString(1875659703), StringResources.DefaultText)
+        End Try
         Application.Exit()
+        Environment.Exit(0)
 
     End Sub
 

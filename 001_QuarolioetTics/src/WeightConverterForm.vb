@@ -21,7 +21,7 @@ Friend NotInheritable Class WeightConverterForm
     Public Sub AddEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim n As New DiaryEntry
         n.Calories = _inputTextBox.Text
-        n.Unite_ = ""
+        n.Kind = ""
         If MainForm2.CurrentUser.unitePoids.Equals("lbs") Then
             ' The factor is applied before the pound conversion and before rounding to one
             ' decimal.
