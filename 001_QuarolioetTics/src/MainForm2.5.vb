@@ -43,6 +43,31 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
+    ''' <summary>
+    ''' Draws the nutrient history: _calorieCombo picks calories, proteins, carbohydrates or lipids,
+    ''' _comboBoxTo the period, over the past days of HistoryListBox.
+    ''' </summary>
+    Public Sub RedrawNutrientChart(ByVal sender As Object, ByVal e As EventArgs)
+        If _calorieCombo.SelectedIndex > -1 AndAlso _comboBoxTo.SelectedIndex > -1 Then
+            _animatedLoaderThree.Visible = True
+            _animatedLoaderThree.AnimateImage()
+            WeightChart.Series.Clear()
+            Dim jours As List(Of ActivityItem) = HistoryListBox.Items.Cast(Of ActivityItem)().ToList()
+            Select Case _calorieCombo.SelectedIndex
+                Case 0
+                    ChartBuilder.PlotCalories(WeightChart, _chartAreaPrimary, jours, _comboBoxTo.SelectedIndex)
+                Case 1
+                    ChartBuilder.PlotProteins(WeightChart, _chartAreaPrimary, jours, _comboBoxTo.SelectedIndex)
+                Case 2
+                    ChartBuilder.PlotCarbohydrates(WeightChart, _chartAreaPrimary, jours, _comboBoxTo.SelectedIndex)
+                Case 3
+                    ChartBuilder.PlotLipids(WeightChart, _chartAreaPrimary, jours, _comboBoxTo.SelectedIndex)
+            End Select
+            _animatedLoaderThree.StopImage()
+            _animatedLoaderThree.Visible = False
+        End If
+    End Sub
+
     Protected Overrides Sub WndProc(ByRef e As System.Windows.Forms.Message)
         ' The base handler runs first so the maximize or restore has already resized the window
         ' before it is repainted below.

@@ -437,6 +437,13 @@ Partial Class MainForm2
 
     End Sub
 
+    Public Sub OnNutritionClick(ByVal e As System.Object, ByVal [as] As EventArgs)
+
+        Dim nutrition As New NutritionForm(CurrentUser.nom, DataDocument)
+        nutrition.ShowDialog()
+
+    End Sub
+
     Public Sub OnXmlViewClick(ByVal e As System.Object, ByVal [as] As EventArgs)
 
         Dim viewer As New XmlViewerForm(DataDocument)

@@ -350,6 +350,7 @@ Partial Class MainForm2
         '
         Me.MenuItemShowBalanceManager.Name = "MenuItemShowBalanceManager"
         Me.MenuItemShowBalanceManager.Text = "MenuItemShowBalanceManager"
+        AddHandler Me.MenuItemShowBalanceManager.Click, AddressOf Me.OnNutritionClick
         '
         '_menuSeparatorOne
         '
@@ -1434,6 +1435,7 @@ Partial Class MainForm2
         ToggleMonth.TabIndex = 1
         ToggleMonth.Text = "ToggleMonth"
         AddHandler ToggleMonth.Click, AddressOf Me.SelectSecondMainTab
+        AddHandler ToggleMonth.Click, AddressOf Me.RedrawNutrientChart
         '
         'MainTabs
         '
@@ -1493,6 +1495,7 @@ Partial Class MainForm2
         Me._calorieCombo.Items.AddRange(New Object() {ResourceStrings.GetString(1875644966), ResourceStrings.GetString(1875699722), ResourceStrings.GetString(1875699748), ResourceStrings.GetString(1875700678)})
         Me._calorieCombo.Name = "_calorieCombo"
         Me._calorieCombo.TabIndex = 0
+        AddHandler Me._calorieCombo.SelectionChangeCommitted, AddressOf Me.RedrawNutrientChart
         '
         '_comboBoxTo
         '
@@ -1503,6 +1506,7 @@ Partial Class MainForm2
         Me._comboBoxTo.Items.AddRange(New Object() {7, 15, 30, 60, 90, "..."})
         Me._comboBoxTo.Name = "_comboBoxTo"
         Me._comboBoxTo.TabIndex = 1
+        AddHandler Me._comboBoxTo.SelectionChangeCommitted, AddressOf Me.RedrawNutrientChart
         '
         '_animatedLoaderThree
         '

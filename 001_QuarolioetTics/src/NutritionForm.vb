@@ -35,8 +35,7 @@ Friend NotInheritable Class NutritionForm
         ' Cet appel est requis par le Concepteur Windows Form.
         InitializeComponent()
 
-        ' Kept as the key passed with myXmlDoc to DietXmlStore.calculTotalCalorieObjectif on every
-        ' refresh.
+        ' Kept for the title; the goals are read for the day the main window shows.
         Me.nomProfil = e
 
         ' Init du titre de la page
@@ -107,32 +106,32 @@ Friend NotInheritable Class NutritionForm
                 ' Meal headings are compared exactly and case-sensitively. A top-level node with
                 ' any other text still goes through the four lookups, but its values are added to
                 ' nothing.
-                If myNode1.Text.Equals("Minimum") Then
+                If myNode1.Text.Equals(StringResources.LabelStrings.LabelOne) Then
                     tata._firstAmount += cendre
                     titi._firstAmount += vitamine
                     toto._firstAmount += eau
                     tutu._firstAmount += fibre
-                ElseIf myNode1.Text.Equals("A Couvrir") Then
+                ElseIf myNode1.Text.Equals(StringResources.LabelStrings.LabelTwo) Then
                     tata._secondAmount += cendre
                     titi._secondAmount += vitamine
                     toto._secondAmount += eau
                     tutu._secondAmount += fibre
-                ElseIf myNode1.Text.Equals("Eaten") Then
+                ElseIf myNode1.Text.Equals(StringResources.LabelStrings.LabelThree) Then
                     tata._thirdAmount += cendre
                     titi._thirdAmount += vitamine
                     toto._thirdAmount += eau
                     tutu._thirdAmount += fibre
-                ElseIf myNode1.Text.Equals("Objectif") Then
+                ElseIf myNode1.Text.Equals(StringResources.LabelStrings.LabelFour) Then
                     tata._fourthAmount += cendre
                     titi._fourthAmount += vitamine
                     toto._fourthAmount += eau
                     tutu._fourthAmount += fibre
-                ElseIf myNode1.Text.Equals("Apport") Then
+                ElseIf myNode1.Text.Equals(StringResources.LabelStrings.LabelFive) Then
                     tata._fifthAmount += cendre
                     titi._fifthAmount += vitamine
                     toto._fifthAmount += eau
                     tutu._fifthAmount += fibre
-                ElseIf myNode1.Text.Equals("Incidence") Then
+                ElseIf myNode1.Text.Equals(StringResources.LabelStrings.LabelSix) Then
                     tata._sixthAmount += cendre
                     titi._sixthAmount += vitamine
                     toto._sixthAmount += eau
@@ -232,7 +231,7 @@ Friend NotInheritable Class NutritionForm
         End If
 
         ' Cherche la valeur de l'objectif
-        Dim metrics As DisplayMetrics = DietXmlStore.xmlTraverser(myXmlDoc, Me.nomProfil)
+        Dim metrics As DisplayMetrics = DietXmlStore.xmlTraverser(myXmlDoc, MainForm2.CurrentDate)
         ' The goal figures come from these DisplayMetrics fields. _column, _weight, _ratio and
         ' _margin are subtracted from them in the calorie split.
         Dim ObjpCalorie As Integer = metrics._row
@@ -540,8 +539,8 @@ Friend NotInheritable Class NutritionForm
     ' Totaux par repas
     Private NotInheritable Class NutrientTotals
         ''' <summary>
-        ''' One field per meal heading in the order matched above: first is Minimum, then A Couvrir,
-        ''' Eaten, Objectif, Apport, and sixth is Incidence.
+        ''' One field per meal heading in the order matched above: first is LabelOne, sixth is
+        ''' LabelSix.
         ''' </summary>
         Public _firstAmount As Single
         Public _secondAmount As Single
