@@ -119,16 +119,6 @@ Public Class ChartTests
 		Return feuille
 	End Function
 
-	Private Shared Function Contient(ByVal feuille As Bitmap, ByVal couleur As Color) As Boolean
-		For x = 0 To feuille.Width - 1 Step 2
-			For y = 0 To feuille.Height - 1 Step 2
-				Dim p = feuille.GetPixel(x, y)
-				If Math.Abs(CInt(p.R) - couleur.R) + Math.Abs(CInt(p.G) - couleur.G) + Math.Abs(CInt(p.B) - couleur.B) < 30 Then Return True
-			Next
-		Next
-		Return False
-	End Function
-
 	<Fact>
 	Public Sub PrintingTheWeightChartAndTheActivityChartDrawsEachOnThePage()
 		Pese(-6, 84) : Pese(-3, 83.5F) : Bouge(-2, "Marche", 30, 150)

@@ -137,6 +137,17 @@ Public MustInherit Class HistoryWindowTest
 		Return vus
 	End Function
 
+	''' <summary>Whether a picture holds a colour (within a few shades), as a chart or pie paints it.</summary>
+	Protected Shared Function Contient(ByVal image As Bitmap, ByVal couleur As Color) As Boolean
+		For x = 0 To image.Width - 1 Step 2
+			For y = 0 To image.Height - 1 Step 2
+				Dim p = image.GetPixel(x, y)
+				If Math.Abs(CInt(p.R) - couleur.R) + Math.Abs(CInt(p.G) - couleur.G) + Math.Abs(CInt(p.B) - couleur.B) < 30 Then Return True
+			Next
+		Next
+		Return False
+	End Function
+
 	''' <summary>The licence flags, set for the test's own call only (Dispose clears them).</summary>
 	Protected Shared Sub Licence()
 		HardwareIdentity._licenseChecked = True

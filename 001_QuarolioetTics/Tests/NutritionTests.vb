@@ -14,6 +14,7 @@ Public Class NutritionTests
 		OuvrirJournee()
 		Licence()
 		Dim calories As String() = Nothing, proteines As String = Nothing, pourcents As String() = Nothing, grammes As String() = Nothing, objectif As String = Nothing
+		Dim pages As Integer() = Nothing, camembert As Bitmap = Nothing
 
 		Dim fenetres = Modaux(Sub() Form.OnNutritionClick(Nothing, Nothing), Sub(f)
 			Dim n = TryCast(f, NutritionForm)
@@ -22,6 +23,13 @@ Public Class NutritionTests
 				proteines = n.Label18.Text
 				pourcents = {n.Label_F2.Text, n.Label_F3.Text, n.Label_F4.Text}
 				objectif = n.Label_F6.Text
+				camembert = New Bitmap(n.PieData13.Width, n.PieData13.Height)
+				n.PieData13.DrawToBitmap(camembert, New Rectangle(Point.Empty, camembert.Size))
+				pages = {Sub() n.SelectOverviewTab(Nothing, Nothing), Sub() n.SelectSecondTab(Nothing, Nothing), Sub() n.SelectSummaryTab(Nothing, Nothing),
+				         Sub() n.SelectGoalsTab(Nothing, Nothing), Sub() n.SelectHistoryTab(Nothing, Nothing)}.Select(Function(onglet As Action)
+					onglet()
+					Return n.TabControl2.SelectedIndex
+				End Function).ToArray()
 				n.EditProfile(Nothing, Nothing)
 				grammes = {n.Label_F2.Text, n.Label_F3.Text, n.Label_F4.Text}
 			ElseIf TypeOf f Is SelectionForm Then
@@ -34,6 +42,11 @@ Public Class NutritionTests
 		Assert.IsType(Of SelectionForm)(fenetres(1))
 		Assert.Equal({"250 g (49,02 %)", "260 g (50,98 %)"}, calories)
 		Assert.Equal("9 g (62,5 %)", proteines)
+		' The meals' pie has the slices of the first and the fourth meal only.
+		Assert.True(Contient(camembert, Color.FromArgb(0, 149, 212)))
+		Assert.True(Contient(camembert, Color.FromArgb(235, 110, 110)))
+		Assert.False(Contient(camembert, Color.FromArgb(255, 255, 157)))
+		Assert.Equal({0, 1, 2, 3, 4}, pages)
 		Assert.Equal({"11,21 %", "82,49 %", "6,3 %"}, pourcents)
 		' The day's goal of 100 g of proteins is 20 % of its 2000 kcal.
 		Assert.Equal("20 %", objectif)
