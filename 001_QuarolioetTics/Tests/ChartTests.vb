@@ -126,12 +126,9 @@ Public Class ChartTests
 		Form.RedrawChart(Nothing, EventArgs.Empty)
 		Form.OnChartRefreshClick(Nothing, EventArgs.Empty)
 
-		' Each chart is printed as it shows on its page of the window.
-		Form.SelectDetailsTab(Nothing, Nothing)
-		Form.SelectSecondBodyTab(Nothing, Nothing)
+		' Neither chart's page has been shown.
 		Dim poids = Page(AddressOf Form.PrintCalorieReport)
 		Assert.True(Contient(poids, Color.FromArgb(31, 180, 228)))
-		Form.SelectChartsTab(Nothing, Nothing)
 		Dim activites = Page(AddressOf Form.OnPrintClick)
 		Assert.True(Contient(activites, Color.FromArgb(65, 140, 240)))
 		Assert.False(Contient(activites, Color.FromArgb(31, 180, 228)))

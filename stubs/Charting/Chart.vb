@@ -353,6 +353,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Titles = New NamedCollection(Of Title)(Me, "Title")
         End Sub
 
+        ''' <summary>The real library's size for a chart that has not been laid out.</summary>
+        Protected Overrides ReadOnly Property DefaultSize As Size
+            Get
+                Return New Size(300, 300)
+            End Get
+        End Property
+
         Public ReadOnly Property ChartAreas As NamedCollection(Of ChartArea)
         Public ReadOnly Property Series As NamedCollection(Of Series)
         Public ReadOnly Property Legends As NamedCollection(Of Legend)
