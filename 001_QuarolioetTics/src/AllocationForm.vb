@@ -60,18 +60,7 @@ Friend NotInheritable Class AllocationForm
         ' The catalog item is copied into a new Food, so later edits here don't change the Catalog
         ' object.
         objetAliment = New Food
-
-        objetAliment.Name = p_Aliment.Name
-        ' A recipe is a food of the recipes category: one portion is the whole recipe, and its
-        ' values are given for 100 g like every food's.
-        Dim pour100g As Single = If(p_Aliment.Weight > 0, 100.0F / p_Aliment.Weight, 1.0F)
-        objetAliment.Category = ResourceStrings.GetString(1875664127)
-        objetAliment.Weight = p_Aliment.Weight
-        objetAliment.Calories = CInt(p_Aliment.Calories * pour100g)
-        objetAliment.Proteins = p_Aliment.Proteins * pour100g
-        objetAliment.Carbohydrates = p_Aliment.Carbohydrates * pour100g
-        objetAliment.Lipids = p_Aliment.Lipids * pour100g
-
+        CopyRecipe()
 
         txtAliment.Text = objetAliment.Name
 
@@ -85,6 +74,21 @@ Friend NotInheritable Class AllocationForm
         docDureeFeedback = p_docDureeFeedback
 
         ptxtAliment.Text = objetAliment.Calories
+    End Sub
+
+    ''' <summary>
+    ''' A recipe is a food of the recipes category: one portion is the whole recipe, and its
+    ''' values are given for 100 g like every food's.
+    ''' </summary>
+    Private Sub CopyRecipe()
+        Dim pour100g As Single = If(objAlimentConseille.Weight > 0, 100.0F / objAlimentConseille.Weight, 1.0F)
+        objetAliment.Name = objAlimentConseille.Name
+        objetAliment.Category = ResourceStrings.GetString(1875664127)
+        objetAliment.Weight = objAlimentConseille.Weight
+        objetAliment.Calories = CInt(objAlimentConseille.Calories * pour100g)
+        objetAliment.Proteins = objAlimentConseille.Proteins * pour100g
+        objetAliment.Carbohydrates = objAlimentConseille.Carbohydrates * pour100g
+        objetAliment.Lipids = objAlimentConseille.Lipids * pour100g
     End Sub
 
 #End Region
@@ -294,6 +298,9 @@ Friend NotInheritable Class AllocationForm
         ' objetAliment is handed to this dialog, so the warning is recomputed once it closes.
         Dim AlimentVsFrmChoixVal As New PageCatalogForm(objAlimentConseille, objetAliment, newPoidsCalorique, docDureeFeedback)
         AlimentVsFrmChoixVal.ShowDialog()
+        ' The dialog leaves the recipe's totals in objetAliment; they are given for 100 g again.
+        CopyRecipe()
+        ptxtAliment.Text = objetAliment.Calories
         ComputeWarning()
 
     End Sub

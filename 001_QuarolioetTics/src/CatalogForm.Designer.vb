@@ -299,7 +299,7 @@ Partial Class CatalogForm
         Me.updatePic.TabIndex = 62
         Me.updatePic.TabStop = False
         Me.tooltip.SetToolTip(Me.updatePic, "Modifier la sélection")
-        AddHandler Me.updatePic.Click, AddressOf Me.OnDeleteItem
+        AddHandler Me.updatePic.Click, AddressOf Me.OnEditItem
         '
         'deletePic
         '
@@ -312,7 +312,7 @@ Partial Class CatalogForm
         Me.deletePic.TabIndex = 63
         Me.deletePic.TabStop = False
         Me.tooltip.SetToolTip(Me.deletePic, "Supprimer la sélection")
-        AddHandler Me.deletePic.Click, AddressOf Me.OnEditItem
+        AddHandler Me.deletePic.Click, AddressOf Me.OnDeleteItem
         '
         'AccepterButton1
         '

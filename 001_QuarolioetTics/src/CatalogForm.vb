@@ -4,8 +4,8 @@ Friend NotInheritable Class CatalogForm
     ''' Both images are loaded once for the type and shared by every instance; the resource names
     ''' must match the embedded paths exactly.
     ''' </summary>
-    Private Shared imageUne As Image = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("RALTEFEN.MsgBoxStart.png"))
-    Private Shared imageTwo As Image = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("RALTEFEN.Point.png"))
+    Private Shared imageUne As Image = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(ResourceStrings.GetString(1875641388)))
+    Private Shared imageTwo As Image = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(ResourceStrings.GetString(1875641401)))
 
     Private _tri As Boolean = False
 
@@ -29,23 +29,23 @@ Friend NotInheritable Class CatalogForm
 
     Public Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs)
 
-        ' Only the three columns declared below are shown; the one named Temps displays the NDB
-        ' property.
+        ' Only the three columns declared below are shown: an ingredient's name, grams and kcal,
+        ' as the main window's recipe grid shows them.
         Me.ItemGrid.AutoGenerateColumns = False
 
-        Dim Code As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Code.DataPropertyName = "Code"
+        Dim Code As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Code.DataPropertyName = ResourceStrings.GetString(1875658226)
 
         Code.Name = "Code"
 
         Me.ItemGrid.Columns.Add(Code)
 
-        Dim Nom As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Nom.DataPropertyName = "Nom"
+        Dim Nom As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Nom.DataPropertyName = ResourceStrings.GetString(1875658281)
 
         Nom.Name = "Nom"
 
         Me.ItemGrid.Columns.Add(Nom)
 
-        Dim Temps As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Temps.DataPropertyName = "NDB"
+        Dim Temps As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn() : Temps.DataPropertyName = ResourceStrings.GetString(1875658116)
 
         Temps.Name = "Temps"
 
@@ -106,28 +106,28 @@ Friend NotInheritable Class CatalogForm
 
                 ' The array is sized from the child count of the same node both loops walk, so
                 ' each child fills exactly one slot. Every category string in the list must match
-                ' a recette node's logiciel attribute and must not contain a single quote, because
+                ' a category's name attribute and must not contain a single quote, because
                 ' it is pasted between quotes into the XPath.
-                Dim NewList As Object() = New Object(Me.doc.DocumentElement.SelectSingleNode("recettes/recette[@logiciel='" + ListBox6.SelectedItem.ToString() + "']").ChildNodes.Count - 1) {}
+                Dim NewList As Object() = New Object(Me.doc.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & ListBox6.SelectedItem.ToString() & ResourceStrings.GetString(1875658483)).ChildNodes.Count - 1) {}
 
                 'Si c'est des recettes : 
-                If ListBox6.SelectedItem.ToString().Equals("Recettes") Then
+                If ListBox6.SelectedItem.ToString().Equals(ResourceStrings.GetString(1875664127)) Then
 
-                    For Each recette As Xml.XmlElement In Me.doc.DocumentElement.SelectSingleNode("recettes/recette[@logiciel='" + ListBox6.SelectedItem.ToString() + "']").ChildNodes
+                    For Each recette As Xml.XmlElement In Me.doc.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & ListBox6.SelectedItem.ToString() & ResourceStrings.GetString(1875658483)).ChildNodes
 
                         Dim Obj As New Food()
 
                         'Recupere les données 1 par 1
                         With Obj
 
-                            .Name = recette.GetAttribute("Code")
-                            .Calories = CInt(recette.GetAttribute("NDB"))
-                            .Proteins = CSng(recette.GetAttribute("Prix"))
-                            .Carbohydrates = CSng(recette.GetAttribute("TVA"))
-                            .Lipids = CSng(recette.GetAttribute("Temps"))
-                            ' An empty NbPersonne attribute becomes 0 instead of reaching CSng,
+                            .Name = recette.GetAttribute(ResourceStrings.GetString(1875658226))
+                            .Calories = CInt(recette.GetAttribute(ResourceStrings.GetString(1875658116)))
+                            .Proteins = CSng(recette.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(recette.GetAttribute(ResourceStrings.GetString(1875658745)))
+                            .Lipids = CSng(recette.GetAttribute(ResourceStrings.GetString(1875658635)))
+                            ' An empty portion-weight attribute becomes 0 instead of reaching CSng,
                             ' which would throw on an empty string.
-                            .Weight = If(recette.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(recette.GetAttribute("NbPersonne")))
+                            .Weight = If(recette.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0.0F, CSng(recette.GetAttribute(ResourceStrings.GetString(1875658412))))
                             .Category = ListBox6.SelectedItem.ToString()
 
                         End With
@@ -141,21 +141,21 @@ Friend NotInheritable Class CatalogForm
 
                 Else
 
-                    For Each Ingredient As Xml.XmlElement In Me.doc.DocumentElement.SelectSingleNode("recettes/recette[@logiciel='" + ListBox6.SelectedItem.ToString() + "']").ChildNodes
+                    For Each Ingredient As Xml.XmlElement In Me.doc.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & ListBox6.SelectedItem.ToString() & ResourceStrings.GetString(1875658483)).ChildNodes
 
                         Dim Obj As New Food()
 
                         'Recupere les données 1 par 1
                         With Obj
 
-                            ' Outside the "Recettes" category the code comes from the element text
-                            ' rather than a Code attribute.
+                            ' Outside the recipes category the name comes from the element text
+                            ' rather than the name attribute.
                             .Name = Ingredient.InnerText
-                            .Calories = CInt(Ingredient.GetAttribute("NDB"))
-                            .Proteins = CSng(Ingredient.GetAttribute("Prix"))
-                            .Carbohydrates = CSng(Ingredient.GetAttribute("TVA"))
-                            .Lipids = CSng(Ingredient.GetAttribute("Temps"))
-                            .Weight = If(Ingredient.GetAttribute("NbPersonne").Equals(String.Empty), 0.0F, CSng(Ingredient.GetAttribute("NbPersonne")))
+                            .Calories = CInt(Ingredient.GetAttribute(ResourceStrings.GetString(1875658116)))
+                            .Proteins = CSng(Ingredient.GetAttribute(ResourceStrings.GetString(1875658735)))
+                            .Carbohydrates = CSng(Ingredient.GetAttribute(ResourceStrings.GetString(1875658745)))
+                            .Lipids = CSng(Ingredient.GetAttribute(ResourceStrings.GetString(1875658635)))
+                            .Weight = If(Ingredient.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0.0F, CSng(Ingredient.GetAttribute(ResourceStrings.GetString(1875658412))))
                             .Category = ListBox6.SelectedItem.ToString()
 
                         End With
@@ -323,6 +323,7 @@ Friend NotInheritable Class CatalogForm
             Dim D As New AddFoodForm(item, Me._actions)
 
             D.ShowDialog()
+            D.Dispose()
 
             Me.UpdatePropertys()
 
@@ -421,6 +422,7 @@ Friend NotInheritable Class CatalogForm
                 Dim Update As New AddFoodForm(e1, Me._actions)
 
                 Update.ShowDialog()
+                Update.Dispose()
 
                 Me.UpdatePropertys()
 

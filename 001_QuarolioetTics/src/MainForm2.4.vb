@@ -12,7 +12,7 @@ Partial Friend NotInheritable Class MainForm2
     ''' <remarks></remarks>
     Public Sub EditSelectedItem()
         ' Nothing happens unless a food is selected in CategoryListBox.
-        If CategoryListBox.SelectedIndex > -1 Then
+        If TypeOf CategoryListBox.SelectedItem Is Food Then
             ' nouveau
             If _activityMode = StringResources.BooleanFlags.Disabled Then
 
@@ -35,6 +35,7 @@ Partial Friend NotInheritable Class MainForm2
                 Dim FenetreModif As PieSplitForm = New PieSplitForm(UnAliment, _cacheState)
 
                 FenetreModif.ShowDialog()
+                FenetreModif.Dispose()
 
                 ' modifier
             ElseIf _activityMode = StringResources.BooleanFlags.Enabled Then
@@ -47,6 +48,7 @@ Partial Friend NotInheritable Class MainForm2
 
                     Dim fenetreModif As PieSplitForm = New PieSplitForm(UnAliment, _cacheState)
                     fenetreModif.ShowDialog()
+                    fenetreModif.Dispose()
 
                 Else
                     MessageBox.Show(ResourceStrings.GetString(1875701260), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -188,11 +190,32 @@ Partial Friend NotInheritable Class MainForm2
                 Dim FenetreAjout As New BudgetEntryForm(_settingsXml, Nothing)
                 BudgetEntryForm.NameTextBox.Text = data
                 FenetreAjout.ShowDialog()
+                ' Under Mono a window that showed a message box and is left to the finalizer brings
+                ' the program down, so the dialogs that show one are disposed once closed.
+                FenetreAjout.Dispose()
 
             End If
         Else
             _searchField.Informer(CollectionReference.Count)
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The crosses beside the search field and beside the list: the list shows the categories
+    ''' again, sorted as the profile says.
+    ''' </summary>
+    Public Sub OnClearListClick(e As Object, s As EventArgs)
+
+        _layoutPanel.ColumnStyles(1).Width = 0
+        _layoutBlockTwo.ColumnStyles(1).Width = 0
+        ItemListBox.Sorted = (CurrentUser.tri = 0)
+        ItemListBox.Items.Clear()
+        ItemListBox.Items.AddRange(_itemNames.ToArray())
+        PictureMacros.Visible = False
+        PictureNutrients.Visible = False
+        If _hasSearched Then _searchField.Clear()
+        _hasSearched = False
 
     End Sub
 

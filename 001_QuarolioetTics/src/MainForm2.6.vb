@@ -13,7 +13,8 @@ Partial Class MainForm2
 #Region "Ouverture parametres"
 
     ''' <summary>
-    ''' Acts only when the toggle becomes checked. Unchecking changes nothing here.
+    ''' Runs for both toggles of the pair: checked, the tab edits the recipe chosen in the combo;
+    ''' unchecked (its partner clicked), it builds a new recipe again, as OnFormLoad leaves it.
     ''' </summary>
     Public Sub OnFilterToggleChanged(ByVal e As System.Object, ByVal [as] As System.EventArgs)
 
@@ -44,6 +45,19 @@ Partial Class MainForm2
             _columnLayoutTop.ColumnStyles(2).Width = 0
             _columnLayoutTop.ColumnStyles(3).Width = 201
             _pictureLogo.Visible = True
+
+        Else
+            _cacheState = Nothing
+            FoodGrid.DataSource = New BindingList(Of ActivityItem2)
+            _activityMode = StringResources.BooleanFlags.Disabled
+            _comboBoxSearch.Visible = False
+            DetailsPanel.Visible = True
+            _addButton.Visible = True
+            _buttonAddFood.Visible = False
+            _columnLayoutBottom.ColumnStyles(2).Width = 0
+            _columnLayoutTop.ColumnStyles(2).Width = 201
+            _columnLayoutTop.ColumnStyles(3).Width = 0
+            _pictureLogo.Visible = False
 
         End If
 
@@ -125,6 +139,60 @@ Partial Class MainForm2
         If ItemListBox().SelectedIndex > -1 Then
             Dim dialog As New EditNameDialog(_itemNames, ItemListBox().SelectedItem.ToString(), _settingsXml)
             dialog.ShowDialog()
+            dialog.Dispose()
+        End If
+
+    End Sub
+
+    Public Sub OnFoodEditorClick(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+
+        If TypeOf ItemListBox().SelectedItem Is Food Then
+            Dim editor As New PieSettingsForm(CType(ItemListBox().SelectedItem, Food), _settingsXml)
+            editor.ShowDialog()
+            editor.Dispose()
+            ' The food keeps its place in the list, which shows its new name.
+            ItemListBox().Items(ItemListBox().SelectedIndex) = ItemListBox().SelectedItem
+        End If
+
+    End Sub
+
+    Public Sub OnFoodMoveClick(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+
+        If TypeOf ItemListBox().SelectedItem Is Food Then
+            Dim dialog As New DeleteProfileForm(CType(ItemListBox().SelectedItem, Food), _settingsXml)
+            dialog.ShowDialog()
+            dialog.Dispose()
+        End If
+
+    End Sub
+
+    Public Sub OnCategoryOrderClick(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+
+        Dim dialog As New MealOrderForm(_settingsXml)
+        dialog.ShowDialog()
+        dialog.Dispose()
+
+    End Sub
+
+    ''' <summary>
+    ''' Saves the recipe of the tab under its name once its quantity is given; a recipe of that name
+    ''' in the food file is replaced by it. Without a valid licence, as in CatalogForm, a recipe is
+    ''' saved only while the food file holds none.
+    ''' </summary>
+    Public Sub OnMealSaveClick(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+
+        If Not HardwareIdentity.IsLicenseValid() AndAlso FoodDataStore.LoadRecipes(_settingsXml).Count > 0 Then
+            MessageBox.Show(ResourceStrings.GetString(1875660896), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        ElseIf _cacheState IsNot Nothing Then
+            If _activityMode = StringResources.BooleanFlags.Disabled Then _cacheState.Name = _textBoxNomRecette.Text
+            Dim quantite As New DecimalValueForm(_cacheState)
+            quantite.ShowDialog()
+            If Not quantite.WasCancelled() Then
+                If FoodDataStore.RecipeExists(_cacheState.Name, _settingsXml) Then FoodDataStore.RemoveRecipe(_cacheState.Name, DataFolder, _settingsXml)
+                FoodDataStore.AddRecipe(_cacheState, _settingsXml)
+                _comboBoxSearch.Items.Clear()
+                _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())
+            End If
         End If
 
     End Sub
@@ -434,6 +502,10 @@ Partial Class MainForm2
 
         Dim catalogWindow As New CatalogForm(_itemNames, _settingsXml)
         catalogWindow.ShowDialog()
+        catalogWindow.Dispose()
+        ' A recipe saved there joins the recipe tab's list.
+        _comboBoxSearch.Items.Clear()
+        _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())
 
     End Sub
 
@@ -729,9 +801,9 @@ Partial Class MainForm2
 
     Public Sub OnMealEditorClick(ByVal e As Object, ByVal [as] As EventArgs)
 
-        If ItemListBox().SelectedIndex > -1 Then
+        If _comboBoxSearch.SelectedIndex > -1 Then
             Dim editor As EditValueDialog
-            Dim selectedCatalog As Catalog = CType(ItemListBox().SelectedItem, Catalog)
+            Dim selectedCatalog As Catalog = CType(_comboBoxSearch.SelectedItem, Catalog)
             editor = New EditValueDialog(selectedCatalog, _settingsXml)
             editor.ShowDialog()
             ' Clearing the items also drops the combo's selection. RefreshMealList therefore binds
@@ -767,8 +839,17 @@ Partial Class MainForm2
     Public Sub ShowListPreview()
 
         If TypeOf ItemListBox.SelectedItem Is Food Then
-            Dim allocation As New AllocationForm(CType(ItemListBox.SelectedItem, Food), DataDocument, _archiveDocument)
+            Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
+            Dim allocation As AllocationForm
+            ' A food of the recipes category is a recipe: the window takes it whole, with the import
+            ' button that composes it from the catalogue.
+            If aliment.Category.Equals(ResourceStrings.GetString(1875664127)) Then
+                allocation = New AllocationForm(FoodDataStore.LoadRecipe(aliment.Name, _settingsXml), DataDocument, _archiveDocument, _itemNames, _settingsXml)
+            Else
+                allocation = New AllocationForm(aliment, DataDocument, _archiveDocument)
+            End If
             allocation.ShowDialog()
+            allocation.Dispose()
         End If
 
     End Sub
@@ -779,14 +860,15 @@ Partial Class MainForm2
     ''' </summary>
     Public Sub DeleteSelectedItem()
 
-        If TypeOf ItemListBox.SelectedItem Is Food Then
+        If TypeOf ItemListBox.SelectedItem Is Food AndAlso Not CType(ItemListBox.SelectedItem, Food).Category.Equals(ResourceStrings.GetString(1875664127)) Then
             Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
             If Not aliment.Category.Equals(ResourceStrings.GetString(1875658353)) AndAlso FoodDataStore.RemoveFood(aliment, DataFolder, _settingsXml) Then
                 ItemListBox.Items.Remove(aliment)
             End If
-        ElseIf TypeOf ItemListBox.SelectedItem Is Catalog Then
-            Dim repas As Catalog = CType(ItemListBox.SelectedItem, Catalog)
-            If FoodDataStore.RemoveRecipe(repas.Name, DataFolder, _settingsXml) Then
+        ElseIf TypeOf ItemListBox.SelectedItem Is Catalog OrElse TypeOf ItemListBox.SelectedItem Is Food Then
+            ' A recipe, listed as a Catalog or as a food of the recipes category, goes by its name.
+            Dim repas As Object = ItemListBox.SelectedItem
+            If FoodDataStore.RemoveRecipe(repas.ToString(), DataFolder, _settingsXml) Then
                 ItemListBox.Items.Remove(repas)
                 _comboBoxSearch.Items.Clear()
                 _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())

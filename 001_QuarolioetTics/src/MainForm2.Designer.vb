@@ -119,6 +119,7 @@ Partial Class MainForm2
         Me._contextMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemEdit = New System.Windows.Forms.ToolStripMenuItem()
         Me._deleteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemSort = New System.Windows.Forms.ToolStripMenuItem()
         Me.PictureNutrients = New System.Windows.Forms.PictureBox()
         Me._panelSide = New System.Windows.Forms.Panel()
         CalorieLabel = New System.Windows.Forms.Label()
@@ -200,6 +201,7 @@ Partial Class MainForm2
         Me.DeleteButton = New System.Windows.Forms.ToolStripButton()
         Me._toolStripButton1 = New System.Windows.Forms.ToolStripButton()
         Me._toolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me._toolStripButton3 = New System.Windows.Forms.ToolStripButton()
         Me._buttonAddFood = New System.Windows.Forms.Button()
         Me.TabPageStats = New System.Windows.Forms.TabPage()
         Me._layoutStats = New System.Windows.Forms.TableLayoutPanel()
@@ -964,6 +966,7 @@ Partial Class MainForm2
         Me.PictureMacros.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.PictureMacros.TabStop = False
         Me.PictureMacros.Visible = False
+        AddHandler Me.PictureMacros.Click, AddressOf Me.OnClearListClick
         '
         '_layoutBlockTwo
         '
@@ -993,7 +996,7 @@ Partial Class MainForm2
         '
         'ItemContextMenu
         '
-        Me.ItemContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._deleteEntryMenuItem, Me._copyMenuItem, Me._editMenuItem, Me._menuItemTags, Me._contextMenuItem, Me._menuItemEdit, Me._deleteMenuItem})
+        Me.ItemContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._deleteEntryMenuItem, Me._copyMenuItem, Me._editMenuItem, Me._menuItemTags, Me._contextMenuItem, Me._menuItemEdit, Me._deleteMenuItem, Me._menuItemSort})
         Me.ItemContextMenu.Name = "ItemContextMenu"
         AddHandler Me.ItemContextMenu.Opening, AddressOf Me.UpdateMenuState
         '
@@ -1011,12 +1014,14 @@ Partial Class MainForm2
         '_editMenuItem
         '
         Me._editMenuItem.Name = "_editMenuItem"
-        Me._editMenuItem.Text = "_editMenuItem"
+        Me._editMenuItem.Text = "OnFoodEditorClick"
+        AddHandler Me._editMenuItem.Click, AddressOf Me.OnFoodEditorClick
         '
         '_menuItemTags
         '
         Me._menuItemTags.Name = "_menuItemTags"
-        Me._menuItemTags.Text = "_menuItemTags"
+        Me._menuItemTags.Text = "OnFoodMoveClick"
+        AddHandler Me._menuItemTags.Click, AddressOf Me.OnFoodMoveClick
         '
         '_contextMenuItem
         '
@@ -1027,8 +1032,7 @@ Partial Class MainForm2
         '_menuItemEdit
         '
         Me._menuItemEdit.Name = "_menuItemEdit"
-        Me._menuItemEdit.Text = "OnMealEditorClick"
-        AddHandler Me._menuItemEdit.Click, AddressOf Me.OnMealEditorClick
+        Me._menuItemEdit.Text = "_menuItemEdit"
         '
         '_deleteMenuItem
         '
@@ -1036,6 +1040,12 @@ Partial Class MainForm2
         Me._deleteMenuItem.Text = "OnDeleteRepasTypeClick"
         Me._deleteMenuItem.Visible = False
         AddHandler Me._deleteMenuItem.Click, AddressOf Me.OnDeleteRepasTypeClick
+        '
+        '_menuItemSort
+        '
+        Me._menuItemSort.Name = "_menuItemSort"
+        Me._menuItemSort.Text = "OnCategoryOrderClick"
+        AddHandler Me._menuItemSort.Click, AddressOf Me.OnCategoryOrderClick
         '
         'PictureNutrients
         '
@@ -1047,6 +1057,7 @@ Partial Class MainForm2
         Me.PictureNutrients.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.PictureNutrients.TabStop = False
         Me.PictureNutrients.Visible = False
+        AddHandler Me.PictureNutrients.Click, AddressOf Me.OnClearListClick
         '
         '_panelSide
         '
@@ -1688,6 +1699,7 @@ Partial Class MainForm2
         Me._filterToggleAll.Name = "_filterToggleAll"
         Me._filterToggleAll.TabIndex = 0
         Me._filterToggleAll.Text = "_filterToggleAll"
+        AddHandler Me._filterToggleAll.Click, AddressOf Me.OnFilterToggleChanged
         '
         '_filterToggle
         '
@@ -1728,6 +1740,7 @@ Partial Class MainForm2
         Me._pictureLogo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me._pictureLogo.TabStop = False
         Me._pictureLogo.Visible = False
+        AddHandler Me._pictureLogo.Click, AddressOf Me.OnMealEditorClick
         '
         'FoodGrid
         '
@@ -1764,7 +1777,7 @@ Partial Class MainForm2
         '
         Me._toolStrip1.Dock = System.Windows.Forms.DockStyle.Fill
         Me._toolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me._toolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.EditButton, Me.DeleteButton, Me._toolStripButton1, Me._toolStripButton2})
+        Me._toolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.EditButton, Me.DeleteButton, Me._toolStripButton1, Me._toolStripButton2, Me._toolStripButton3})
         Me._toolStrip1.Name = "_toolStrip1"
         Me._toolStrip1.TabIndex = 0
         '
@@ -1797,6 +1810,12 @@ Partial Class MainForm2
         Me._toolStripButton2.Name = "_toolStripButton2"
         Me._toolStripButton2.Text = "OnMealExportClick"
         AddHandler Me._toolStripButton2.Click, AddressOf Me.OnMealExportClick
+        '
+        '_toolStripButton3
+        '
+        Me._toolStripButton3.Name = "_toolStripButton3"
+        Me._toolStripButton3.Text = "OnMealSaveClick"
+        AddHandler Me._toolStripButton3.Click, AddressOf Me.OnMealSaveClick
         '
         '_buttonAddFood
         '

@@ -32,15 +32,15 @@ Friend Class PageCatalogForm
         ' Only the three columns below are shown, each bound through DataPropertyName.
         PageGrid.AutoGenerateColumns = False
         Dim ColonneElement As New DataGridViewTextBoxColumn()
-        ColonneElement.DataPropertyName = "Element"
+        ColonneElement.DataPropertyName = ResourceStrings.GetString(1875658226)
         ColonneElement.Name = "IdColonne"
         PageGrid.Columns.Add(ColonneElement)
         Dim ColonneType As New DataGridViewTextBoxColumn()
-        ColonneType.DataPropertyName = "TypeControle"
+        ColonneType.DataPropertyName = ResourceStrings.GetString(1875658281)
         ColonneType.Name = "IdQuantite"
         PageGrid.Columns.Add(ColonneType)
         Dim ColonneQuantite As New DataGridViewTextBoxColumn()
-        ColonneQuantite.DataPropertyName = "Quantite"
+        ColonneQuantite.DataPropertyName = ResourceStrings.GetString(1875658116)
         ColonneQuantite.Name = "IdControle"
         PageGrid.Columns.Add(ColonneQuantite)
         AddHandler Champ_Recherche1.OnRecherche, AddressOf ApplySearch
@@ -76,40 +76,40 @@ Friend Class PageCatalogForm
             Else
                 TableLayoutPanel7.ColumnStyles(1).Width = 30
                 Dim Index As Integer = 0
-                ' The path is built from the selected batch name, so that name must be a valid XML
-                ' element name, and a Controles node must exist under Calendrier_Histo for it. The
-                ' array gets one slot per child node, and every child must be an element.
-                Dim Ps(Me._DocumentXml.DocumentElement.SelectSingleNode("Calendrier_Histo/" & listBox6.SelectedItem.ToString & "/Controles").ChildNodes.Count - 1) As Object
-                ' For this one batch name, the element label comes from the "Element" attribute.
+                ' The path is built from the selected category name, so a category with that name
+                ' must exist in the food file. The array gets one slot per child node, and every
+                ' child must be an element.
+                Dim Ps(Me._DocumentXml.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & listBox6.SelectedItem.ToString & ResourceStrings.GetString(1875658483)).ChildNodes.Count - 1) As Object
+                ' For the recipes category, the food name comes from the name attribute.
                 ' For all others it comes from the node's inner text.
                 If listBox6.SelectedItem.ToString.Equals(ResourceStrings.GetString(1875664127)) Then
-                    For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode("Calendrier_Histo/" & listBox6.SelectedItem.ToString & "/Controles").ChildNodes
+                    For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & listBox6.SelectedItem.ToString & ResourceStrings.GetString(1875658483)).ChildNodes
                         Dim NouvelElement As New Food()
                         With NouvelElement
-                            .Name = Noeud.GetAttribute("Element")
-                            .Calories = CInt(Noeud.GetAttribute("Quantite"))
+                            .Name = Noeud.GetAttribute(ResourceStrings.GetString(1875658226))
+                            .Calories = CInt(Noeud.GetAttribute(ResourceStrings.GetString(1875658116)))
                             .Proteins = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735)))
-                            .Carbohydrates = CSng(Noeud.GetAttribute("Alerte"))
-                            .Lipids = CSng(Noeud.GetAttribute("login"))
+                            .Carbohydrates = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658745)))
+                            .Lipids = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658635)))
                             ' GetAttribute returns an empty string when the attribute is absent,
-                            ' so a missing or empty uncertainty becomes 0. The other numeric
+                            ' so a missing or empty portion weight becomes 0. The other numeric
                             ' attributes have no such fallback.
-                            .Weight = If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude")))
+                            .Weight = If(Noeud.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658412))))
                             .Category = listBox6.SelectedItem.ToString
                         End With
                         Ps(Index) = NouvelElement
                         Index += 1
                     Next
                 Else
-                    For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode("Calendrier_Histo/" & listBox6.SelectedItem.ToString & "/Controles").ChildNodes
+                    For Each Noeud As XmlElement In _DocumentXml.DocumentElement.SelectSingleNode(ResourceStrings.GetString(1875658463) & listBox6.SelectedItem.ToString & ResourceStrings.GetString(1875658483)).ChildNodes
                         Dim NouvelElement As New Food()
                         With NouvelElement
                             .Name = Noeud.InnerText
-                            .Calories = CInt(Noeud.GetAttribute("Quantite"))
+                            .Calories = CInt(Noeud.GetAttribute(ResourceStrings.GetString(1875658116)))
                             .Proteins = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658735)))
-                            .Carbohydrates = CSng(Noeud.GetAttribute("Alerte"))
-                            .Lipids = CSng(Noeud.GetAttribute("login"))
-                            .Weight = If(Noeud.GetAttribute("incertitude").Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute("incertitude")))
+                            .Carbohydrates = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658745)))
+                            .Lipids = CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658635)))
+                            .Weight = If(Noeud.GetAttribute(ResourceStrings.GetString(1875658412)).Equals(String.Empty), 0.0F, CSng(Noeud.GetAttribute(ResourceStrings.GetString(1875658412))))
                             .Category = listBox6.SelectedItem.ToString
                         End With
                         Ps(Index) = NouvelElement
@@ -214,6 +214,7 @@ Friend Class PageCatalogForm
             Dim Selection As Food = DirectCast(listBox6.SelectedItem, Food)
             Fenetre = New PieSplitForm(Selection, _TamponControle)
             Fenetre.ShowDialog()
+            Fenetre.Dispose()
             UpdateSummary()
         End If
 

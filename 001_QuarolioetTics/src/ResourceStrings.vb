@@ -44,6 +44,12 @@ Friend NotInheritable Class ResourceStrings
 	Shared Sub New()
 		Values.Add(1875671137, "[" & GetString(1875662820) & "]" & vbCrLf & GetString(1875657658) & "=")
 		Values.Add(1875671162, vbCrLf & GetString(1875658134) & "=")
+		' MealOrderForm.vb:92 loads it as the empty food file whose root the categories are appended to: the root element
+		' the data files are made with (DietXmlStore.vb:30).
+		Values.Add(1875680840, "<" & GetString(1875658705) & "/>")
+		' MainForm2.6.vb:461,480 give it to SaveFileDialog.Filter, which needs a description and a pattern: the CSV files
+		' CsvSerializer writes, the description being the id's placeholder.
+		Values.Add(1875703678, "R1875703678|*.csv")
 	End Sub
 
 	Private Sub New()

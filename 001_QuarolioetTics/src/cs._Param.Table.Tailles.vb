@@ -32,7 +32,7 @@ Partial Friend NotInheritable Class DecimalValueForm 'classe apres réglage des 
 
     Public Sub OnValueKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Decimal Then
-            SendKeys.Send("€")
+            SendKeys.Send(ResourceStrings.GetString(1875657148))
             e.SuppressKeyPress = True
         End If
     End Sub
