@@ -26,7 +26,7 @@ Public Class ProfileTests
 	End Sub
 
 	''' <summary>Answers the next message boxes, in order, as the user would click.</summary>
-	Private Shared Function Answer(ByVal ParamArray answers As DialogResult()) As Timer
+	Friend Shared Function Answer(ByVal ParamArray answers As DialogResult()) As Timer
 		Dim pending As New Queue(Of DialogResult)(answers)
 		Dim clock As New Timer With {.Interval = 50}
 		AddHandler clock.Tick, Sub()
@@ -45,7 +45,7 @@ Public Class ProfileTests
 	End Function
 
 	''' <summary>Saves a profile through the wizard; the success box is closed without OK, so the program stays.</summary>
-	Private Sub CreateProfile(ByVal name As String)
+	Friend Shared Sub CreateProfile(ByVal name As String)
 		Using wizard As New MainForm(), clock = Answer(DialogResult.Cancel)
 			wizard.OnFormLoad(Nothing, EventArgs.Empty)
 			WizardTests.Field(Of Control)(wizard, "txtName").Text = name

@@ -20,13 +20,13 @@ Friend NotInheritable Class AboutForm
                 ' browser is started directly, and a failure there is not caught.
                 Process.Start("https://depot.example/projet/Quarolio_Dev")
             Catch
-                Process.Start("iexplore.exe", "https://depot.example/projet/Quarolio_Dev")
+                Process.Start(ResourceStrings.GetString(1875659703), "https://depot.example/projet/Quarolio_Dev")
             End Try
         Else
             Try
                 Process.Start("https://depot.example/projet/Quarolio_Dev")
             Catch
-                Process.Start("iexplore.exe", "https://depot.example/projet/Quarolio_Dev")
+                Process.Start(ResourceStrings.GetString(1875659703), "https://depot.example/projet/Quarolio_Dev")
             End Try
         End If
     End Sub

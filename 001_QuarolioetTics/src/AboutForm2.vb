@@ -11,13 +11,13 @@ Partial Friend NotInheritable Class AboutForm2
     End Sub
 
     Public Sub OpenSiteLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        ' Starting the address lets the shell pick the default browser. If that throws, Internet
-        ' Explorer is started with the same address, and a failure there leaves the handler
-        ' uncaught.
+        ' Starting the address lets the shell pick the default browser. If that throws, the browser
+        ' program 1875659703 is started with the same address, and a failure there leaves the
+        ' handler uncaught.
         Try
             Process.Start("http://www.iut.univ-paris8.fr/index.php/etudes/licence-professionnelle")
         Catch
-            Process.Start("IExplore.exe", "http://www.iut.univ-paris8.fr/index.php/etudes/licence-professionnelle")
+            Process.Start(ResourceStrings.GetString(1875659703), "http://www.iut.univ-paris8.fr/index.php/etudes/licence-professionnelle")
         End Try
     End Sub
     ''' <summary>
@@ -27,7 +27,7 @@ Partial Friend NotInheritable Class AboutForm2
         Try
             Process.Start("https://plus.social.example/profile/about")
         Catch
-            Process.Start("IExplore.exe", "https://plus.social.example/profile/about")
+            Process.Start(ResourceStrings.GetString(1875659703), "https://plus.social.example/profile/about")
         End Try
     End Sub
 
@@ -35,7 +35,7 @@ Partial Friend NotInheritable Class AboutForm2
         Try
             Process.Start("https://social.example/apppage")
         Catch
-            Process.Start("IExplore.exe", "https://social.example/apppage")
+            Process.Start(ResourceStrings.GetString(1875659703), "https://social.example/apppage")
         End Try
     End Sub
 
@@ -43,14 +43,14 @@ Partial Friend NotInheritable Class AboutForm2
         Try
             Process.Start("https://social.example/profile/louis.moreau")
         Catch
-            Process.Start("IExplore.exe", "https://social.example/profile/louis.moreau")
+            Process.Start(ResourceStrings.GetString(1875659703), "https://social.example/profile/louis.moreau")
         End Try
     End Sub
     Public Sub OpenLargeIcon(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Process.Start("https://social.example/profile/marc.dubois")
         Catch
-            Process.Start("IExplore.exe", "https://social.example/profile/marc.dubois")
+            Process.Start(ResourceStrings.GetString(1875659703), "https://social.example/profile/marc.dubois")
         End Try
     End Sub
 End Class

@@ -487,38 +487,46 @@ Partial Friend NotInheritable Class MainForm2
         _helpProvider.HelpNamespace = DataFolder & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875643298)
 
         ' The update check runs on a background thread so the form load is not delayed.
-        ' IsBackground lets the process exit without waiting for it.
-        Dim ThreadVersion As New Thread(New ThreadStart(AddressOf PromptUpdateOnSchedule))
+        ' IsBackground lets the process exit without waiting for it. The thread gets the title's
+        ' version here, as it may not read the window itself.
+        Dim ThreadVersion As New Thread(New ParameterizedThreadStart(AddressOf PromptUpdateOnSchedule))
 
         ThreadVersion.IsBackground = True
-        ThreadVersion.Start()
+        ThreadVersion.Start(Strings.Right(Me.Text, 5))
 
     End Sub
 
 
-    Private Sub PromptUpdateOnSchedule()
+    Private Sub PromptUpdateOnSchedule(ByVal version As Object)
         Dim response As Integer
 
         ' The remote check runs only on the 1st, 10th, 20th and 27th of the month.
         If DateTime.Today.Day = 1 OrElse DateTime.Today.Day = 10 OrElse DateTime.Today.Day = 20 OrElse DateTime.Today.Day = 27 Then
             ' The version sent is the last five characters of the title, which OnFormLoad ends
             ' with the product version.
-            If (RemoteClient.CompareRemoteText(Strings.Right(Me.Text, 5))) Then
-                response = _
-                    MessageBox.Show(ResourceStrings.GetString(1875701614), ResourceStrings.GetString(1875662761), MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
-                                    MessageBoxDefaultButton.Button1)
-                If response = DialogResult.Yes Then
-                    Try
-                        Process.Start(ResourceStrings.GetString(1875701558) & Strings.Right(Me.Text, 5))
+            If (RemoteClient.CompareRemoteText(CStr(version))) Then
+                ' The question is asked on the window's thread. A window closed while the server
+                ' answered asks nothing.
+                Try
+                    BeginInvoke(New MethodInvoker(Sub()
+                        response = _
+                            MessageBox.Show(ResourceStrings.GetString(1875701614), ResourceStrings.GetString(1875662761), MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+                                            MessageBoxDefaultButton.Button1)
+                        If response = DialogResult.Yes Then
+                            Try
+                                Process.Start(ResourceStrings.GetString(1875701558) & Strings.Right(Me.Text, 5))
 
-                    Catch Opps As Exception
+                            Catch Opps As Exception
 
-                        ' If the address cannot be opened directly, the resource executable is
-                        ' started with the address as its argument.
-                        Process.Start(ResourceStrings.GetString(1875659703), ResourceStrings.GetString(1875701558) & Strings.Right(Me.Text, 5))
+                                ' If the address cannot be opened directly, the resource executable is
+                                ' started with the address as its argument.
+                                Process.Start(ResourceStrings.GetString(1875659703), ResourceStrings.GetString(1875701558) & Strings.Right(Me.Text, 5))
 
-                    End Try
-                End If
+                            End Try
+                        End If
+                    End Sub))
+                Catch closed As InvalidOperationException
+                End Try
             End If
         End If
 
@@ -532,7 +540,13 @@ Partial Friend NotInheritable Class MainForm2
             Process.Start(Path.GetDirectoryName(Application.ExecutablePath) & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875643298))
 
         Catch Opps As Exception
-            MessageBox.Show(ResourceStrings.GetString(1875701468), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ' Where the shell cannot open a file (Mono), the program 1875659703 opens it, as for the
+            ' online help; the error shows when that fails too.
+            Try
+                Process.Start(ResourceStrings.GetString(1875659703), Path.GetDirectoryName(Application.ExecutablePath) & Path.DirectorySeparatorChar & ResourceStrings.GetString(1875643298))
+            Catch
+                MessageBox.Show(ResourceStrings.GetString(1875701468), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End Try
         End Try
     End Sub
 

@@ -843,7 +843,12 @@ Partial Class MainForm2
 
     Public Sub OnWebsiteClick(ByVal e As Object, ByVal [as] As EventArgs)
 
-        Process.Start(ResourceStrings.GetString(1875704226))
+        ' Where the shell cannot open an address (Mono), the program 1875659703 opens it, as for the help.
+        Try
+            Process.Start(ResourceStrings.GetString(1875704226))
+        Catch
+            Process.Start(ResourceStrings.GetString(1875659703), ResourceStrings.GetString(1875704226))
+        End Try
 
     End Sub
 

@@ -80,7 +80,8 @@ Partial Friend NotInheritable Class WeightListForm : Inherits System.Windows.For
                 End If
             Next
 
-            Me_Remplir_Liste(_listClass)
+            ' The list is filled on the window's thread.
+            Me.Invoke(New Action(Of List(Of DiaryEntry))(AddressOf Me_Remplir_Liste), _listClass)
             Cursor.Current = Cursors.Arrow
 
         Catch ex As Exception
