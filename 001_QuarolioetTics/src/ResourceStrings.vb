@@ -37,11 +37,11 @@ Friend NotInheritable Class ResourceStrings
 		{1875657140, "0"},             ' MainForm.vb:287,370 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
 		{1875671044, "1"},             ' MainForm.vb:289,372 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
 		{1875700906, "2"},             ' MainForm2.3.vb:272 writes it as the Message11 default that the next opening reads with CDbl (line 275)
-		{1875683045, OnServer(1875683045)},    ' RemoteClient.vb:30, the version text the update checks compare (MainForm2.3.vb:505,547)
-		{1875701558, OnServer(1875701558)},    ' MainForm2.3.vb:512,550, the download page opened for a new version (address prefix)
-		{1875701381, OnServer(1875701381)},    ' MainForm2.3.vb:561, the version page opened when up to date (address prefix)
+		{1875683045, OnServer(1875683045)},    ' RemoteClient.vb:30, the version text the update checks compare (MainForm2.3.vb:507,561)
+		{1875701558, OnServer(1875701558)},    ' MainForm2.3.vb:517,564, the download page opened for a new version (address prefix)
+		{1875701381, OnServer(1875701381)},    ' MainForm2.3.vb:575, the version page opened when up to date (address prefix)
 		{1875659654, OnServer(1875659654)},    ' MainForm2.6.vb:281,283, the online help page
-		{1875704226, OnServer(1875704226)},    ' MainForm2.6.vb:846, the web-site page of the main window's menu
+		{1875704226, OnServer(1875704226)},    ' MainForm2.6.vb:848,850, the web-site page of the main window's menu
 		{1875651775, OnServer(1875651775)}     ' WeightListForm.vb:30, the activity list to download
 	}
 
