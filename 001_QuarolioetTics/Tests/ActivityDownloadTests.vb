@@ -13,6 +13,7 @@ Public Class ActivityDownloadTests
 	End Sub
 
 	Public Overrides Sub Dispose()
+		Control.CheckForIllegalCrossThreadCalls = False
 		MainForm2.DataFolder = _dataFolder
 		MainForm2.CurrentUser = _user
 		MyBase.Dispose()
@@ -33,9 +34,13 @@ Public Class ActivityDownloadTests
 		End Using
 	End Sub
 
-	''' <summary>The refresh lists the published activities that the local list lacks, with their values.</summary>
+	''' <summary>
+	''' The refresh lists the published activities that the local list lacks, with their values. The list is filled on
+	''' the window's thread: a window touched from the download's thread throws here, and nothing is listed.
+	''' </summary>
 	<Fact>
 	Public Sub TheDownloadListsThePublishedActivitiesNotYetLocal()
+		Control.CheckForIllegalCrossThreadCalls = True
 		FoodDataStore.AddDiaryEntryToFile(New DiaryEntry With {.Name = "marche", .Calories = 250})
 		Dim site = Path.Combine(Dossier, "site")
 		Directory.CreateDirectory(site)
