@@ -31,11 +31,11 @@ Friend Class ActivityEntryForm
 
 
     Public Sub SaveActivity(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim moment As String = "Moment exact : " + vbNewLine + "(Vous pourrez préciser une heure ultérieurement en modifiant l’activité. )"
+        Dim moment As String = ResourceStrings.GetString(1875662820)
         Dim choix_moment_exact As String = StringResources.MessageStrings.Message02
         Dim centre_defaut_bis As String = String.Empty
         Dim centre_defaut As Integer
-        Call IniFile.ReadIniValue(moment, choix_moment_exact, centre_defaut_bis, centre_defaut, MainForm2.DataFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & "\parametres.xml")
+        Call IniFile.ReadIniValue(moment, choix_moment_exact, centre_defaut_bis, centre_defaut, MainForm2.DataFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         If Checkbox_multijour.Checked = True Then
 
             If comboBox_multijour.SelectedIndex < 0 Then
@@ -68,8 +68,8 @@ Friend Class ActivityEntryForm
                     DietXmlStore.xmlMettreValeurParDefaut(dateplusdiff.ToShortDateString, xmldoc)
 
 
-                    ' Example: 60 g entered, quantite 2 and centre_defaut 15 give 60 × 2 × 15 / 30
-                    ' = 60. CInt rounds halves to even.
+                    ' centre_defaut is the user's current weight from the profile. Example: 60 entered,
+                    ' quantite 2 and a weight of 15 give 60 × 2 × 15 / 30 = 60. CInt rounds halves to even.
                     Dim aliments_bolus As Integer = CInt(Convert.ToSingle(NumericUpDownBorder1.Value) * quantite * centre_defaut / 30)
 
                     Dim excell = DietXmlStore.xmlTraverser(xmldoc, dateplusdiff)

@@ -72,10 +72,10 @@ Friend NotInheritable Class ActivityEntryForm2
             aliment_To_Add.Kind = String.Empty ' Aucune images
 
             ' Vérifier l'unite de quantité du client.
-            If MainForm2.CurrentUser.unitePoids.Equals(VariablesGlobales.kgl) Then
-                ' For the kgl unit the value is scaled by the pound value of one kilogram, then
+            If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
+                ' For the pound unit the value is scaled by the pound value of one kilogram, then
                 ' rounded to one decimal.
-                aliment_To_Add.Calories = Math.Round(((cal_Q_Approx / unite_cal) * Utilities.KilogramsToPounds(1)), 1) ' Si le client utilise les kg, appliquer le facteur de conversion en livres.
+                aliment_To_Add.Calories = Math.Round(((cal_Q_Approx / unite_cal) * Utilities.KilogramsToPounds(1)), 1) ' Si le client utilise les livres, appliquer le facteur de conversion en kg.
             Else
                 aliment_To_Add.Calories = Math.Round((cal_Q_Approx / unite_cal), 1)
             End If
@@ -251,6 +251,6 @@ Friend NotInheritable Class ActivityEntryForm2
     Public Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
         manage_.HookKeyDown(Me) ' Ajouter le form
         manage_.SetKeyTarget(btn_Ajouter)
-        manage_.AddEnterHandler(New EnterKeyListener.EnterKeyHandler(AddressOf AfficheractCal_Q_Approx))
+        manage_.AddEnterHandler(New EnterKeyListener.EnterKeyHandler(AddressOf SaveEntry))
     End Sub
 End Class

@@ -42,7 +42,7 @@ Friend NotInheritable Class DateRangeDialog
     Public Sub DialogLoaded(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The end date defaults to tomorrow, so a start of today passes the check.
-        aDateTimePicker.Text = DateTime.Today.AddDays(1)
+        aDateTimePicker.Value = DateTime.Today.AddDays(1)
         _formsTailler.HookKeyDown(Me)
         _formsTailler.SetKeyTarget(Me.AjouterButtonPeriode)
         _formsTailler.AddEnterHandler(AddressOf OnConfirmClick)

@@ -15,13 +15,6 @@ Public Module Variables
 End Module
 
 ''' <summary>
-''' The kilogram weight unit.
-''' </summary>
-Public Module VariablesGlobales
-    Public ReadOnly kgl As String = ResourceStrings.GetString(1875665817)
-End Module
-
-''' <summary>
 ''' The profile INI section, where the current weight the activity calories are scaled by is kept.
 ''' </summary>
 Public Module ResourcesNames

@@ -202,6 +202,28 @@ Partial Friend NotInheritable Class MainForm2
         fenetre.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' Logs the activity double-clicked in the catalogue for the day shown (ActivityEntryForm).
+    ''' </summary>
+    Public Sub OpenActivityDialog(ByVal sender As Object, ByVal e As EventArgs)
+        If WeightList.SelectedIndex > -1 Then
+            Dim fenetre As New ActivityEntryForm(CType(WeightList.SelectedItem, DiaryEntry), DataDocument, _archiveDocument)
+            fenetre.ShowDialog()
+        End If
+    End Sub
+
+    Public Sub OpenNewActivityDialog(ByVal sender As Object, ByVal e As EventArgs)
+        Dim fenetre As New ActivityEntryForm2(DataDocument, _archiveDocument)
+        fenetre.ShowDialog()
+    End Sub
+
+    Public Sub OpenActivityValueDialog(ByVal sender As Object, ByVal e As EventArgs)
+        If WeightList.SelectedIndex > -1 Then
+            Dim fenetre As New WeightForm(CType(WeightList.SelectedItem, DiaryEntry))
+            fenetre.ShowDialog()
+        End If
+    End Sub
+
     Public Sub SaveTree(ByVal sender As Object, ByVal e As EventArgs)
         If NoteTree.SelectedNode IsNot Nothing Then
             Dim noeud As TreeNode

@@ -525,6 +525,20 @@ Partial Class MainForm2
 
     End Sub
 
+    Public Sub OnNewWeightClick(ByVal e As System.Object, ByVal [as] As EventArgs)
+
+        Dim weightWindow As New WeightEntryForm()
+        weightWindow.ShowDialog()
+
+    End Sub
+
+    Public Sub OnBmiClick(ByVal e As System.Object, ByVal [as] As EventArgs)
+
+        Dim bmiWindow As New BmiChartForm()
+        bmiWindow.ShowDialog()
+
+    End Sub
+
     Public Sub OnPieFilterChanged(ByVal e As System.Object, ByVal [as] As EventArgs)
 
         If _chartTypeBox.SelectedIndex = 0 Then
@@ -586,6 +600,10 @@ Partial Class MainForm2
         maxY = Math.Min(SystemInformation.VirtualScreen.Height - Me.Size.Height, maxY)
 
         IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message26, maxX & ResourceStrings.GetString(1875657148) & maxY, monChemin)
+
+        ' The day's activity list is shared and outlives this window: the next window binds its
+        ' own grid to it, so this grid lets go of it.
+        ActivityGrid.DataSource = Nothing
 
     End Sub
 

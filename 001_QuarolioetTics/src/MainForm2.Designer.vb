@@ -133,6 +133,8 @@ Partial Class MainForm2
         Me._contextMenuFood = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me._menuItemTools = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemAdd = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemSave = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemSort = New System.Windows.Forms.ToolStripMenuItem()
         Me.ActivityGrid = New Composants.MyDataGridView()
         Me._layoutGridD = New System.Windows.Forms.TableLayoutPanel()
         Me._buttonPrevious = New System.Windows.Forms.Button()
@@ -148,6 +150,7 @@ Partial Class MainForm2
         Me._contextMenuCalendar = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me._menuItemOpen = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemRemove = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemCalendar = New System.Windows.Forms.ToolStripMenuItem()
         Me._tabPageWeekly = New System.Windows.Forms.TabPage()
         Me._layoutGridG = New System.Windows.Forms.TableLayoutPanel()
         Me._layoutGridH = New System.Windows.Forms.TableLayoutPanel()
@@ -1131,10 +1134,11 @@ Partial Class MainForm2
         WeightList.IntegralHeight = False
         WeightList.Name = "WeightList"
         WeightList.TabIndex = 1
+        AddHandler WeightList.MouseDoubleClick, AddressOf Me.OpenActivityDialog
         '
         '_contextMenuFood
         '
-        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd})
+        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd, Me._menuItemSave, Me._menuItemSort})
         Me._contextMenuFood.Name = "_contextMenuFood"
         AddHandler Me._contextMenuFood.Opening, AddressOf Me.UpdateToggleText
         '
@@ -1149,6 +1153,18 @@ Partial Class MainForm2
         Me._menuItemAdd.Name = "_menuItemAdd"
         Me._menuItemAdd.Text = "OpenUserDialog"
         AddHandler Me._menuItemAdd.Click, AddressOf Me.OpenUserDialog
+        '
+        '_menuItemSave
+        '
+        Me._menuItemSave.Name = "_menuItemSave"
+        Me._menuItemSave.Text = "OpenNewActivityDialog"
+        AddHandler Me._menuItemSave.Click, AddressOf Me.OpenNewActivityDialog
+        '
+        '_menuItemSort
+        '
+        Me._menuItemSort.Name = "_menuItemSort"
+        Me._menuItemSort.Text = "OpenActivityValueDialog"
+        AddHandler Me._menuItemSort.Click, AddressOf Me.OpenActivityValueDialog
         '
         'ActivityGrid
         '
@@ -1274,7 +1290,7 @@ Partial Class MainForm2
         '
         '_contextMenuCalendar
         '
-        Me._contextMenuCalendar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemOpen, Me._menuItemRemove})
+        Me._contextMenuCalendar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemOpen, Me._menuItemRemove, Me._menuItemCalendar})
         Me._contextMenuCalendar.Name = "_contextMenuCalendar"
         '
         '_menuItemOpen
@@ -1288,6 +1304,12 @@ Partial Class MainForm2
         Me._menuItemRemove.Name = "_menuItemRemove"
         Me._menuItemRemove.Text = "OnDeleteMealClick"
         AddHandler Me._menuItemRemove.Click, AddressOf Me.OnDeleteMealClick
+        '
+        '_menuItemCalendar
+        '
+        Me._menuItemCalendar.Name = "_menuItemCalendar"
+        Me._menuItemCalendar.Text = "OnNewWeightClick"
+        AddHandler Me._menuItemCalendar.Click, AddressOf Me.OnNewWeightClick
         '
         '_tabPageWeekly
         '
@@ -1984,6 +2006,7 @@ Partial Class MainForm2
         Me._label20.Location = New System.Drawing.Point(230, 40)
         Me._label20.Name = "_label20"
         Me._label20.Size = New System.Drawing.Size(80, 20)
+        AddHandler Me._label20.Click, AddressOf Me.OnBmiClick
         '
         '_labelMonth
         '

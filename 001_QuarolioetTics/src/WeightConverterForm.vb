@@ -7,9 +7,9 @@ Friend NotInheritable Class WeightConverterForm
         InitializeComponent()
         'récupérer le facteur de conversion
         Dim return_namelist As System.String = Nothing
-        IniFile.ReadIniValue("ConversionDesFormules", StringResources.MessageStrings.Message02, String.Empty, return_namelist, AppPaths.ApplicationFolder + System.IO.Path.DirectorySeparatorChar + MainForm2.CurrentUser.nom + "_formules.ini")
-        ' The stored value must convert to a Single. Every shown and saved weight is divided by
-        ' it.
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, return_namelist, AppPaths.ApplicationFolder + System.IO.Path.DirectorySeparatorChar + MainForm2.CurrentUser.nom + ResourceStrings.GetString(1875662838))
+        ' The factor is the user's current weight from the profile. Every shown and saved value
+        ' is divided by it.
         facteur_conversion = CSng(return_namelist)
         ' This fills the result label before the user changes any input.
         Coefficients()
@@ -20,9 +20,9 @@ Friend NotInheritable Class WeightConverterForm
 
     Public Sub AddEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim n As New DiaryEntry
-        n.Calories = _inputTextBox.Text
+        n.Name = _inputTextBox.Text
         n.Kind = ""
-        If MainForm2.CurrentUser.unitePoids.Equals("lbs") Then
+        If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
             ' The factor is applied before the pound conversion and before rounding to one
             ' decimal.
             n.Calories = CSng(Math.Round(poids / facteur_conversion * Utilities.KilogramsToPounds(1.0F), 1))

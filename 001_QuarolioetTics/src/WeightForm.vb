@@ -39,7 +39,7 @@ Friend NotInheritable Class WeightForm
 
         Dim x As String = Nothing
 
-        IniFile.ReadIniValue("POIDS", StringResources.MessageStrings.Message02, String.Empty, x, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ".ini")
+        IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, x, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
         ' The value read must parse as a number, or CSng throws and the dialog is never built.
         mfloat_CoeffPoids = CSng(x)
 
@@ -77,10 +77,10 @@ Friend NotInheritable Class WeightForm
         ValeurStocker.Name = mEntry.Name
         ValeurStocker.Kind = mEntry.Kind
 
-        If MainForm2.CurrentUser.unitePoids.Equals("Kg") Then
-            mEntry.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids * Utilities.KilogramsToPounds(1.0F), 1))
+        If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
+            ValeurStocker.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids * Utilities.KilogramsToPounds(1.0F), 1))
         Else
-            mEntry.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids, 1))
+            ValeurStocker.Calories = CSng(Math.Round(mFloatValPoids / mfloat_CoeffPoids, 1))
         End If
 
         mEntry.Calories = ValeurStocker.Calories

@@ -42,7 +42,7 @@ Friend NotInheritable Class WeightForm2
         'On place l'unité de poids choisie par l'utilisateur
         Label31.Text = MainForm2.CurrentUser.unitePoids
 
-        If MainForm2.CurrentUser.uniteTaille.Equals("Pouces") Then
+        If MainForm2.CurrentUser.uniteTaille.Equals(ResourceStrings.GetString(1875657040)) Then
             'L'utilisateur a choisi les pouces, on change donc l'unité des mensurations
             Label24.Text = "Po"
             Label25.Text = "Po"
@@ -80,7 +80,7 @@ Friend NotInheritable Class WeightForm2
             ' The history and info box are updated only when the first row is selected, whichever
             ' entry was edited.
             Case 0
-                IniFile.WriteIniValue("Poids", StringResources.MessageStrings.Message02, CStr(_personneAModifier.Poids), MainForm2.DataFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ".ini")
+                IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, CStr(_personneAModifier.Poids), MainForm2.DataFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
                 MainForm2.InfoBox.InfoText = CStr(_personneAModifier.Poids)
         End Select
 
