@@ -510,6 +510,8 @@ Partial Friend NotInheritable Class MainForm2
         ' The Finally makes sure the base Form is disposed even if a component throws while being
         ' disposed.
         Try
+            ' A window disposed without being closed lets go of the shared activity list too.
+            If disposing Then ActivityGrid.DataSource = Nothing
             ' _components may be Nothing when no component was registered in it, hence the check
             ' before disposing.
             If disposing AndAlso _components IsNot Nothing Then
