@@ -114,7 +114,7 @@ Public Class ActivityTests
 			Cliquer(Champ(Of PictureBox)(f, "PictureValider"))
 		End Sub)
 		Repondre()
-		Champ(Of ToolStripMenuItem)(Fenetre, "_menuItemSort").PerformClick()
+		Champ(Of ToolStripMenuItem)(Fenetre, "_menuItemCut").PerformClick()
 
 		ToutFait()
 		Assert.Equal({"Natation 3,5 " & R(1875658353), "Marche 3 "}, CatalogueLu())

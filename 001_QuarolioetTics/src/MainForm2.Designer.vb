@@ -135,7 +135,7 @@ Partial Class MainForm2
         Me._menuItemTools = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemAdd = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemSave = New System.Windows.Forms.ToolStripMenuItem()
-        Me._menuItemSort = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemCut = New System.Windows.Forms.ToolStripMenuItem()
         Me.ActivityGrid = New Composants.MyDataGridView()
         Me._layoutGridD = New System.Windows.Forms.TableLayoutPanel()
         Me._buttonPrevious = New System.Windows.Forms.Button()
@@ -1150,7 +1150,7 @@ Partial Class MainForm2
         '
         '_contextMenuFood
         '
-        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd, Me._menuItemSave, Me._menuItemSort})
+        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd, Me._menuItemSave, Me._menuItemCut})
         Me._contextMenuFood.Name = "_contextMenuFood"
         AddHandler Me._contextMenuFood.Opening, AddressOf Me.UpdateToggleText
         '
@@ -1172,11 +1172,11 @@ Partial Class MainForm2
         Me._menuItemSave.Text = "OpenNewActivityDialog"
         AddHandler Me._menuItemSave.Click, AddressOf Me.OpenNewActivityDialog
         '
-        '_menuItemSort
+        '_menuItemCut
         '
-        Me._menuItemSort.Name = "_menuItemSort"
-        Me._menuItemSort.Text = "OpenActivityValueDialog"
-        AddHandler Me._menuItemSort.Click, AddressOf Me.OpenActivityValueDialog
+        Me._menuItemCut.Name = "_menuItemCut"
+        Me._menuItemCut.Text = "OpenActivityValueDialog"
+        AddHandler Me._menuItemCut.Click, AddressOf Me.OpenActivityValueDialog
         '
         'ActivityGrid
         '
