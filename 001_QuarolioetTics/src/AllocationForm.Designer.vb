@@ -90,7 +90,7 @@ Partial Class AllocationForm
         Me.cbo_Recommander_Consommer.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cbo_Recommander_Consommer.ForeColor = System.Drawing.Color.Black
         Me.cbo_Recommander_Consommer.FormattingEnabled = True
-        Me.cbo_Recommander_Consommer.Items.AddRange(New Object() {"1billreal matin", "1collatijkh matin", "1reprdj saee 2", "1reprinty saa5r", "1reprlil t3chiyi", "1reprmour saee 2"})
+        Me.cbo_Recommander_Consommer.Items.AddRange(New Object() {StringResources.LabelStrings.LabelOne, StringResources.LabelStrings.LabelTwo, StringResources.LabelStrings.LabelThree, StringResources.LabelStrings.LabelFour, StringResources.LabelStrings.LabelFive, StringResources.LabelStrings.LabelSix})
         Me.cbo_Recommander_Consommer.Location = New System.Drawing.Point(171, 161)
         Me.cbo_Recommander_Consommer.Name = "cbo_Recommander_Consommer"
         Me.cbo_Recommander_Consommer.Size = New System.Drawing.Size(168, 24)

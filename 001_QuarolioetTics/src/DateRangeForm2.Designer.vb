@@ -64,7 +64,7 @@ Partial Class DateRangeForm2
         Me.lblA.Name = "lblA"
         Me.lblA.Size = New System.Drawing.Size(27, 23)
         Me.lblA.TabIndex = 3
-        Me.lblA.Text = "à"
+        Me.lblA.Text = "de"
         '
         'lblDe
         '
@@ -74,7 +74,7 @@ Partial Class DateRangeForm2
         Me.lblDe.Name = "lblDe"
         Me.lblDe.Size = New System.Drawing.Size(25, 23)
         Me.lblDe.TabIndex = 4
-        Me.lblDe.Text = "de"
+        Me.lblDe.Text = "à"
         '
         'DateRangeForm2
         '

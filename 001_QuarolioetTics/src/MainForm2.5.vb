@@ -184,6 +184,7 @@ Partial Friend NotInheritable Class MainForm2
                 ' noeud.Parent is the meal group, since group nodes are excluded above.
                 Dim fenetre As New DateRangeForm(noeud.Text, noeud.Parent.Text, DataDocument, _archiveDocument)
                 fenetre.ShowDialog()
+                fenetre.Dispose()
             End If
         End If
     End Sub
@@ -420,6 +421,7 @@ Partial Friend NotInheritable Class MainForm2
             End If
             fenetre = New DateShiftDialog(noeud, DataDocument, _archiveDocument)
             fenetre.ShowDialog()
+            fenetre.Dispose()
         End If
     End Sub
 
@@ -435,12 +437,14 @@ Partial Friend NotInheritable Class MainForm2
             End If
             fenetre = New DateRangeForm3(noeud, DataDocument, _archiveDocument)
             fenetre.ShowDialog()
+            fenetre.Dispose()
         End If
     End Sub
 
     Public Sub OpenSummaryDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim fenetre As New DietForm(DataDocument)
         fenetre.ShowDialog()
+        fenetre.Dispose()
     End Sub
 
     Public Sub UpdateToggleText(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)

@@ -254,6 +254,7 @@ Partial Class MainForm2
 
         Dim calendar As New CalendarForm(DataDocument, _archiveDocument)
         calendar.ShowDialog()
+        calendar.Dispose()
 
     End Sub
 
@@ -354,13 +355,15 @@ Partial Class MainForm2
 
         Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Activite)
         editor.ShowDialog()
+        editor.Dispose()
 
     End Sub
 
     Public Sub OnExportPlanClick(ByVal e As System.Object, ByVal [as] As EventArgs)
 
-        Dim editor As New XmlTextEditorForm(_archiveDocument, XmlTextEditorForm.EditTarget.Activite)
+        Dim editor As New XmlTextEditorForm(DataDocument, XmlTextEditorForm.EditTarget.Bassin_Versant)
         editor.ShowDialog()
+        editor.Dispose()
 
     End Sub
 
@@ -597,6 +600,7 @@ Partial Class MainForm2
 
                 Dim fenetreNotes As New PriceCalculatorDialog(NoteTree().SelectedNode, DataDocument, _archiveDocument, _settingsXml)
                 fenetreNotes.ShowDialog()
+                fenetreNotes.Dispose()
                 fenetreNotes = Nothing
             End If
         End If
@@ -626,7 +630,7 @@ Partial Class MainForm2
                     ' target at 3, the copy lands after the target. With the source at 3 and the
                     ' target at 1, it lands before it.
                     Dim indexInsert As Integer = parentNode.Nodes.IndexOf(_dropTarget)
-                    NoteTree().Nodes.Remove(_dragSource)
+                    _dragSource.Remove()
 
                     parentNode.Nodes.Insert(indexInsert, nodeCopy)
                     DietXmlStore.xmlReecrireCategorie(parentNode, CurrentDate, DataDocument)
@@ -762,13 +766,22 @@ Partial Class MainForm2
     End Sub
 
     ''' <summary>
-    ''' Opens the window that adds the food selected in the list to a meal of the day shown.
+    ''' Opens the window that adds the food or recipe selected in the list to a meal of the day shown.
     ''' </summary>
     Public Sub ShowListPreview()
 
         If TypeOf ItemListBox.SelectedItem Is Food Then
-            Dim allocation As New AllocationForm(CType(ItemListBox.SelectedItem, Food), DataDocument, _archiveDocument)
+            Dim aliment As Food = CType(ItemListBox.SelectedItem, Food)
+            Dim allocation As AllocationForm
+            ' A food of the recipes category is a recipe: the form takes the recipe with its
+            ' ingredients, whose totals are for the recipe's whole weight.
+            If aliment.Category.Equals(ResourceStrings.GetString(1875664127)) Then
+                allocation = New AllocationForm(FoodDataStore.LoadRecipe(aliment.Name, _settingsXml), DataDocument, _archiveDocument, _itemNames, _settingsXml)
+            Else
+                allocation = New AllocationForm(aliment, DataDocument, _archiveDocument)
+            End If
             allocation.ShowDialog()
+            allocation.Dispose()
         End If
 
     End Sub
@@ -877,6 +890,8 @@ Partial Class MainForm2
             Next
 
             DataDocument.Save(CurrentUser.cheminBolXml.ToString())
+            ' When today is the day shown, its tree and balances are shown again with the copies.
+            If CurrentDate.Equals(today.ToShortDateString()) Then DietXmlStore.xmlMettreValeurUnJourAvecRapportAuTick(CurrentDate, DataDocument)
         End If
 
     End Sub
@@ -898,6 +913,7 @@ Partial Class MainForm2
                 entry = EntryFactory.FromText(selectedNode.Text)
                 DietXmlStore.xmlAjouterAlimentSansSauvegarde(entry, selectedNode.Parent.Text, CStr(today), 1, DataDocument)
                 DataDocument.Save(CurrentUser.cheminBolXml)
+                If CurrentDate.Equals(today.ToShortDateString()) Then DietXmlStore.xmlMettreValeurUnJourAvecRapportAuTick(CurrentDate, DataDocument)
             End If
         End If
 

@@ -6,6 +6,7 @@ Partial Friend NotInheritable Class MainForm2
         Dim rangeForm As New DateRangeForm2(range)
 
         rangeForm.ShowDialog()
+        rangeForm.Dispose()
 
         ' A date compared with Nothing means its default value, so an unset start or end skips
         ' printing.

@@ -750,6 +750,7 @@ Partial Class MainForm2
         AddHandler NoteTree.DragEnter, AddressOf Me.OnTreeDragEnter
         AddHandler NoteTree.DragOver, AddressOf Me.OnTreeDragOver
         AddHandler NoteTree.DragDrop, AddressOf Me.OnTreeDragDrop
+        AddHandler NoteTree.DoubleClick, AddressOf Me.OnTreeEditClick
         '
         '_contextMenuTree
         '

@@ -36,7 +36,8 @@ Friend NotInheritable Class ResourceStrings
 		{1875644181, "22"},           ' HardwareIdentity.vb:74,86, the licence key length read with CInt (line 56 ensures 22 characters)
 		{1875657140, "0"},             ' MainForm.vb:287,370 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
 		{1875671044, "1"},             ' MainForm.vb:289,372 write it as the Message33 flag that MainForm2.3.vb:69 reads with CByte
-		{1875700906, "2"}              ' MainForm2.3.vb:272 writes it as the Message11 default that the next opening reads with CDbl (line 275)
+		{1875700906, "2"},             ' MainForm2.3.vb:272 writes it as the Message11 default that the next opening reads with CDbl (line 275)
+		{1875700647, "|"}              ' MainForm2.4.vb:392 ends a printed page at this line, which MainForm2.7.vb:30 writes as "|" between days
 	}
 
 	' MainForm.vb:262,346 write a new profile INI's first lines in one text: its section header and the keys Message15
