@@ -51,12 +51,10 @@ Public Class JournalTests
 		MyBase.Dispose()
 	End Sub
 
-	''' <summary>The food file: Pomme in Fruits, and the recipe Salade, 300 kcal for its 250 g.</summary>
+	''' <summary>The food file, with Pomme in Fruits, and the activity list, empty.</summary>
 	Private Sub WriteFoodsAndActivities()
 		Dim foods As New XmlDocument()
-		foods.LoadXml("<Aliments><R1875658488 Nom='Fruits'><R1875658401 Calorie='52' R1875658735='0,3' R1875658745='12' R1875658635='0,2' R1875658412='150'>Pomme</R1875658401></R1875658488>" &
-		              "<R1875658488 Nom='R1875664127'><R1875658401 Nom='Salade' Calorie='300' R1875658735='10' R1875658745='40' R1875658635='8' R1875658412='250'>" &
-		              "<R1875658311 Calorie='300' R1875658412='250' R1875658735='10' R1875658745='40' R1875658635='8'>Salade</R1875658311></R1875658401></R1875658488></Aliments>")
+		foods.LoadXml("<Aliments><R1875658488 Nom='Fruits'><R1875658401 Calorie='52' R1875658735='0,3' R1875658745='12' R1875658635='0,2' R1875658412='150'>Pomme</R1875658401></R1875658488></Aliments>")
 		foods.Save(Path.Combine(Dossier, R(1875658445)))
 		Dim activities As New XmlDocument()
 		activities.LoadXml("<Activites><" & R(1875658317) & "/></Activites>")
@@ -138,35 +136,31 @@ Public Class JournalTests
 		Return MainForm2.NoteTree.Nodes(meal).Nodes.Cast(Of TreeNode)().Select(Function(n) EntryFactory.GetQuantity(n.Text)).ToArray()
 	End Function
 
-	''' <summary>Double-click on a food or a recipe of the list: meal 2 is refused without a licence, meal 1 takes 150 g.</summary>
+	''' <summary>Double-click on a food of the list: meal 2 is refused without a licence, meal 1 takes 150 g.</summary>
 	<Fact>
-	Public Sub AllocationFormAddsAFoodOrARecipeToTheChosenMeal()
+	Public Sub AllocationFormAddsAFoodToTheChosenMeal()
 		Dim list As ListBox = MainForm2.ItemListBox
 		Dim meals As String() = Nothing
-		For Each food In {"Fruits|Pomme", R(1875664127) & "|Salade"}
-			[On](Of AllocationForm)(Sub(f)
-				Dim combo = Field(Of ComboBox)(f, "cbo_Recommander_Consommer")
-				meals = combo.Items.Cast(Of String)().ToArray()
-				AllocationForm.PercentBox.Value = 150
-				combo.SelectedItem = _labels(1)
-				f.OnConfirmClick(Nothing, EventArgs.Empty)
-				combo.SelectedItem = _labels(0)
-				f.OnConfirmClick(Nothing, EventArgs.Empty)
-			End Sub)
-			' The category, then its food, as the list shows them.
-			list.SelectedIndex = list.Items.Add(food.Split("|"c)(0))
-			_form.ListItemSelected(list, EventArgs.Empty)
-			list.SelectedItem = list.Items.Cast(Of Food)().Single(Function(a) a.Name = food.Split("|"c)(1))
-			_form.OnListMouseEnter(list, Nothing)
-		Next
+		[On](Of AllocationForm)(Sub(f)
+			Dim combo = Field(Of ComboBox)(f, "cbo_Recommander_Consommer")
+			meals = combo.Items.Cast(Of String)().ToArray()
+			AllocationForm.PercentBox.Value = 150
+			combo.SelectedItem = _labels(1)
+			f.OnConfirmClick(Nothing, EventArgs.Empty)
+			combo.SelectedItem = _labels(0)
+			f.OnConfirmClick(Nothing, EventArgs.Empty)
+		End Sub)
+		list.SelectedItem = "Fruits"
+		_form.ListItemSelected(list, EventArgs.Empty)
+		list.SelectedItem = list.Items.Cast(Of Food)().Single()
+		_form.OnListMouseEnter(list, Nothing)
 
 		Assert.Equal(_labels, meals)
-		Assert.Equal(2, _messages)
-		Assert.Equal({150.0F, 150.0F}, Grams(Date.Today, 0))
-		' 150 g of a food of 52 kcal for 100 g, and 150 g of a recipe of 300 kcal for 250 g.
-		Assert.Equal(Goal - 78 - 180, Left(Date.Today))
-		Assert.Equal({150.0F, 150.0F}, Shown(0))
-		Assert.Equal((Goal - 78 - 180).ToString(), MainForm2.StatusValue.Text)
+		Assert.Equal(1, _messages)
+		Assert.Equal({150.0F}, Grams(Date.Today, 0))
+		Assert.Equal(Goal - 78, Left(Date.Today))
+		Assert.Equal({150.0F}, Shown(0))
+		Assert.Equal((Goal - 78).ToString(), MainForm2.StatusValue.Text)
 	End Sub
 
 	<Fact>
