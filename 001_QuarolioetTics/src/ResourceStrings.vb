@@ -43,7 +43,8 @@ Friend NotInheritable Class ResourceStrings
 		{1875701381, OnServer(1875701381)},    ' MainForm2.3.vb:575, the version page opened when up to date (address prefix)
 		{1875659654, OnServer(1875659654)},    ' MainForm2.6.vb:281,283, the online help page
 		{1875704226, OnServer(1875704226)},    ' MainForm2.6.vb:848,850, the web-site page of the main window's menu
-		{1875651775, OnServer(1875651775)}     ' WeightListForm.vb:30, the activity list to download
+		{1875651775, OnServer(1875651775)},    ' WeightListForm.vb:30, the activity list to download
+		{1875700647, "|"}              ' MainForm2.4.vb:392 ends a printed page at this line, which MainForm2.7.vb:30 writes as "|" between days
 	}
 
 	' MainForm.vb:262,346 write a new profile INI's first lines in one text: its section header and the keys Message15
