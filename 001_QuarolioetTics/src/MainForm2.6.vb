@@ -635,6 +635,15 @@ Partial Class MainForm2
 
 #Region "Reglages"
 
+    ''' <summary>
+    ''' Opens the backup and restore window of the food database.
+    ''' </summary>
+    Public Sub OnBackupClick(ByVal sender As Object, ByVal e As EventArgs)
+        Using sauvegarde As New BackupForm()
+            sauvegarde.ShowDialog()
+        End Using
+    End Sub
+
     Public Sub OnRestoreClick(ByVal e As System.Object, ByVal [as] As System.EventArgs)
 
         Dim resultat As Integer

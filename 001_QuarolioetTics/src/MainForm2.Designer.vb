@@ -22,6 +22,7 @@ Partial Class MainForm2
         Me._menuItemFavorites = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemLog = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemBackup = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemShowBalanceManager = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuSeparatorOne = New System.Windows.Forms.ToolStripSeparator()
         Me._menuItemQuit = New System.Windows.Forms.ToolStripMenuItem()
@@ -317,7 +318,7 @@ Partial Class MainForm2
         '
         '_menuItemProfile
         '
-        Me._menuItemProfile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemUser, Me._menuItemPreferences, Me._menuItemFavorites, Me._menuItemLog, Me._menuItemImport, Me.MenuItemShowBalanceManager, Me._menuSeparatorOne, Me._menuItemQuit})
+        Me._menuItemProfile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemUser, Me._menuItemPreferences, Me._menuItemFavorites, Me._menuItemLog, Me._menuItemImport, Me._menuItemBackup, Me.MenuItemShowBalanceManager, Me._menuSeparatorOne, Me._menuItemQuit})
         Me._menuItemProfile.Name = "_menuItemProfile"
         Me._menuItemProfile.Text = "_menuItemProfile"
         '
@@ -350,6 +351,12 @@ Partial Class MainForm2
         Me._menuItemImport.Name = "_menuItemImport"
         Me._menuItemImport.Text = "OpenImportDialog"
         AddHandler Me._menuItemImport.Click, AddressOf Me.OpenImportDialog
+        '
+        '_menuItemBackup
+        '
+        Me._menuItemBackup.Name = "_menuItemBackup"
+        Me._menuItemBackup.Text = "OnBackupClick"
+        AddHandler Me._menuItemBackup.Click, AddressOf Me.OnBackupClick
         '
         'MenuItemShowBalanceManager
         '
