@@ -636,6 +636,33 @@ Partial Class MainForm2
 #Region "Reglages"
 
     ''' <summary>
+    ''' Opens the report of the meals planned for the next days, from the diary.
+    ''' </summary>
+    Public Sub OnPlannedMealsClick(ByVal sender As Object, ByVal e As EventArgs)
+        Using rapport As New ReportForm(DataDocument)
+            rapport.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Opens the ranking of the meals eaten over the past days, from the diary.
+    ''' </summary>
+    Public Sub OnMealRankingClick(ByVal sender As Object, ByVal e As EventArgs)
+        Using rapport As New ReportForm2(DataDocument)
+            rapport.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Opens the download of the activity list published on the server.
+    ''' </summary>
+    Public Sub OnActivityDownloadClick(ByVal sender As Object, ByVal e As EventArgs)
+        Using telechargement As New WeightListForm()
+            telechargement.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Opens the backup and restore window of the food database.
     ''' </summary>
     Public Sub OnBackupClick(ByVal sender As Object, ByVal e As EventArgs)

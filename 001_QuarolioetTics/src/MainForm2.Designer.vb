@@ -32,6 +32,8 @@ Partial Class MainForm2
         Me._menuItemExportImage = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuSeparatorTwo = New System.Windows.Forms.ToolStripSeparator()
         Me._menuItemExportCsv = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemExportText = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemExportExcel = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemHelpTopic = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -136,6 +138,7 @@ Partial Class MainForm2
         Me._menuItemTools = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemAdd = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemSave = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemExportXml = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemCut = New System.Windows.Forms.ToolStripMenuItem()
         Me.ActivityGrid = New Composants.MyDataGridView()
         Me._layoutGridD = New System.Windows.Forms.TableLayoutPanel()
@@ -376,7 +379,7 @@ Partial Class MainForm2
         '
         '_menuItemReports
         '
-        Me._menuItemReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemPrint, Me._menuItemSummary, Me._menuItemExportImage, Me._menuSeparatorTwo, Me._menuItemExportCsv})
+        Me._menuItemReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemPrint, Me._menuItemSummary, Me._menuItemExportImage, Me._menuSeparatorTwo, Me._menuItemExportCsv, Me._menuItemExportText, Me._menuItemExportExcel})
         Me._menuItemReports.Name = "_menuItemReports"
         Me._menuItemReports.Text = "_menuItemReports"
         '
@@ -407,6 +410,18 @@ Partial Class MainForm2
         Me._menuItemExportCsv.Name = "_menuItemExportCsv"
         Me._menuItemExportCsv.Text = "OnDateRangeExportClick"
         AddHandler Me._menuItemExportCsv.Click, AddressOf Me.OnDateRangeExportClick
+        '
+        '_menuItemExportText
+        '
+        Me._menuItemExportText.Name = "_menuItemExportText"
+        Me._menuItemExportText.Text = "OnPlannedMealsClick"
+        AddHandler Me._menuItemExportText.Click, AddressOf Me.OnPlannedMealsClick
+        '
+        '_menuItemExportExcel
+        '
+        Me._menuItemExportExcel.Name = "_menuItemExportExcel"
+        Me._menuItemExportExcel.Text = "OnMealRankingClick"
+        AddHandler Me._menuItemExportExcel.Click, AddressOf Me.OnMealRankingClick
         '
         '_menuItemHelp
         '
@@ -1158,7 +1173,7 @@ Partial Class MainForm2
         '
         '_contextMenuFood
         '
-        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd, Me._menuItemSave, Me._menuItemCut})
+        Me._contextMenuFood.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemTools, Me._menuItemAdd, Me._menuItemSave, Me._menuItemCut, Me._menuItemExportXml})
         Me._contextMenuFood.Name = "_contextMenuFood"
         AddHandler Me._contextMenuFood.Opening, AddressOf Me.UpdateToggleText
         '
@@ -1185,6 +1200,12 @@ Partial Class MainForm2
         Me._menuItemCut.Name = "_menuItemCut"
         Me._menuItemCut.Text = "OpenActivityValueDialog"
         AddHandler Me._menuItemCut.Click, AddressOf Me.OpenActivityValueDialog
+        '
+        '_menuItemExportXml
+        '
+        Me._menuItemExportXml.Name = "_menuItemExportXml"
+        Me._menuItemExportXml.Text = "OnActivityDownloadClick"
+        AddHandler Me._menuItemExportXml.Click, AddressOf Me.OnActivityDownloadClick
         '
         'ActivityGrid
         '
