@@ -19,10 +19,7 @@ Friend NotInheritable Class ResourceStrings
 		{1875658281, "Poids"},         ' MainForm2.3.vb:179, DataPropertyName: ActivityItem2.Poids
 		{1875658116, "Calorie"},       ' MainForm2.3.vb:163,184, DataPropertyName: ActivityRecord.Calorie, ActivityItem2.Calorie
 		{1875658232, "Quantite"},      ' MainForm2.3.vb:158, DataPropertyName: ActivityRecord.Quantite
-		{1875658463, "R1875658488[@Nom='"},  ' ItemSearch.vb:16, FoodDataStore.vb:36: XPath prefix of a category, 1875658488[@1875658226='
 		{1875658483, "']"},            ' ItemSearch.vb:16, FoodDataStore.vb:36: XPath suffix closing 1875658463
-		{1875658375, "R1875658488[@Nom='R1875664127']"},  ' FoodDataStore.vb:15,238: XPath of the recipes category 1875664127
-		{1875658243, "R1875658488[@Nom='R1875664127']/R1875658401[@Nom='"},  ' FoodDataStore.vb:259,277: XPath prefix of a recipe
 		{1875657791, "1.0"},           ' DietXmlStore.vb:24, ActivityXmlStorage.vb:20: the XML declaration's version
 		{1875658693, "utf-8"},         ' DietXmlStore.vb:25, ActivityXmlStorage.vb:20: the XML declaration's encoding
 		{1875657767, "R"},             ' DietXmlStore.vb:1418 cuts day names as one prefix character, then dd MM yyyy
@@ -52,6 +49,12 @@ Friend NotInheritable Class ResourceStrings
 	Shared Sub New()
 		Values.Add(1875671137, "[" & GetString(1875662820) & "]" & vbCrLf & GetString(1875657658) & "=")
 		Values.Add(1875671162, vbCrLf & GetString(1875658134) & "=")
+		' ItemSearch.vb:16 and FoodDataStore.vb:36 select a category by its name attribute between this prefix and the
+		' suffix 1875658483; FoodDataStore.vb:15,238 select the recipes category 1875664127 the same way, and
+		' FoodDataStore.vb:259,277 one recipe of it by its name.
+		Values.Add(1875658463, GetString(1875658488) & "[@" & GetString(1875658226) & "='")
+		Values.Add(1875658375, GetString(1875658463) & GetString(1875664127) & GetString(1875658483))
+		Values.Add(1875658243, GetString(1875658375) & "/" & GetString(1875658401) & "[@" & GetString(1875658226) & "='")
 		' MealOrderForm.vb:92 loads it as the empty food file whose root the categories are appended to: the root element
 		' the data files are made with (DietXmlStore.vb:30).
 		Values.Add(1875680840, "<" & GetString(1875658705) & "/>")
