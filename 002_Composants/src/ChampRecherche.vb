@@ -6,8 +6,8 @@ Partial Public NotInheritable Class ChampRecherche
         COMMENCANT
         E = CONTENANT
         D = COMMENCANT
-        Logiciel
-        All
+        Logiciel = CONTENANT
+        All = CONTENANT
     End Enum
 
     ''' <summary>
