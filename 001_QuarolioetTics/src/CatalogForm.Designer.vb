@@ -249,6 +249,7 @@ Partial Class CatalogForm
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.ItemGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.ItemGrid.RowHeadersVisible = False
+        Me.ItemGrid.RowTemplate.Height = 34
         Me.ItemGrid.SelectBegin = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(71, Byte), Integer))
         Me.ItemGrid.Selected = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ItemGrid.SelectEnd = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(71, Byte), Integer))

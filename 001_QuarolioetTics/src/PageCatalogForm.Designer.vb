@@ -253,6 +253,7 @@ Partial Friend NotInheritable Class PageCatalogForm
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.PageGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.PageGrid.RowHeadersVisible = False
+        Me.PageGrid.RowTemplate.Height = 34
         Me.PageGrid.SelectBegin = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(71, Byte), Integer))
         Me.PageGrid.Selected = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.PageGrid.SelectEnd = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(71, Byte), Integer))
