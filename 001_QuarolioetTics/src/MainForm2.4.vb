@@ -193,6 +193,8 @@ Partial Friend NotInheritable Class MainForm2
                 ' Under Mono a window that showed a message box and is left to the finalizer brings
                 ' the program down, so the dialogs that show one are disposed once closed.
                 FenetreAjout.Dispose()
+                _comboBoxSearch.Items.Clear()
+                _comboBoxSearch.Items.AddRange(FoodDataStore.LoadRecipes(_settingsXml).ToArray())
 
             End If
         Else
