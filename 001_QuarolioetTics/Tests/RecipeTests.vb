@@ -149,6 +149,34 @@ Public Class RecipeTests
 	End Sub
 
 	<Fact>
+	Public Sub TheCatalogueWindowsFindAFoodByPartOfItsNameInTheModeTheyStartIn()
+		Ouvrir()
+		Dim trouves As New List(Of String)
+		Dim chercher = Sub(c As ChampRecherche, liste As ListBox)
+			c.TextValue = "rot"
+			c.PictureBoxRechercherClick(c, EventArgs.Empty)
+			trouves.AddRange(liste.Items.Cast(Of Food)().Select(Function(a) a.Name))
+		End Sub
+		Repondre(Sub() Champ(Of ToolStripMenuItem)(Fenetre, "_menuItemFavorites").PerformClick(),
+			Sub(f)
+				chercher(Champ(Of ChampRecherche)(f, "SearchChamp"), CatalogForm.ListBox6)
+				f.Close()
+			End Sub)
+		Choisir(R(1875664127))
+		Choisir("Salade")
+		Repondre(Sub() Fenetre.OnListMouseEnter(MainForm2.ItemListBox, Nothing),
+			Sub(f)
+				CType(f, AllocationForm).OnEditClick(f, EventArgs.Empty)
+				f.Close()
+			End Sub,
+			Sub(f)
+				chercher(Champ(Of ChampRecherche)(f, "Champ_Recherche1"), PageCatalogForm.listBox6)
+				f.Close()
+			End Sub)
+		Assert.Equal({"Carotte", "Carotte"}, trouves)
+	End Sub
+
+	<Fact>
 	Public Sub DeletingARepasTypeRemovesItFromTheFileAndTheRecipeTab()
 		Ouvrir()
 		Repondre(Sub() Fenetre.OnDeleteRepasTypeClick(Fenetre, EventArgs.Empty),
@@ -163,5 +191,30 @@ Public Class RecipeTests
 		Assert.Empty(FoodDataStore.LoadRecipes(Relu()))
 		Assert.Empty(Champ(Of ComboBoxBorder)(Fenetre, "_comboBoxSearch").Items)
 		Assert.Equal({"Pomme", "Fraise"}, AlimentsDe("Fruits"))
+	End Sub
+
+	<Fact>
+	Public Sub ARecipeDeletedFromTheNewFoodWindowLeavesTheRecipeTab()
+		Ouvrir()
+		Dim existante = Champ(Of ToggleButton)(Fenetre, "_filterToggle")
+		Dim choix = Champ(Of ComboBoxBorder)(Fenetre, "_comboBoxSearch")
+		existante.Checked = True
+		choix.SelectedIndex = 0
+		Fenetre.OnFilterToggleChanged(existante, EventArgs.Empty)
+		Dim recherche = Champ(Of ChampRecherche)(Fenetre, "_searchField")
+		recherche.TextValue = "Kiwi"
+		Repondre(Sub() recherche.PictureBoxRechercherClick(recherche, EventArgs.Empty), Oui,
+			Sub(f)
+				CType(f, BudgetEntryForm).OpenHistory(f, Nothing)
+				f.Close()
+			End Sub,
+			Sub(f)
+				f.Controls.OfType(Of ListBox)().Single().SelectedIndex = 0
+				f.Controls.OfType(Of Button)().Single().PerformClick()
+				f.Close()
+			End Sub)
+		Assert.Empty(choix.Items)
+		Champ(Of ToolStrip)(Fenetre, "_toolStrip1").Items("_toolStripButton1").PerformClick()
+		Assert.Equal(0, Fenetre.FoodGrid.Rows.Count)
 	End Sub
 End Class
