@@ -285,6 +285,26 @@ Public Class JournalTests
 		Next
 	End Sub
 
+	''' <summary>DateShiftDialog: "7j" up to 14 days on copies the meal on +7 and +14, "1 Mois" up to 60 days on, on +30 and +60.</summary>
+	<Fact>
+	Public Sub CopiesAMealEveryChosenNumberOfDays()
+		Add(1, 150)
+		MainForm2.NoteTree.SelectedNode = MainForm2.NoteTree.Nodes(1)
+		For Each choice In {Tuple.Create("7j", 14), Tuple.Create("1 Mois", 60)}
+			[On](Of DateShiftDialog)(Sub(f)
+				Field(Of ComboBox)(f, "cbxDureePublic").SelectedItem = choice.Item1
+				Field(Of DateTimePicker)(f, "dtpDateDebutPublic").Value = Date.Today.AddDays(choice.Item2)
+				f.ApplyDateShift(Nothing, EventArgs.Empty)
+			End Sub)
+			_form.OpenDetailDialog(Nothing, EventArgs.Empty)
+		Next
+
+		Dim diary = Saved()
+		Dim days = Enumerable.Range(1, 60).Where(Function(d) DietXmlStore.xmlChercherElementJourParJour(Date.Today.AddDays(d).ToShortDateString(), diary) IsNot Nothing)
+		Assert.Equal({7, 14, 30, 60}, days.ToArray())
+		Assert.All(days, Sub(d) Assert.Equal({150.0F}, Grams(Date.Today.AddDays(d), 1)))
+	End Sub
+
 	''' <summary>DateRangeForm3: a meal erased from yesterday to today gives its values back, and today's tree follows.</summary>
 	<Fact>
 	Public Sub ErasesAMealOverADateRange()

@@ -15,8 +15,8 @@ Friend NotInheritable Class DateShiftDialog
     Public Sub ApplyDateShift(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim d As Date
         Dim nbJours As Integer = CInt(DateDiff(DateInterval.Day, CDate(MainForm2.CurrentDate), dtpDateDebutPublic.Value.Date, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
-        ' Step in days is the list position plus one.
-        Dim pas As Integer = Me.cbxDureePublic.SelectedIndex + 1
+        ' Step in days named by the chosen entry; the last, with no number of days, steps 15.
+        Dim pas As Integer = New Integer() {1, 2, 3, 7, 10, 14, 7, 14, 21, 30, 60, 180, 365, 730, 15}(Me.cbxDureePublic.SelectedIndex)
         If nbJours < 0 Then
             ' An earlier start date makes the step negative so the loop counts down.
             pas = -pas
