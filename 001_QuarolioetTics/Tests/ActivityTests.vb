@@ -104,6 +104,24 @@ Public Class ActivityTests
 		Assert.Equal("Velo", Assert.Single(MainForm2.ActivityController.getListActivitePratiquee()).Nom)
 	End Sub
 
+	''' <summary>Without a licence, ticking the box that keeps a new activity in the catalogue shows the refusal once and unticks it.</summary>
+	<Fact>
+	Public Sub KeepingANewActivityInTheCatalogueIsRefusedOnceWithoutALicence()
+		Ouvrir()
+		Dim coche As Boolean = True
+		Ensuite(Of ActivityEntryForm2)(Sub(f)
+			Dim boite = Champ(Of CheckBox)(f, "chk_Repas")
+			boite.Checked = True
+			coche = boite.Checked
+			f.Close()
+		End Sub)
+		Repondre()
+		Champ(Of ToolStripMenuItem)(Fenetre, "_menuItemSave").PerformClick()
+
+		ToutFait()
+		Assert.False(coche)
+	End Sub
+
 	<Fact>
 	Public Sub EditedActivityValueIsSavedToTheCatalogueAndTheList()
 		Ouvrir()

@@ -245,7 +245,7 @@ Friend NotInheritable Class ActivityEntryForm2
 
     Public Sub OnProCheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Unticks the meal option when the licence is not valid.
-        If Not HardwareIdentity.IsLicenseValid() Then MessageBox.Show("Non disponible dans cette version !", Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) : chk_Repas.Checked = False
+        If chk_Repas.Checked AndAlso Not HardwareIdentity.IsLicenseValid() Then MessageBox.Show("Non disponible dans cette version !", Variables.titreMsg, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) : chk_Repas.Checked = False
     End Sub
 
     Public Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
