@@ -133,4 +133,27 @@ Public Class ChartTests
 		Assert.True(Contient(activites, Color.FromArgb(65, 140, 240)))
 		Assert.False(Contient(activites, Color.FromArgb(31, 180, 228)))
 	End Sub
+
+	''' <summary>
+	''' The reports menu's nutrient chart item, for calories then proteins: the page shows the chart (its
+	''' goldenrod allowance line) under a title that reads as the nutrient chosen, drawn in the page's title font.
+	''' </summary>
+	<Fact>
+	Public Sub PrintingTheNutrientChartDrawsItUnderItsNutrientsTitle()
+		Mange(-1, "Lentilles", 200, 300, 10, 40, 12) : Mange(-2, "Lentilles", 100, 300, 10, 40, 12)
+		Ouvrir()
+		Dim item = WizardTests.Field(Of ToolStripMenuItem)(Form, "_menuItemReports").DropDownItems("_menuItemChart")
+
+		For nutriment = 0 To 1
+			Choisir("_calorieCombo", nutriment)
+			Form.RedrawNutrientChart(Nothing, EventArgs.Empty)
+			Dim feuille = Page(Sub(s, e) item.PerformClick())
+			Assert.True(Contient(feuille, Color.Goldenrod))
+			Using titre As New Bitmap(850, 140), g = Graphics.FromImage(titre)
+				g.Clear(Color.White)
+				g.DrawString(Ctl(Of ComboBox)("_calorieCombo").Text, New Font(R(1875667487), 12, FontStyle.Bold), Brushes.Black, 425, 100, New StringFormat With {.Alignment = StringAlignment.Center})
+				Assert.True(Enumerable.Range(0, 850 * 140).All(Function(i) titre.GetPixel(i Mod 850, i \ 850) = feuille.GetPixel(i Mod 850, i \ 850)))
+			End Using
+		Next
+	End Sub
 End Class

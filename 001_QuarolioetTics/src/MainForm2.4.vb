@@ -113,6 +113,18 @@ Partial Friend NotInheritable Class MainForm2
 
     End Sub
 
+    ''' <summary>
+    ''' Prints the nutrient history chart, titled by the nutrient chosen in _calorieCombo.
+    ''' </summary>
+    Public Sub PrintNutrientChart(ByVal e As [Object], ByVal s As EventArgs)
+        _pageIndex = 0
+        _copyCount = StringResources.StatusCodes.CodeFive
+        _printDialog.ShowHelp = True
+        _printDialog.Document = _printDocument
+        _printDocument.DocumentName = ResourceStrings.GetString(1875648386)
+        If _printDialog.ShowDialog() = DialogResult.OK Then _printDocument.Print()
+    End Sub
+
     Public Sub ShowChartOne(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         Dim Tf As New MessageDialog(MessageDialog.DialogKind.ComparerRepas)

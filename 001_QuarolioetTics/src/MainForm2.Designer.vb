@@ -30,6 +30,7 @@ Partial Class MainForm2
         Me._menuItemPrint = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemSummary = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemExportImage = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemChart = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuSeparatorTwo = New System.Windows.Forms.ToolStripSeparator()
         Me._menuItemExportCsv = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemExportText = New System.Windows.Forms.ToolStripMenuItem()
@@ -379,7 +380,7 @@ Partial Class MainForm2
         '
         '_menuItemReports
         '
-        Me._menuItemReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemPrint, Me._menuItemSummary, Me._menuItemExportImage, Me._menuSeparatorTwo, Me._menuItemExportCsv, Me._menuItemExportText, Me._menuItemExportExcel})
+        Me._menuItemReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemPrint, Me._menuItemSummary, Me._menuItemExportImage, Me._menuItemChart, Me._menuSeparatorTwo, Me._menuItemExportCsv, Me._menuItemExportText, Me._menuItemExportExcel})
         Me._menuItemReports.Name = "_menuItemReports"
         Me._menuItemReports.Text = "_menuItemReports"
         '
@@ -400,6 +401,12 @@ Partial Class MainForm2
         Me._menuItemExportImage.Name = "_menuItemExportImage"
         Me._menuItemExportImage.Text = "OnPrintClick"
         AddHandler Me._menuItemExportImage.Click, AddressOf Me.OnPrintClick
+        '
+        '_menuItemChart
+        '
+        Me._menuItemChart.Name = "_menuItemChart"
+        Me._menuItemChart.Text = "PrintNutrientChart"
+        AddHandler Me._menuItemChart.Click, AddressOf Me.PrintNutrientChart
         '
         '_menuSeparatorTwo
         '
