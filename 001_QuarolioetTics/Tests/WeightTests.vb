@@ -89,6 +89,24 @@ Public Class WeightTests
 		Assert.Equal(1, MainForm2.SummaryListBox.Items.Count)
 	End Sub
 
+	''' <summary>The new weighing window, closed after it showed a message, is disposed: left to Mono's finalizer it brought the program down as it ended.</summary>
+	<Fact>
+	Public Sub NewWeighingWindowIsDisposedOnceClosed()
+		Ouvrir()
+		Dim fenetre As WeightEntryForm = Nothing
+		Ensuite(Of WeightEntryForm)(Sub(f)
+			fenetre = f
+			Champ(Of DateTimePicker)(f, "dateTimePicker1").Value = Aujourdhui.AddDays(1)
+			f.SaveEntry(Nothing, EventArgs.Empty)
+			f.Close()
+		End Sub)
+		Repondre()
+		Menu("_menuItemCalendar").PerformClick()
+
+		ToutFait()
+		Assert.True(fenetre.IsDisposed)
+	End Sub
+
 	''' <summary>A double-click on a weighing shows its five measurements; a zero shows the not-entered text.</summary>
 	<Fact>
 	Public Sub MeasurementsOfAWeighingAreShown()

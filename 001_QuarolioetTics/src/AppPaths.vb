@@ -98,6 +98,7 @@ Partial Friend NotInheritable Class AppPaths
                 AddHandler .FormClosed, AddressOf ChildForm_FormClosed
                 Me.Hide()
                 .ShowDialog()
+                .Dispose()
             End With
         End If
     End Sub
@@ -136,6 +137,7 @@ Partial Friend NotInheritable Class AppPaths
     Sub button2_Click(ByVal e As Object, ByVal aj As System.EventArgs)
         With New MainForm
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -180,6 +182,7 @@ Partial Friend NotInheritable Class AppPaths
         If HardwareIdentity.IsLicenseValid() Then
             With New PasswordForm
                 .ShowDialog()
+                .Dispose()
             End With
         Else
             MessageBox.Show(ResourceStrings.GetString(1875643118), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -217,6 +220,7 @@ Partial Friend NotInheritable Class AppPaths
     Sub supportButton_Click(ByVal e As Object, ByVal aj As System.EventArgs)
         With New SupportRequestForm
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

@@ -59,6 +59,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -162,6 +163,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -256,6 +258,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -348,6 +351,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -425,6 +429,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -520,6 +525,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -640,6 +646,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -846,6 +853,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -939,6 +947,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -1029,6 +1038,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -1119,6 +1129,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate
@@ -1210,6 +1221,7 @@ Public Module ChartBuilder
                 Dim range As New DateRangeForm2.DateRange
                 Dim dateForm As New DateRangeForm2(range)
                 dateForm.ShowDialog()
+                dateForm.Dispose()
 
                 Dim chosenStart As DateTime = range.StartDate
                 Dim chosenEnd As DateTime = range.EndDate

@@ -351,6 +351,7 @@ Partial Friend NotInheritable Class MainForm2
 
             alimentationException.DisableBackupButton()
             alimentationException.ShowDialog()
+            alimentationException.Dispose()
             Utilities.OpenWebsiteAndExit()
 
         End Try
@@ -410,6 +411,7 @@ Partial Friend NotInheritable Class MainForm2
             Dim alimentationException As New BackupForm()
 
             alimentationException.ShowDialog()
+            alimentationException.Dispose()
 
         End Try
 

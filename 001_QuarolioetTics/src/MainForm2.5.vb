@@ -217,6 +217,7 @@ Partial Friend NotInheritable Class MainForm2
     Public Sub OpenImportDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim fenetre As New DateRangeDialog(DataDocument, _archiveDocument)
         fenetre.ShowDialog()
+        fenetre.Dispose()
     End Sub
 
     Public Sub OpenUserDialog(ByVal sender As Object, ByVal e As EventArgs)
@@ -226,6 +227,7 @@ Partial Friend NotInheritable Class MainForm2
         End If
         Dim fenetre As New WeightConverterForm()
         fenetre.ShowDialog()
+        fenetre.Dispose()
     End Sub
 
     ''' <summary>
@@ -235,18 +237,21 @@ Partial Friend NotInheritable Class MainForm2
         If WeightList.SelectedIndex > -1 Then
             Dim fenetre As New ActivityEntryForm(CType(WeightList.SelectedItem, DiaryEntry), DataDocument, _archiveDocument)
             fenetre.ShowDialog()
+            fenetre.Dispose()
         End If
     End Sub
 
     Public Sub OpenNewActivityDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim fenetre As New ActivityEntryForm2(DataDocument, _archiveDocument)
         fenetre.ShowDialog()
+        fenetre.Dispose()
     End Sub
 
     Public Sub OpenActivityValueDialog(ByVal sender As Object, ByVal e As EventArgs)
         If WeightList.SelectedIndex > -1 Then
             Dim fenetre As New WeightForm(CType(WeightList.SelectedItem, DiaryEntry))
             fenetre.ShowDialog()
+            fenetre.Dispose()
         End If
     End Sub
 

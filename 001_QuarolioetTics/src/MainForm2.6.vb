@@ -439,6 +439,7 @@ Partial Class MainForm2
 
         Dim options As New StartupOptionsForm(_chartSettings)
         options.ShowDialog()
+        options.Dispose()
 
     End Sub
 
@@ -448,6 +449,7 @@ Partial Class MainForm2
         Dim range As New DateRangeForm2.DateRange()
         rangeForm = New DateRangeForm2(range)
         rangeForm.ShowDialog()
+        rangeForm.Dispose()
 
         ' Closing the range dialog without setting either date leaves both at MinValue, and
         ' nothing is exported.
@@ -516,6 +518,7 @@ Partial Class MainForm2
 
         Dim nutrition As New NutritionForm(CurrentUser.nom, DataDocument)
         nutrition.ShowDialog()
+        nutrition.Dispose()
 
     End Sub
 
@@ -592,6 +595,7 @@ Partial Class MainForm2
             Dim entry As WeightEntry = CType(SummaryListBox().SelectedItem, WeightEntry)
             readings = New ReadingsForm(entry.Mensurations)
             readings.ShowDialog()
+            readings.Dispose()
         End If
 
     End Sub
@@ -603,6 +607,7 @@ Partial Class MainForm2
             Dim entry As WeightEntry = CType(SummaryListBox().SelectedItem, WeightEntry)
             weightWindow = New WeightForm2(entry)
             weightWindow.ShowDialog()
+            weightWindow.Dispose()
         End If
 
     End Sub
@@ -611,6 +616,7 @@ Partial Class MainForm2
 
         Dim weightWindow As New WeightEntryForm()
         weightWindow.ShowDialog()
+        weightWindow.Dispose()
 
     End Sub
 
@@ -618,6 +624,7 @@ Partial Class MainForm2
 
         Dim bmiWindow As New BmiChartForm()
         bmiWindow.ShowDialog()
+        bmiWindow.Dispose()
 
     End Sub
 

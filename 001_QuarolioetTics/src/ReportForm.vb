@@ -61,6 +61,7 @@ Friend NotInheritable Class ReportForm
             Dim infos As New DateRangeForm2.DateRange
             winpropo = New DateRangeForm2(infos)
             winpropo.ShowDialog
+            winpropo.Dispose()
             ' The dates are read from infos after the dialog closes.
             recipes = ReportHelper.DatesBetween(infos.StartDate, infos.EndDate)
         End If
