@@ -35,9 +35,9 @@ Friend NotInheritable Class ActivityEntryForm2
         InitializeComponent() ' Initialiser
         Dim quantité As String = Nothing ' Variable pour stocker l'unite de quantité du client.
         IniFile.ReadIniValue(ResourcesNames.unite_cal, StringResources.MessageStrings.Message02, String.Empty, quantité, AppPaths.ApplicationFolder & Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ConfigClient.extenFich) ' Récupérer l'unite de quantité
-        ' An empty or non-numeric value makes this conversion throw. unite_cal divides every
-        ' displayed value, so it must be set before 321.
-        unite_cal = CType(quantité, Single)
+        ' An empty value keeps the default unit; non-numeric text makes this conversion throw.
+        ' unite_cal divides every displayed value, so it must be set before 321.
+        If Not String.IsNullOrEmpty(quantité) Then unite_cal = CType(quantité, Single)
         Me.base_Historique = base_Historique
         Me.base_Calories = base_Calories
         AfficheractCal_Q_Approx()
