@@ -221,7 +221,7 @@ Public Module FoodDataStore
                 Return True
             End If
         Next
-        Return True
+        Return False
     End Function
 
 #End Region
