@@ -17,7 +17,7 @@ Public Module IniFile
     ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, _
     ByVal lpString As String, _
-    ByVal lpFileName As String) As Long
+    ByVal lpFileName As String) As Integer
 
     'GPPS pour la lecture d'une section complète qui sera disposée dans une collection nom/valeur
     Declare Function GetPrivateProfileSectionA Lib "Kernel32" Alias "GetPrivateProfileSectionA" ( _
@@ -63,7 +63,7 @@ Public Module IniFile
             ' The buffer is prefilled because the API writes into this text, up to nSize
             ' characters.
             valeur = Space(1025)
-            taille = GetPrivateProfileStringA(section, String.Empty, String.Empty, valeur, 1024, nomFichier)
+            taille = GetPrivateProfileStringA(section, Nothing, String.Empty, valeur, 1024, nomFichier)
         Else
             valeur = Space(255)
             taille = GetPrivateProfileStringA(section, champ, valeurDefaut, valeur, 255, nomFichier)

@@ -95,7 +95,7 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def, 
     if (!app || !*app) {
         for (int i = 0; i < ini.count; i++)
             if (section_of(ini.lines[i], name, sizeof name)) pos = put(out, size, pos, name);
-    } else if (!key || !*key) {
+    } else if (!key) {
         int s = find_section(&ini, app);
         for (int i = s + 1; s >= 0 && i < ini.count && !section_of(ini.lines[i], name, sizeof name); i++)
             if (entry_of(ini.lines[i], k, v, sizeof k)) pos = put(out, size, pos, k);
@@ -135,7 +135,7 @@ short GetPrivateProfileSectionA(const char *app, char *out, int size, const char
     return (short)pos;
 }
 
-long WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
+int WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
 {
     if (!app || !file) return 0;
     Ini ini; load(file, &ini);
