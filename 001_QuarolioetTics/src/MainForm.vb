@@ -78,9 +78,10 @@ Partial Friend NotInheritable Class MainForm
     Public Sub OnCalculateClick(ByVal sender As Object, ByVal e As EventArgs)
         Dim adjustment As Integer
 
-        ' DateDiff with DateInterval.Year counts calendar-year boundaries crossed, so the age is
-        ' one higher between New Year and the birthday.
+        ' DateDiff with DateInterval.Year counts calendar-year boundaries crossed, so one year is
+        ' taken off between New Year and the birthday.
         Dim age As Integer = DateDiff(DateInterval.Year, dtpBirthDate.Value, Now)
+        If dtpBirthDate.Value.Date.AddYears(age) > Now.Date Then age -= 1
         'la procédure empêche l'utilisateur d'entrer un poids idéal incohérent avec l'objectif choisi.
 
         If cboGoal.SelectedIndex = 2 Then
@@ -427,9 +428,10 @@ Partial Friend NotInheritable Class MainForm
 
 
         ' The target is reset to the current weight every time the profile page is validated, so a
-        ' target typed earlier is lost after going back. numTargetWeight keeps its 1–300 range
-        ' whatever the unit; assigning a NumericUpDown value outside its range throws
+        ' target typed earlier is lost after going back. numTargetWeight's maximum is raised to
+        ' numWeight's when needed; assigning a NumericUpDown value outside its range throws
         ' ArgumentOutOfRangeException.
+        numTargetWeight.Maximum = Math.Max(numTargetWeight.Maximum, numWeight.Maximum)
         numTargetWeight.Value = numWeight.Value
 
         tabControl.SelectTab(2)
