@@ -52,4 +52,19 @@ Public Class StatisticsTests
 		Assert.Equal("18", Carre("_infoSquareWater").InfoText)
 		Assert.Equal("1" & R(1875657775) & "4", Carre("_infoSquareEnergy").InfoText)
 	End Sub
+
+	''' <summary>Three weighings of one day fit no line; fifty past days of 2100 kcal add up past an Integer.</summary>
+	<Fact>
+	Public Sub SameDayWeighingsAndAHistoryOfFiftyDaysKeepThePage()
+		Licence()
+		Pese(-3, 82) : Pese(-3, 82) : Pese(-3, 82)
+		For jour As Integer = 1 To 50
+			Mange(-jour, "Pâtes", 700, 300)
+		Next
+		Ouvrir()
+		Form.SelectExportsTab(Nothing, Nothing)
+
+		Assert.Equal(R(1875701119), Carre("_infoSquareWater").InfoText)
+		Assert.Equal("50" & R(1875657775) & "50", Carre("_infoSquareEnergy").InfoText)
+	End Sub
 End Class

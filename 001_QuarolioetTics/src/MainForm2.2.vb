@@ -60,7 +60,7 @@ Partial Friend NotInheritable Class MainForm2
         Dim origine As Single
         Dim nbPesees As Integer
         Dim derniereDate As Date
-        Dim denominateur As Integer
+        Dim denominateur As Double
         Dim pesee As WeightEntry
         Dim ecartJours As Integer
         Dim sommeX As Integer = 0
@@ -74,7 +74,7 @@ Partial Friend NotInheritable Class MainForm2
         Dim joursDepasses As Short
         Dim nbActivites As Integer
         Dim premiereDate As Date
-        Dim denominateurCalorie As Integer
+        Dim denominateurCalorie As Double
         Dim activite As ActivityItem
         Dim ecartCalorie As Integer
         Dim sommeXCal As Integer = 0
@@ -162,16 +162,16 @@ Partial Friend NotInheritable Class MainForm2
                 sommeXY += ecartJours * CSng(pesee.Poids)
             Next
             ' If every weighing falls on the same day, the denominator is zero. The division is
-            ' done in Single, so pente and origine become infinite or NaN rather than raising an
+            ' done in Double, so pente and origine become infinite or NaN rather than raising an
             ' error.
-            denominateur = nbPesees * sommeXX - sommeX * sommeX
+            denominateur = CDbl(nbPesees) * sommeXX - CDbl(sommeX) * sommeX
             pente = (nbPesees * sommeXY - sommeX * sommeY) / denominateur
             origine = (sommeY * sommeXX - sommeX * sommeXY) / denominateur
 
             ' When IsLicenseValid returns False, the projection is replaced by a fixed text and
             ' unit. The trend arrow below is still computed and shown.
             If HardwareIdentity.IsLicenseValid() Then
-                If pente <> 0 Then
+                If pente <> 0 AndAlso Not Single.IsNaN(pente) Then
                     ' Day offset from derniereDate at which the fitted line reaches the target
                     ' weight. With origine 78, pente -1 and a target of 75, the offset is 3. It is
                     ' then re-based on today, so a date already passed shows the alternative text.
@@ -231,11 +231,11 @@ Partial Friend NotInheritable Class MainForm2
                     joursDepasses += 1S
                 End If
             Next
-            denominateurCalorie = nbActivites * sommeXXCal - sommeXCal * sommeXCal
-            ' These operands are Integer, and VB's / on Integers yields Double. A zero denominator
-            ' therefore gives infinity or NaN before CSng, not an exception.
-            penteCalorie = CSng((nbActivites * sommeXYCal - sommeXCal * sommeCalories) / denominateurCalorie)
-            origineCalorie = CSng((sommeCalories * sommeXXCal - sommeXCal * sommeXYCal) / denominateurCalorie)
+            denominateurCalorie = CDbl(nbActivites) * sommeXXCal - CDbl(sommeXCal) * sommeXCal
+            ' These products are computed in Double. A zero denominator therefore gives infinity
+            ' or NaN before CSng, not an exception.
+            penteCalorie = CSng((CDbl(nbActivites) * sommeXYCal - CDbl(sommeXCal) * sommeCalories) / denominateurCalorie)
+            origineCalorie = CSng((CDbl(sommeCalories) * sommeXXCal - CDbl(sommeXCal) * sommeXYCal) / denominateurCalorie)
 
             If HardwareIdentity.IsLicenseValid() Then
                 _infoSquareEnergy.InfoText = CStr(joursDepasses) & ResourceStrings.GetString(1875657775) & CStr(nbActivites)
