@@ -179,13 +179,19 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
+    Private _splitterTimer As Timer
+
     ''' <summary>
-    ''' _arrowUp changes only when a run finishes. A click during a run starts a second timer in the
-    ''' same direction, and both then step the row. Each click makes a new timer, which is stopped
+    ''' _arrowUp changes only when a run finishes. A click during a run is ignored, so only one
+    ''' timer steps the row. Each accepted click makes a new timer, which is stopped
     ''' at the end but not disposed.
     ''' </summary>
     Public Sub AnimateSplitter(ByVal sender As Object, ByVal e As EventArgs)
+        If _splitterTimer IsNot Nothing AndAlso _splitterTimer.Enabled Then
+            Exit Sub
+        End If
         Dim minuterie As New Timer()
+        _splitterTimer = minuterie
         If _arrowUp Then
             AddHandler minuterie.Tick, AddressOf ExpandAnimationStep
         Else
