@@ -704,25 +704,26 @@ Partial Class MainForm2
         Dim monChemin As String = DataFolder & Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838)
         Dim maxX As Integer
         Dim maxY As Integer
+        Dim windowBounds As Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
 
         ' A maximized window stores a fixed value in place of its size, so the normal size is not
         ' kept while maximized.
         If Me.WindowState = FormWindowState.Maximized Then
             IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message27, ResourceStrings.GetString(1875670452), monChemin)
         Else
-            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message27, Me.Size.Width & ResourceStrings.GetString(1875657148) & Me.Size.Height, monChemin)
+            IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message27, windowBounds.Width & ResourceStrings.GetString(1875657148) & windowBounds.Height, monChemin)
         End If
 
         ' Negative coordinates, such as a window pushed past the left or top edge, are raised to
         ' 0.
-        maxX = Math.Max(Me.Location.X, 0)
-        maxY = Math.Max(Me.Location.Y, 0)
+        maxX = Math.Max(windowBounds.X, 0)
+        maxY = Math.Max(windowBounds.Y, 0)
 
         ' Keeps the whole window inside the virtual screen. For example, a 1920-wide virtual
         ' screen with an 800-wide window at X = 1500 gives Min(1120, 1500) = 1120. Because Min
         ' runs after Max, a window wider than the virtual screen ends up with a negative value.
-        maxX = Math.Min(SystemInformation.VirtualScreen.Width - Me.Size.Width, maxX)
-        maxY = Math.Min(SystemInformation.VirtualScreen.Height - Me.Size.Height, maxY)
+        maxX = Math.Min(SystemInformation.VirtualScreen.Width - windowBounds.Width, maxX)
+        maxY = Math.Min(SystemInformation.VirtualScreen.Height - windowBounds.Height, maxY)
 
         IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message26, maxX & ResourceStrings.GetString(1875657148) & maxY, monChemin)
 
