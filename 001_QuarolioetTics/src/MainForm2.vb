@@ -374,7 +374,7 @@ Partial Friend NotInheritable Class MainForm2
 
     ''' <summary>
     ''' These pens and the brush belong to each form instance and are not held in _components, so
-    ''' Dispose below does not release them. Widths are 4, 3, 2 and 2 in the Graphics page unit,
+    ''' Dispose below releases them separately. Widths are 4, 3, 2 and 2 in the Graphics page unit,
     ''' which is pixels by default.
     ''' </summary>
     Private _penAccent As New Drawing.Pen(Color.DodgerBlue, 4)
@@ -516,6 +516,13 @@ Partial Friend NotInheritable Class MainForm2
             ' before disposing.
             If disposing AndAlso _components IsNot Nothing Then
                 _components.Dispose()
+            End If
+            If disposing Then
+                _penAccent.Dispose()
+                _penOutline.Dispose()
+                _penSky.Dispose()
+                _penChocolate.Dispose()
+                _brushText.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
