@@ -339,9 +339,9 @@ Friend NotInheritable Class NutritionForm
         Label_F9.Text = CStr(ObjpCalorie + MainForm2.ActivityController.getTotalCalorie()) & " Kcal"
 
         ' Consommation du jour en pourcentage 
-        If m = SelectionForm.ViewMode.Percentage Then
-            ' Needs a non-zero ObjpCalorie. With 0 the Double division gives Infinity or NaN and
-            ' CInt throws OverflowException. E.g. 100 g of 2000 kcal gives 400 / 2000 * 100 = 20
+        If m = SelectionForm.ViewMode.Percentage AndAlso ObjpCalorie <> 0 Then
+            ' Skipped when ObjpCalorie is 0, so the labels and PieData22 keep what they had.
+            ' E.g. 100 g of 2000 kcal gives 400 / 2000 * 100 = 20
             ' %.
             Label_F6.Text = CStr(CInt(ObjpProtide * 4 / ObjpCalorie * 100)) & " %"
             Label_F7.Text = CStr(CInt(ObjpGlucide * 4 / ObjpCalorie * 100)) & " %"
@@ -403,6 +403,7 @@ Friend NotInheritable Class NutritionForm
         Dim ConsommationJours As MessageDialog
         ConsommationJours = New MessageDialog(MessageDialog.DialogKind.DailyIntake)
         ConsommationJours.ShowDialog()
+        ConsommationJours.Dispose()
     End Sub
 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -415,6 +416,7 @@ Friend NotInheritable Class NutritionForm
         Dim ConsommationJours As MessageDialog
         ConsommationJours = New MessageDialog(MessageDialog.DialogKind.DailyIntake)
         ConsommationJours.ShowDialog()
+        ConsommationJours.Dispose()
     End Sub
 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -427,6 +429,7 @@ Friend NotInheritable Class NutritionForm
         Dim ConsommationJours As MessageDialog
         ConsommationJours = New MessageDialog(MessageDialog.DialogKind.Recipes)
         ConsommationJours.ShowDialog()
+        ConsommationJours.Dispose()
     End Sub
 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -532,6 +535,7 @@ Friend NotInheritable Class NutritionForm
         ' picked a mode.
         Dim vmr As New SelectionForm(myParamètre)
         vmr.ShowDialog()
+        vmr.Dispose()
         ' Recharge la page avec le choix retenu
         RefreshNutrition(myParamètre.Choice)
     End Sub
