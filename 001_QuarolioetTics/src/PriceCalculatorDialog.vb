@@ -169,9 +169,9 @@ Friend NotInheritable Class PriceCalculatorDialog
         Else
 
             ' The rate per 100 units is derived from the entry itself. E.g. energy 420 over
-            ' quantity 150 gives 42000 \ 150 = 280. The quantity is rounded to a whole number
-            ' before this division.
-            Dim prixAlim As Integer = CInt(100 * energieAlimKj \ energieAlimKcal)
+            ' quantity 150 gives 42000 / 150 = 280. The result is truncated to a whole number
+            ' after this division.
+            Dim prixAlim As Integer = CInt(Fix(100 * energieAlimKj / energieAlimKcal))
             Dim proteineAlim As Single = 100 * proteines / energieAlimKcal
             Dim glucideAlim As Single = 100 * glycides / energieAlimKcal
             Dim lipideAlim As Single = 100 * lipides / energieAlimKcal
