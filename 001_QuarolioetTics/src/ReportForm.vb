@@ -12,6 +12,9 @@ Friend NotInheritable Class ReportForm
     Private currentPrintPage As Integer = 0
     ' XmlDocument used for calculator nutrition and extract allergene
     Private _xmlDoc As XmlDocument
+    ' Dates chosen for the custom period, used in the saved header
+    Private _rangeStart As Date
+    Private _rangeEnd As Date
 
     Public Sub New(ByVal xmlDoc As XmlDocument)
         MyBase.New
@@ -64,6 +67,8 @@ Friend NotInheritable Class ReportForm
             winpropo.Dispose()
             ' The dates are read from infos after the dialog closes.
             recipes = ReportHelper.DatesBetween(infos.StartDate, infos.EndDate)
+            Me._rangeStart = infos.StartDate
+            Me._rangeEnd = infos.EndDate
         End If
         ' With no selection, recipes stays Nothing and the current list is kept.
         If Not recipes Is Nothing Then
@@ -115,12 +120,14 @@ Friend NotInheritable Class ReportForm
         Dim topMargin As single  = ev.MarginBounds.Top
         Dim line  As String = Nothing
         ' Calculate the number of lines per page.  
-        linesPerPage = ev.MarginBounds.Height / _printFont.GetHeight(ev.Graphics)
+        linesPerPage = (ev.MarginBounds.Bottom - ev.MarginBounds.Left*2) / _printFont.GetHeight(ev.Graphics)
         Dim margin As Integer = ev.MarginBounds.Left
         ' title of document
         Dim sf As New StringFormat
         sf.Alignment = StringAlignment.Center
-        ev.Graphics.DrawString("Répartition des repas proposés", New Font("Calibri",12, FontStyle.Bold), New SolidBrush(Color.Black),ev.PageBounds.Width / 2, ev.MarginBounds.Left, sf)
+        Using titleFont As New Font("Calibri", 12, FontStyle.Bold), titleBrush As New SolidBrush(Color.Black)
+            ev.Graphics.DrawString("Répartition des repas proposés", titleFont, titleBrush, ev.PageBounds.Width / 2, ev.MarginBounds.Left, sf)
+        End Using
         ' Print each line of the file.  
         While i < linesPerPage AndAlso Me.currentPrintPage < Me.ListBox1.Items.Count
             line = Me.ListBox1.Items(Me.currentPrintPage).ToString
@@ -161,7 +168,13 @@ Friend NotInheritable Class ReportForm
             span = 30
         End If
         ' generate description for proposition
-        Dim report As String = "Proposition pour la semaine pour " & MainForm2.CurrentUser.nom & ControlChars.CrLf & "du " & DateTime.Today.AddDays(1).ToShortDateString() & " au " & DateTime.Today.AddDays(span).ToShortDateString() & ":"& ControlChars.CrLf
+        Dim fromDate As Date = DateTime.Today.AddDays(1)
+        Dim toDate As Date = DateTime.Today.AddDays(span)
+        If Me._periodBox.SelectedIndex = 3 Then
+            fromDate = Me._rangeStart
+            toDate = Me._rangeEnd
+        End If
+        Dim report As String = "Proposition pour la semaine pour " & MainForm2.CurrentUser.nom & ControlChars.CrLf & "du " & fromDate.ToShortDateString() & " au " & toDate.ToShortDateString() & ":"& ControlChars.CrLf
         For i As Integer = 0 To Me.ListBox1.Items.Count-1
             report &= Me.ListBox1.Items(i).ToString & ControlChars.CrLf
         Next
