@@ -92,7 +92,9 @@ Partial Friend NotInheritable Class ReportForm2
         ' imprime le titre
         Dim myFormat As New StringFormat()
         myFormat.Alignment = StringAlignment.Center
-        e.Graphics.DrawString("Tableau récapitulatif des repas", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), CSng(e.PageBounds.Width / 2), e.MarginBounds.Left, myFormat)
+        Using titleFont As New Font("Calibri", 12, FontStyle.Bold), titleBrush As New SolidBrush(Color.Black)
+            e.Graphics.DrawString("Tableau récapitulatif des repas", titleFont, titleBrush, CSng(e.PageBounds.Width / 2), e.MarginBounds.Left, myFormat)
+        End Using
         ' On imprime chaque ligne de la Listbox.
 
         While count < linesPerPage AndAlso m_CurrentPage < ListBox1.Items.Count
@@ -189,7 +191,7 @@ Partial Friend NotInheritable Class ReportForm2
 
         With SaveFileDialog1
             .Filter = "Fichiers CSV (*.csv)|*.csv"
-            .FileName = "Patient :" & vbTab & vbTab & ":" & vbTab & MainForm2.CurrentUser.nom
+            .FileName = "Patient " & MainForm2.CurrentUser.nom
         End With
 
         If SaveFileDialog1.FileName <> String.Empty AndAlso SaveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
