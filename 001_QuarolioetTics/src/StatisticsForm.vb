@@ -44,4 +44,10 @@ Partial Class StatisticsForm
         pie1.SetList(list)
     End Sub
 
+    Private Sub DisposeLeadBrushes(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If myBrushFristLead IsNot Nothing Then myBrushFristLead.Dispose()
+        If myBrushNextLead IsNot Nothing Then myBrushNextLead.Dispose()
+        If myBrushNextNextLead IsNot Nothing Then myBrushNextNextLead.Dispose()
+    End Sub
+
 End Class
