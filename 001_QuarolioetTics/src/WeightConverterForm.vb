@@ -10,7 +10,7 @@ Friend NotInheritable Class WeightConverterForm
         IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, return_namelist, AppPaths.ApplicationFolder + System.IO.Path.DirectorySeparatorChar + MainForm2.CurrentUser.nom + ResourceStrings.GetString(1875662838))
         ' The factor is the user's current weight from the profile. Every shown and saved value
         ' is divided by it.
-        facteur_conversion = CSng(return_namelist)
+        If Not String.IsNullOrEmpty(return_namelist) Then facteur_conversion = CSng(return_namelist)
         ' This fills the result label before the user changes any input.
         Coefficients()
 
