@@ -321,6 +321,7 @@ Partial Class WeightEntryForm
         Me.numPoitrine.Font = New System.Drawing.Font(My.Resources.FontNameGlobal, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.numPoitrine.ForeColor = System.Drawing.Color.Black
         Me.numPoitrine.Location = New System.Drawing.Point(170, 302)
+        Me.numPoitrine.Maximum = New Decimal(New Integer() {300, 0, 0, 0})
         Me.numPoitrine.Name = "numPoitrine"
         Me.numPoitrine.Size = New System.Drawing.Size(65, 21)
         Me.numPoitrine.TabIndex = 20
