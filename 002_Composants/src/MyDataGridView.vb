@@ -140,6 +140,7 @@ Public NotInheritable Class MyDataGridView
               e.CellBounds.Width, e.CellBounds.Height), Me.HeaderColumnBegin,
                 Me.HeaderColumnEnd, LinearGradientMode.Vertical)
             e.Graphics.FillRectangle(br, e.CellBounds)
+            br.Dispose()
 
             If e.ColumnIndex <> -1 Then
                 If e.ColumnIndex = columnSelect Then
@@ -147,6 +148,7 @@ Public NotInheritable Class MyDataGridView
                e.CellBounds.Width, e.CellBounds.Height), Me.SelectBegin,
                   Me.SelectEnd, LinearGradientMode.Vertical)
                     e.Graphics.FillRectangle(br, e.CellBounds)          
+                    br.Dispose()
                 End If
             End If
 
@@ -155,15 +157,17 @@ Public NotInheritable Class MyDataGridView
             Dim paintPart As DataGridViewPaintParts = DataGridViewPaintParts.Border Or DataGridViewPaintParts.ContentBackground Or DataGridViewPaintParts.ContentForeground Or DataGridViewPaintParts.ErrorIcon Or DataGridViewPaintParts.Focus Or DataGridViewPaintParts.SelectionBackground
             e.Paint(e.ClipBounds, paintPart)
 
+            Using borderPen As New Pen(Me.BorderLine, 1)
             If e.ColumnIndex <> -1 Then
                 ' CInt rounds halves to even: X = 11 gives 10 and X = 10 gives 10, so the outline
                 ' starts one pixel left only on odd X.
-                e.Graphics.DrawRectangle(New Pen(Me.BorderLine, 1), New Rectangle(CInt(e.CellBounds.X - 0.5),
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(CInt(e.CellBounds.X - 0.5),
                    e.CellBounds.Top + 1, CInt(Me.Columns(e.ColumnIndex).Width - 0.5), Me.ColumnHeadersHeight - 2))
             Else
-                e.Graphics.DrawRectangle(New Pen(Me.BorderLine, 1), New Rectangle(e.CellBounds.X - 1,
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(e.CellBounds.X - 1,
                   e.CellBounds.Top + 1, CInt(Me.RowHeadersWidth - 0.5), Me.ColumnHeadersHeight - 2))
             End If
+            End Using
 
             ' Handled stops the default cell painting. The base call below still raises
             ' CellPainting for outside handlers, after this custom painting.
@@ -199,16 +203,19 @@ Public NotInheritable Class MyDataGridView
             End If
 
             e.Graphics.FillRectangle(br, e.CellBounds)
+            br.Dispose()
             Dim paintPart As DataGridViewPaintParts = DataGridViewPaintParts.Border Or DataGridViewPaintParts.ContentBackground Or DataGridViewPaintParts.ContentForeground Or DataGridViewPaintParts.ErrorIcon Or DataGridViewPaintParts.Focus Or DataGridViewPaintParts.SelectionBackground
             e.Paint(e.ClipBounds, paintPart)
 
+            Using borderPen As New Pen(Me.BorderLine, 1)
             If e.ColumnIndex <> -1 Then
-                e.Graphics.DrawRectangle(New Pen(Me.BorderLine, 1), New Rectangle(CInt(e.CellBounds.X - 0.5),
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(CInt(e.CellBounds.X - 0.5),
                    CInt(e.CellBounds.Top - 0.5), CInt(Me.Columns(e.ColumnIndex).Width - 0.5), CInt(Me.Rows(e.RowIndex).Height - 0.5)))
             Else
-                e.Graphics.DrawRectangle(New Pen(Me.BorderLine, 1), New Rectangle(e.CellBounds.X - 1,
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(e.CellBounds.X - 1,
                  CInt(e.CellBounds.Top - 0.5), CInt(Me.RowHeadersWidth + 0.5), CInt(Me.Rows(e.RowIndex).Height - 0.5)))
             End If
+            End Using
 
             e.Handled = True
         End If
