@@ -59,6 +59,9 @@ Public NotInheritable Class MyGroupBox
             End If
 
         End If
+        pen.Dispose()
+        lineBrush.Dispose()
+        txtBrush.Dispose()
     End Sub '::End DrawCaption
 
 #End Region ':: Evenements
