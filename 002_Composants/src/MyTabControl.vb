@@ -14,7 +14,7 @@ Public NotInheritable Class MyTabControl
 
 #Region "::Propriété: HideTabs"
 
-    <DefaultValue(False)> _
+    <DefaultValue(True)> _
     <RefreshProperties(RefreshProperties.All)> _
     Public Property HideTabs() As Boolean
         Get
