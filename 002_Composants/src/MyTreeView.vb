@@ -25,6 +25,7 @@ Public NotInheritable Class MyTreeView
     Dim imgDown As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream("Composants.Fleche-Basse.png"))
     Dim imgUp As Image = Image.FromStream(Assembly.GetExecutingAssembly.GetManifestResourceStream("Composants.Fleche-Haute.png"))
     Dim myRegex As Regex = New Regex("")
+    Dim m_ShownNodes As New System.Collections.Generic.HashSet(Of TreeNode)
 
     ''' <summary>
     ''' The program's separator that follows the food name in a child node's text. Until it is set,
@@ -119,9 +120,9 @@ Public NotInheritable Class MyTreeView
                 g.DrawString(s(1), Me.MyChildFont, myChildForeFcolor, e.Bounds.X + 5 + ms.Width, e.Bounds.Top + 7)
             End If
 
-            ' EnsureVisible expands this node and may scroll, and this runs every time the node is
-            ' painted.
-            If e.Node.Nodes.Count > 0 Then
+            ' EnsureVisible expands this node and may scroll, and this runs only the first time the
+            ' node is painted.
+            If e.Node.Nodes.Count > 0 AndAlso m_ShownNodes.Add(e.Node) Then
                 For i As Integer = 0 To e.Node.Nodes.Count - 1
                     e.Node.Nodes(i).EnsureVisible()
                 Next
