@@ -86,12 +86,12 @@ Public Class TouchListBox
                 Case &H202 ' WM_LBUTTONUP
 
                     If maintient = True Then
+                        ' Cleared first, so one held press gives a single right click.
+                        maintient = False
                         Dim diff As Long = GetMillisecondsDiff(DateTime.Now, LastMouseDown)
                         ' Example: a release 1500 ms after the press gives diff 1500 and opens
                         ' the menu.
                         If diff >= 1100 Then
-                            ' Cleared first, so one held press gives a single right click.
-                            maintient = False
                             Me.DoDoubleCliqLeft()
                         End If
                     End If
