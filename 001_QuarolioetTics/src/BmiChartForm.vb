@@ -27,7 +27,7 @@ Friend NotInheritable Class BmiChartForm
         Dim weightStep, heightStep, column, row, cellColumn, cellRow As Integer
         Dim value As String = CStr(userWeight)
         IniFile.ReadIniValue(section, key, defaultValue, value, AppPaths.ApplicationFolder & IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
-        userWeight = CSng(value)
+        If Not String.IsNullOrEmpty(value) Then userWeight = CSng(value)
         ' The table is in kilograms and centimetres, so pounds and feet are converted first.
         If MainForm2.CurrentUser.unitePoids.Equals(ResourceStrings.GetString(1875658525)) Then
             userWeight = Utilities.PoundsToKilograms(userWeight)

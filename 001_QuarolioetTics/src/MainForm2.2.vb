@@ -84,7 +84,7 @@ Partial Friend NotInheritable Class MainForm2
 
         Dim poidsTexte As String = CStr(poidsActuel)
         IniFile.ReadIniValue(section, cle, defaut, poidsTexte, DataFolder & IO.Path.DirectorySeparatorChar & CurrentUser.nom & ResourceStrings.GetString(1875662838))
-        poidsActuel = CSng(poidsTexte)
+        If Not String.IsNullOrEmpty(poidsTexte) Then poidsActuel = CSng(poidsTexte)
         InfoBox.InfoText = poidsActuel.ToString()
 
         taille = CurrentUser.taille

@@ -40,8 +40,8 @@ Friend NotInheritable Class WeightForm
         Dim x As String = Nothing
 
         IniFile.ReadIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message02, String.Empty, x, AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
-        ' The value read must parse as a number, or CSng throws and the dialog is never built.
-        mfloat_CoeffPoids = CSng(x)
+        ' An empty value keeps the factor of 1; any other must parse as a number, or CSng throws.
+        If Not String.IsNullOrEmpty(x) Then mfloat_CoeffPoids = CSng(x)
 
         ' Fills the label once from the designer defaults before any edit.
         CalculKcal()
