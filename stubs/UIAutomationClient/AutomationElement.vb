@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft's UIAutomationClient assembly (UI Automation of Windows), which Mono does
 ' not ship. It holds the one member the program calls: AutomationElement.FromHandle
-' (001_QuarolioetTics/src/AppPaths.vb, AppPaths_Load).
+' (QuarolioetTics/src/AppPaths.vb, AppPaths_Load).
 Namespace System.Windows.Automation
 
     ''' <summary>
