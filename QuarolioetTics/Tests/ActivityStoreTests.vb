@@ -26,7 +26,7 @@ Public Class ActivityStoreTests
 		Assert.Equal({"Marche rapide", "30"}, {a.Nom, a.Quantite.ToString()})
 		Assert.Equal(150, jour.getTotalCalorie())
 		Assert.Equal({7.5F, 18.75F, 3.5F}, {jour.getTotalProtide(), jour.getTotalGlucide(), jour.getTotalLipide()})
-		Assert.Equal(2150, DietXmlStore.xmlTraverser(Relu(MainForm2.CurrentUser.cheminBolXml), _jour)._column)
+		Assert.Equal(2150, DietXmlStore.xmlTraverser(Relu(MainForm2.CurrentUser.cheminBolXml), _jour).CaloriesLeft)
 	End Sub
 
 	''' <summary>As the Delete key on the activity grid removes it.</summary>
@@ -38,6 +38,6 @@ Public Class ActivityStoreTests
 		Dim jour = ActivityXmlStorage.LoadDayActivities(Relu(MainForm2.CurrentUser.cheminActiviteXml), _jour)
 		Assert.Empty(jour.getListActivitePratiquee())
 		Assert.Equal(0, jour.getTotalCalorie())
-		Assert.Equal(2000, DietXmlStore.xmlTraverser(Relu(MainForm2.CurrentUser.cheminBolXml), _jour)._column)
+		Assert.Equal(2000, DietXmlStore.xmlTraverser(Relu(MainForm2.CurrentUser.cheminBolXml), _jour).CaloriesLeft)
 	End Sub
 End Class

@@ -12,10 +12,10 @@ Public Class DiaryStoreTests
 	End Function
 
 	Private Shared Sub Solde(ByVal b As DisplayMetrics, ByVal calorie As Integer, ByVal protide As Single, ByVal glucide As Single, ByVal lipide As Single)
-		Assert.Equal(calorie, b._column)
-		Assert.Equal(protide, b._weight, 2)
-		Assert.Equal(glucide, b._ratio, 2)
-		Assert.Equal(lipide, b._margin, 2)
+		Assert.Equal(calorie, b.CaloriesLeft)
+		Assert.Equal(protide, b.ProteinsLeft, 2)
+		Assert.Equal(glucide, b.CarbohydratesLeft, 2)
+		Assert.Equal(lipide, b.LipidsLeft, 2)
 	End Sub
 
 	''' <summary>Adds 150 g of apple to the first meal, and shows the entry in the journal tree.</summary>

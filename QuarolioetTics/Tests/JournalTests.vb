@@ -129,7 +129,7 @@ Public Class JournalTests
 
 	''' <summary>The kcal left on the day in the diary file.</summary>
 	Private Function Left(ByVal day As Date) As Integer
-		Return DietXmlStore.xmlTraverser(Saved(), day.ToShortDateString())._column
+		Return DietXmlStore.xmlTraverser(Saved(), day.ToShortDateString()).CaloriesLeft
 	End Function
 
 	Private Function Shown(ByVal meal As Integer) As Single()

@@ -74,11 +74,11 @@ Friend Class ActivityEntryForm
 
                     Dim excell = DietXmlStore.xmlTraverser(xmldoc, dateplusdiff)
 
-                    ' Each share is the amount times that field over _row, rounded to two
+                    ' Each share is the amount times that field over CalorieGoal, rounded to two
                     ' decimals.
-                    Dim Pp = Utilities.RoundDoubleTo(aliments_bolus * excell._count / excell._row, 2)
-                    Dim P = Utilities.RoundDoubleTo(aliments_bolus * excell._span / excell._row, 2)
-                    Dim L = Utilities.RoundDoubleTo(aliments_bolus * excell._offset / excell._row, 2)
+                    Dim Pp = Utilities.RoundDoubleTo(aliments_bolus * excell.ProteinGoal / excell.CalorieGoal, 2)
+                    Dim P = Utilities.RoundDoubleTo(aliments_bolus * excell.CarbohydrateGoal / excell.CalorieGoal, 2)
+                    Dim L = Utilities.RoundDoubleTo(aliments_bolus * excell.LipidGoal / excell.CalorieGoal, 2)
 
                     Dim Aliment_bolus = New ActivityRecord(MainForm2.WeightList.SelectedItem.ToString, Convert.ToInt32(NumericUpDownBorder1.Value), aliments_bolus, Pp, P, L, dateplusdiff) 'creation aliment
 
@@ -108,9 +108,9 @@ Friend Class ActivityEntryForm
 
             Dim excell = DietXmlStore.xmlTraverser(xmldoc, MainForm2.CurrentDate)
 
-            Dim Pp = Utilities.RoundDoubleTo(aliments_bolus * excell._count / excell._row, 2)
-            Dim P = Utilities.RoundDoubleTo(aliments_bolus * excell._span / excell._row, 2)
-            Dim L = Utilities.RoundDoubleTo(aliments_bolus * excell._offset / excell._row, 2)
+            Dim Pp = Utilities.RoundDoubleTo(aliments_bolus * excell.ProteinGoal / excell.CalorieGoal, 2)
+            Dim P = Utilities.RoundDoubleTo(aliments_bolus * excell.CarbohydrateGoal / excell.CalorieGoal, 2)
+            Dim L = Utilities.RoundDoubleTo(aliments_bolus * excell.LipidGoal / excell.CalorieGoal, 2)
 
             Dim Aliment_bolus = New ActivityRecord(MainForm2.WeightList.SelectedItem.ToString, Convert.ToInt32(NumericUpDownBorder1.Value), aliments_bolus, Pp, P, L, CDate(MainForm2.CurrentDate)) 'creation aliment
             MainForm2.ActivityController.addActivitePratiquee(Aliment_bolus) 'ajout de l'aliment dans les activites pratiquees

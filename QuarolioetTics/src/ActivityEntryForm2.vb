@@ -142,11 +142,11 @@ Friend NotInheritable Class ActivityEntryForm2
                 Dim nb_Q_A As Integer = num_Gramme.Value ' Quantité.
                 Dim calorie As DisplayMetrics = DietXmlStore.xmlTraverser(base_Historique, dateTest) ' Récupère les calories se trouvant dans la quantité 1.
 
-                ' Each value is scaled by the product weight over calorie._row and rounded to two
-                ' decimals. For example, with _count 50, _row 100 and 200 g, G_A is 100.
-                Dim G_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._count / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
-                Dim I_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._span / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
-                Dim Pr_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._offset / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+                ' Each value is scaled by the product weight over calorie.CalorieGoal and rounded to two
+                ' decimals. For example, with ProteinGoal 50, CalorieGoal 100 and 200 g, G_A is 100.
+                Dim G_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.ProteinGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+                Dim I_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.CarbohydrateGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+                Dim Pr_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.LipidGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
 
                 Dim aliment_Ajoute As ActivityRecord = _
                         New ActivityRecord(txt_Aliment.Text, _
@@ -180,9 +180,9 @@ Friend NotInheritable Class ActivityEntryForm2
             Dim nb_Q_A As Integer = num_Gramme.Value ' Quantité.
             Dim calorie As DisplayMetrics = DietXmlStore.xmlTraverser(base_Historique, MainForm2.CurrentDate) ' Récupère les calories se trouvant dans la quantité 1.
 
-            Dim G_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._count / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
-            Dim I_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._span / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
-            Dim Pr_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie._offset / calorie._row, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+            Dim G_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.ProteinGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+            Dim I_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.CarbohydrateGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
+            Dim Pr_A As Single = Utilities.RoundDoubleTo(nb_Q_A * calorie.LipidGoal / calorie.CalorieGoal, 2) ' Calcule de la valeur calorifique du produit apr rapport à la quantitée.
 
             Dim aliment_Ajoute As ActivityRecord = _
                     New ActivityRecord(txt_Aliment.Text, _

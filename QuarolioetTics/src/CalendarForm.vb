@@ -144,7 +144,7 @@ Partial Class CalendarForm
                 ' Si l'utilisateur a choisi de ne pas comptabiliser les activites
                 If MainForm2.CurrentUser.comptabiliseActivites = 0 Then
                     ' On verifie que le repas doit être affiché avec ou sans les calories brûlées du jour
-                    If Not contenuRepasDuJour._row = contenuRepasDuJour._column - activiteDuJour.getTotalCalorie() Then
+                    If Not contenuRepasDuJour.CalorieGoal = contenuRepasDuJour.CaloriesLeft - activiteDuJour.getTotalCalorie() Then
                         ' The test skips the day exactly when the shown total would be 0, because
                         ' row = column - activities is the same as row - column + activities = 0.
                         ' For example, row 1800, column 2000 and 300 kcal of activities show 100
@@ -153,7 +153,7 @@ Partial Class CalendarForm
                         informationRepas.StartTime = monProcuSucre
                         informationRepas.EndTime = monProcuSucre.AddHours(1)
                         informationRepas.BackColor = NiceColors.Color0
-                        informationRepas.Text = "Repas vécu : " & CStr(contenuRepasDuJour._row - contenuRepasDuJour._column + activiteDuJour.getTotalCalorie()) & " kcal"
+                        informationRepas.Text = "Repas vécu : " & CStr(contenuRepasDuJour.CalorieGoal - contenuRepasDuJour.CaloriesLeft + activiteDuJour.getTotalCalorie()) & " kcal"
                         Me.bu_tableau_calendrier.CalendarEvents.Add(informationRepas)
 
 
@@ -162,21 +162,21 @@ Partial Class CalendarForm
                         repasDesMacro.EndTime = monProcuSucre.AddHours(1)
                         repasDesMacro.BackColor = NiceColors.Color0
                         ' CInt rounds halves to the even number, so 2.5 shows as 2 and 3.5 as 4.
-                        repasDesMacro.Text = " P : " & CInt(contenuRepasDuJour._count - contenuRepasDuJour._weight + activiteDuJour.getTotalProtide()) &
-                                             " G : " & CInt(contenuRepasDuJour._span - contenuRepasDuJour._ratio + activiteDuJour.getTotalGlucide()) &
-                                             " L : " & CInt(contenuRepasDuJour._offset - contenuRepasDuJour._margin + activiteDuJour.getTotalLipide())
+                        repasDesMacro.Text = " P : " & CInt(contenuRepasDuJour.ProteinGoal - contenuRepasDuJour.ProteinsLeft + activiteDuJour.getTotalProtide()) &
+                                             " G : " & CInt(contenuRepasDuJour.CarbohydrateGoal - contenuRepasDuJour.CarbohydratesLeft + activiteDuJour.getTotalGlucide()) &
+                                             " L : " & CInt(contenuRepasDuJour.LipidGoal - contenuRepasDuJour.LipidsLeft + activiteDuJour.getTotalLipide())
                         Me.bu_tableau_calendrier.CalendarEvents.Add(repasDesMacro)
 
                     End If
                 Else
                     ' Sinon, si l'utilisateur a choisi de comptabiliser les activites
                     ' On verifie que le repas doit être affiché
-                    If Not contenuRepasDuJour._row = contenuRepasDuJour._column Then
+                    If Not contenuRepasDuJour.CalorieGoal = contenuRepasDuJour.CaloriesLeft Then
                         Dim informationRepas As New Composants.Information
                         informationRepas.StartTime = monProcuSucre
                         informationRepas.EndTime = monProcuSucre.AddHours(1)
                         informationRepas.BackColor = NiceColors.Color0
-                        informationRepas.Text = "Repas vécu : " & CStr(contenuRepasDuJour._row - contenuRepasDuJour._column) & " kcal"
+                        informationRepas.Text = "Repas vécu : " & CStr(contenuRepasDuJour.CalorieGoal - contenuRepasDuJour.CaloriesLeft) & " kcal"
                         Me.bu_tableau_calendrier.CalendarEvents.Add(informationRepas)
 
 
@@ -184,9 +184,9 @@ Partial Class CalendarForm
                         repasDesMacro.StartTime = monProcuSucre
                         repasDesMacro.EndTime = monProcuSucre.AddHours(1)
                         repasDesMacro.BackColor = NiceColors.Color0
-                        repasDesMacro.Text = " P : " & CInt(contenuRepasDuJour._count - contenuRepasDuJour._weight) &
-                                             " G : " & CInt(contenuRepasDuJour._span - contenuRepasDuJour._ratio) &
-                                             " L : " & CInt(contenuRepasDuJour._offset - contenuRepasDuJour._margin)
+                        repasDesMacro.Text = " P : " & CInt(contenuRepasDuJour.ProteinGoal - contenuRepasDuJour.ProteinsLeft) &
+                                             " G : " & CInt(contenuRepasDuJour.CarbohydrateGoal - contenuRepasDuJour.CarbohydratesLeft) &
+                                             " L : " & CInt(contenuRepasDuJour.LipidGoal - contenuRepasDuJour.LipidsLeft)
                         Me.bu_tableau_calendrier.CalendarEvents.Add(repasDesMacro)
 
                     End If

@@ -37,10 +37,10 @@ Public Module DataSync
                 Dim a As ActiviteControleur = If(MainForm2.CurrentUser.comptabiliseActivites = 0, ActivityXmlStorage.LoadDayActivities(activites, jour.ToShortDateString()), New ActiviteControleur)
                 jours.Add(New ActivityItem With {
                     .DateC = jour,
-                    .CalorieConso = bilan._row - bilan._column + a.getTotalCalorie(), .CalorieAuto = bilan._row + a.getTotalCalorie(),
-                    .ProtideConso = bilan._count - bilan._weight + a.getTotalProtide(), .ProtideAuto = bilan._count + a.getTotalProtide(),
-                    .GlucideConso = bilan._span - bilan._ratio + a.getTotalGlucide(), .GlucideAuto = bilan._span + a.getTotalGlucide(),
-                    .LipideConso = bilan._offset - bilan._margin + a.getTotalLipide(), .LipideAuto = bilan._offset + a.getTotalLipide()})
+                    .CalorieConso = bilan.CalorieGoal - bilan.CaloriesLeft + a.getTotalCalorie(), .CalorieAuto = bilan.CalorieGoal + a.getTotalCalorie(),
+                    .ProtideConso = bilan.ProteinGoal - bilan.ProteinsLeft + a.getTotalProtide(), .ProtideAuto = bilan.ProteinGoal + a.getTotalProtide(),
+                    .GlucideConso = bilan.CarbohydrateGoal - bilan.CarbohydratesLeft + a.getTotalGlucide(), .GlucideAuto = bilan.CarbohydrateGoal + a.getTotalGlucide(),
+                    .LipideConso = bilan.LipidGoal - bilan.LipidsLeft + a.getTotalLipide(), .LipideAuto = bilan.LipidGoal + a.getTotalLipide()})
             End If
         Next
         Return jours.OrderByDescending(Function(j) j.DateC).Take(_taillePage).ToList()

@@ -62,22 +62,22 @@ Public Module DietXmlStore
         For Each noeud As XmlNode In xmld.GetElementsByTagName(jourDuNoeud)
             Dim poidEtAutreDuJour As New DisplayMetrics
 
-            ' Each pair reads a balance child and the goal attribute with the same key. _row minus
-            ' _column is used as the calories consumed in xmlMettreLesValeurs.
-            poidEtAutreDuJour._column = CInt(noeud.Item(ResourceStrings.GetString(1875658116)).InnerText)
-            poidEtAutreDuJour._row = _
+            ' Each pair reads a balance child and the goal attribute with the same key. CalorieGoal minus
+            ' CaloriesLeft is used as the calories consumed in xmlMettreLesValeurs.
+            poidEtAutreDuJour.CaloriesLeft = CInt(noeud.Item(ResourceStrings.GetString(1875658116)).InnerText)
+            poidEtAutreDuJour.CalorieGoal = _
             CInt(noeud.Item(ResourceStrings.GetString(1875658659)).GetAttribute(ResourceStrings.GetString(1875658116)).ToString())
 
-            poidEtAutreDuJour._weight = CSng(noeud.Item(ResourceStrings.GetString(1875658735)).InnerText)
-            poidEtAutreDuJour._count = _
+            poidEtAutreDuJour.ProteinsLeft = CSng(noeud.Item(ResourceStrings.GetString(1875658735)).InnerText)
+            poidEtAutreDuJour.ProteinGoal = _
             CInt(noeud.Item(ResourceStrings.GetString(1875658659)).GetAttribute(ResourceStrings.GetString(1875658735)).ToString())
 
-            poidEtAutreDuJour._ratio = CSng(noeud.Item(ResourceStrings.GetString(1875658745)).InnerText)
-            poidEtAutreDuJour._span = _
+            poidEtAutreDuJour.CarbohydratesLeft = CSng(noeud.Item(ResourceStrings.GetString(1875658745)).InnerText)
+            poidEtAutreDuJour.CarbohydrateGoal = _
             CInt(noeud.Item(ResourceStrings.GetString(1875658659)).GetAttribute(ResourceStrings.GetString(1875658745)).ToString())
 
-            poidEtAutreDuJour._margin = CSng(noeud.Item(ResourceStrings.GetString(1875658635)).InnerText)
-            poidEtAutreDuJour._offset = _
+            poidEtAutreDuJour.LipidsLeft = CSng(noeud.Item(ResourceStrings.GetString(1875658635)).InnerText)
+            poidEtAutreDuJour.LipidGoal = _
             CInt(noeud.Item(ResourceStrings.GetString(1875658659)).GetAttribute(ResourceStrings.GetString(1875658635)).ToString())
 
             Return poidEtAutreDuJour
@@ -892,20 +892,20 @@ Public Module DietXmlStore
             ' Goal minus balance is what was eaten. With a goal of 2000 and a balance of 1450 that
             ' is 550. When comptabiliseActivites is 0, an activity total of 300 is added and the
             ' label shows 850.
-            MainForm2.StatusClock.Text = (xmlBal._row - xmlBal._column + MainForm2.ActivityController.getTotalCalorie()).ToString()
+            MainForm2.StatusClock.Text = (xmlBal.CalorieGoal - xmlBal.CaloriesLeft + MainForm2.ActivityController.getTotalCalorie()).ToString()
             ' Each gauge receives the remaining amount and the goal. When activities are counted,
             ' the goal is raised by the activity total.
-            MainForm2.PglPanelToolbar.ProtideProgressBar(xmlBal._weight, xmlBal._count + MainForm2.ActivityController.getTotalProtide())
-            MainForm2.PglPanelToolbar.GlucideProgressBar(xmlBal._ratio, xmlBal._span + MainForm2.ActivityController.getTotalGlucide())
-            MainForm2.PglPanelToolbar.LipideProgressBar(xmlBal._margin, xmlBal._offset + MainForm2.ActivityController.getTotalLipide())
+            MainForm2.PglPanelToolbar.ProtideProgressBar(xmlBal.ProteinsLeft, xmlBal.ProteinGoal + MainForm2.ActivityController.getTotalProtide())
+            MainForm2.PglPanelToolbar.GlucideProgressBar(xmlBal.CarbohydratesLeft, xmlBal.CarbohydrateGoal + MainForm2.ActivityController.getTotalGlucide())
+            MainForm2.PglPanelToolbar.LipideProgressBar(xmlBal.LipidsLeft, xmlBal.LipidGoal + MainForm2.ActivityController.getTotalLipide())
         Else
-            MainForm2.StatusClock.Text = (xmlBal._row - xmlBal._column).ToString()
-            MainForm2.PglPanelToolbar.ProtideProgressBar(xmlBal._weight, xmlBal._count)
-            MainForm2.PglPanelToolbar.GlucideProgressBar(xmlBal._ratio, xmlBal._span)
-            MainForm2.PglPanelToolbar.LipideProgressBar(xmlBal._margin, xmlBal._offset)
+            MainForm2.StatusClock.Text = (xmlBal.CalorieGoal - xmlBal.CaloriesLeft).ToString()
+            MainForm2.PglPanelToolbar.ProtideProgressBar(xmlBal.ProteinsLeft, xmlBal.ProteinGoal)
+            MainForm2.PglPanelToolbar.GlucideProgressBar(xmlBal.CarbohydratesLeft, xmlBal.CarbohydrateGoal)
+            MainForm2.PglPanelToolbar.LipideProgressBar(xmlBal.LipidsLeft, xmlBal.LipidGoal)
         End If
 
-        MainForm2.StatusValue.Text = CStr(xmlBal._column)
+        MainForm2.StatusValue.Text = CStr(xmlBal.CaloriesLeft)
 
         ' If objectif matches none of the three captions, objectifBalance keeps the enum's zero
         ' value.
@@ -921,11 +921,11 @@ Public Module DietXmlStore
         depenseEnergetique = MainForm2.CurrentUser.depenseEnergetique
         ' The balance bar always includes the activity total, whatever comptabiliseActivites
         ' holds.
-        MainForm2.BalanceToolbar.Dessine(depenseEnergetique, xmlBal._row - xmlBal._column + MainForm2.ActivityController.getTotalCalorie(), MainForm2.ActivityController.getTotalCalorie(), objectifBalance)
+        MainForm2.BalanceToolbar.Dessine(depenseEnergetique, xmlBal.CalorieGoal - xmlBal.CaloriesLeft + MainForm2.ActivityController.getTotalCalorie(), MainForm2.ActivityController.getTotalCalorie(), objectifBalance)
 
         ' Example: an expenditure of 2200 with 1700 eaten gives 500 * 30 = 15000, which is then
         ' divided by Threshold. Eating more than the expenditure gives a negative estimate.
-        Dim estimation As Single = CSng((depenseEnergetique - (xmlBal._row - xmlBal._column)) * 30 / StringResources.LimitValues.Threshold)
+        Dim estimation As Single = CSng((depenseEnergetique - (xmlBal.CalorieGoal - xmlBal.CaloriesLeft)) * 30 / StringResources.LimitValues.Threshold)
         Dim estimationAffichee As Single
         ' The estimate is in kilograms; it goes through Utilities.KilogramsToPounds only when the
         ' user's unit is the pound. Otherwise it is shown as computed.
@@ -938,7 +938,7 @@ Public Module DietXmlStore
 
         ' The banner visibility set here is overridden below. What this block contributes is the
         ' label colours.
-        If xmlBal._column < 0 Then
+        If xmlBal.CaloriesLeft < 0 Then
             MainForm2.StatusValue.ForeColor = Color.OrangeRed
             MainForm2.StatusTotal.ForeColor = Color.OrangeRed
             MainForm2.PictureBanner.Visible = True
@@ -948,19 +948,19 @@ Public Module DietXmlStore
             MainForm2.PictureBanner.Visible = False
         End If
 
-        If xmlBal._weight < 0 Then
+        If xmlBal.ProteinsLeft < 0 Then
             MainForm2.PglPanelToolbar.ColorProtide = New SolidBrush(Color.Red)
         Else
             MainForm2.PglPanelToolbar.ColorProtide = New SolidBrush(Color.Black)
         End If
 
-        If xmlBal._ratio < 0 Then
+        If xmlBal.CarbohydratesLeft < 0 Then
             MainForm2.PglPanelToolbar.ColorGlucide = New SolidBrush(Color.Red)
         Else
             MainForm2.PglPanelToolbar.ColorGlucide = New SolidBrush(Color.Black)
         End If
 
-        If xmlBal._margin < 0 Then
+        If xmlBal.LipidsLeft < 0 Then
             MainForm2.PglPanelToolbar.ColorLipide = New SolidBrush(Color.Red)
         Else
             MainForm2.PglPanelToolbar.ColorLipide = New SolidBrush(Color.Black)
@@ -968,7 +968,7 @@ Public Module DietXmlStore
 
         ' The banner shows when any of the four balances is negative. It comes after the
         ' single-value checks so that this result is the one kept.
-        If xmlBal._column >= 0 AndAlso xmlBal._weight >= 0 AndAlso xmlBal._ratio >= 0 AndAlso xmlBal._margin >= 0 Then
+        If xmlBal.CaloriesLeft >= 0 AndAlso xmlBal.ProteinsLeft >= 0 AndAlso xmlBal.CarbohydratesLeft >= 0 AndAlso xmlBal.LipidsLeft >= 0 Then
             MainForm2.PictureBanner.Visible = False
         Else
             MainForm2.PictureBanner.Visible = True

@@ -1,13 +1,14 @@
 ''' <summary>
-''' Holds layout values in public fields with no logic. Numeric fields start at zero.
+''' Holds a day's goals and what is left of them, in public fields with no logic. Numeric fields
+''' start at zero.
 ''' </summary>
 Public NotInheritable Class DisplayMetrics
-    Public _column As Integer
-    Public _row As Integer
-    Public _weight As Single
-    Public _count As Integer
-    Public _ratio As Single
-    Public _span As Integer
-    Public _margin As Single
-    Public _offset As Integer
+    Public CaloriesLeft As Integer
+    Public CalorieGoal As Integer
+    Public ProteinsLeft As Single
+    Public ProteinGoal As Integer
+    Public CarbohydratesLeft As Single
+    Public CarbohydrateGoal As Integer
+    Public LipidsLeft As Single
+    Public LipidGoal As Integer
 End Class

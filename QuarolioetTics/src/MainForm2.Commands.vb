@@ -468,26 +468,26 @@ Partial Friend NotInheritable Class MainForm2
         If CurrentUser.comptabiliseActivites = 0 Then
 
             ' affichage des calories + calories depensées par l'activité
-            _foodNames.Add(ResourceStrings.GetString(1875660121) & Utilities.RoundTo(CSng(LeJournal._row - LeJournal._column + ActivityController.getTotalCalorie()), 2).ToString() & ResourceStrings.GetString(1875660064) & CStr(Utilities.RoundTo(CSng(LeJournal._row + ActivityController.getTotalCalorie()), 2)) & ResourceStrings.GetString(1875660083))
+            _foodNames.Add(ResourceStrings.GetString(1875660121) & Utilities.RoundTo(CSng(LeJournal.CalorieGoal - LeJournal.CaloriesLeft + ActivityController.getTotalCalorie()), 2).ToString() & ResourceStrings.GetString(1875660064) & CStr(Utilities.RoundTo(CSng(LeJournal.CalorieGoal + ActivityController.getTotalCalorie()), 2)) & ResourceStrings.GetString(1875660083))
 
             ' affichage des protides + protides de l'activité
-            _foodNames.Add(ResourceStrings.GetString(1875660143) & Utilities.RoundTo(LeJournal._count - LeJournal._weight + ActivityController.getTotalProtide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal._count + ActivityController.getTotalProtide(), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660143) & Utilities.RoundTo(LeJournal.ProteinGoal - LeJournal.ProteinsLeft + ActivityController.getTotalProtide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal.ProteinGoal + ActivityController.getTotalProtide(), 2)) & ResourceStrings.GetString(1875659979))
 
             ' affichage des glucides + glucides de l'activité
-            _foodNames.Add(ResourceStrings.GetString(1875660157) & Utilities.RoundTo(LeJournal._span - LeJournal._ratio + ActivityController.getTotalGlucide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal._span + ActivityController.getTotalGlucide(), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660157) & Utilities.RoundTo(LeJournal.CarbohydrateGoal - LeJournal.CarbohydratesLeft + ActivityController.getTotalGlucide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal.CarbohydrateGoal + ActivityController.getTotalGlucide(), 2)) & ResourceStrings.GetString(1875659979))
 
             ' affichage des lipides + lipides de l'activité
-            _foodNames.Add(ResourceStrings.GetString(1875660051) & Utilities.RoundTo(LeJournal._offset - LeJournal._margin + ActivityController.getTotalLipide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal._offset + ActivityController.getTotalLipide(), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660051) & Utilities.RoundTo(LeJournal.LipidGoal - LeJournal.LipidsLeft + ActivityController.getTotalLipide(), 2).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(LeJournal.LipidGoal + ActivityController.getTotalLipide(), 2)) & ResourceStrings.GetString(1875659979))
 
             ' sinon si aucune gestion d'activité
         Else
-            _foodNames.Add(ResourceStrings.GetString(1875660121) & (LeJournal._row - LeJournal._column).ToString() & ResourceStrings.GetString(1875660064) & CStr(Utilities.RoundTo(CSng(LeJournal._row), 2)) & ResourceStrings.GetString(1875660083))
+            _foodNames.Add(ResourceStrings.GetString(1875660121) & (LeJournal.CalorieGoal - LeJournal.CaloriesLeft).ToString() & ResourceStrings.GetString(1875660064) & CStr(Utilities.RoundTo(CSng(LeJournal.CalorieGoal), 2)) & ResourceStrings.GetString(1875660083))
 
-            _foodNames.Add(ResourceStrings.GetString(1875660143) & CSng(LeJournal._count - LeJournal._weight).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal._count), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660143) & CSng(LeJournal.ProteinGoal - LeJournal.ProteinsLeft).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal.ProteinGoal), 2)) & ResourceStrings.GetString(1875659979))
 
-            _foodNames.Add(ResourceStrings.GetString(1875660157) & CSng(LeJournal._span - LeJournal._ratio).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal._span), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660157) & CSng(LeJournal.CarbohydrateGoal - LeJournal.CarbohydratesLeft).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal.CarbohydrateGoal), 2)) & ResourceStrings.GetString(1875659979))
 
-            _foodNames.Add(ResourceStrings.GetString(1875660051) & CSng(LeJournal._offset - LeJournal._margin).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal._offset), 2)) & ResourceStrings.GetString(1875659979))
+            _foodNames.Add(ResourceStrings.GetString(1875660051) & CSng(LeJournal.LipidGoal - LeJournal.LipidsLeft).ToString() & ResourceStrings.GetString(1875660095) & CStr(Utilities.RoundTo(CSng(LeJournal.LipidGoal), 2)) & ResourceStrings.GetString(1875659979))
         End If
 
         'on rajoute un espace entre les totaux et la liste des aliments

@@ -232,12 +232,12 @@ Friend NotInheritable Class NutritionForm
 
         ' Cherche la valeur de l'objectif
         Dim metrics As DisplayMetrics = DietXmlStore.xmlTraverser(myXmlDoc, MainForm2.CurrentDate)
-        ' The goal figures come from these DisplayMetrics fields. _column, _weight, _ratio and
-        ' _margin are subtracted from them in the calorie split.
-        Dim ObjpCalorie As Integer = metrics._row
-        Dim ObjpProtide As Integer = metrics._count
-        Dim ObjpGlucide As Integer = metrics._span
-        Dim ObjpLipide As Integer = metrics._offset
+        ' The goal figures come from these DisplayMetrics fields. CaloriesLeft, ProteinsLeft, CarbohydratesLeft and
+        ' LipidsLeft are subtracted from them in the calorie split.
+        Dim ObjpCalorie As Integer = metrics.CalorieGoal
+        Dim ObjpProtide As Integer = metrics.ProteinGoal
+        Dim ObjpGlucide As Integer = metrics.CarbohydrateGoal
+        Dim ObjpLipide As Integer = metrics.LipidGoal
         ' Kcal per gram of 4, 4 and 9. E.g. 50, 200 and 60 give 200 + 800 + 540 = 1540.
         ProtideCalorie = totalProtide * 4 + totalGlucide * 4 + totalLipide * 9
 
@@ -277,17 +277,17 @@ Friend NotInheritable Class NutritionForm
             Dim xNew_pg_g As Integer
             'Si la somme !=0
             If ProtideCalorie <> 0 Then
-                ' The calorie goal (ObjpCalorie - metrics._column + activity calories) minus the
+                ' The calorie goal (ObjpCalorie - metrics.CaloriesLeft + activity calories) minus the
                 ' kcal of the three adjusted macro goals. E.g. a total of 2000 with 100 g, 250 g
                 ' and 60 g gives 2000 - 400 - 1000 - 540 = 60 kcal left to spread.
-                reste = CInt(ObjpCalorie - metrics._column + MainForm2.ActivityController.getTotalCalorie() - (ObjpProtide - metrics._weight + MainForm2.ActivityController.getTotalProtide()) * 4.0F - (ObjpGlucide - metrics._ratio + MainForm2.ActivityController.getTotalGlucide()) * 4.0F - (ObjpLipide - metrics._margin + MainForm2.ActivityController.getTotalLipide()) * 9.0F)
+                reste = CInt(ObjpCalorie - metrics.CaloriesLeft + MainForm2.ActivityController.getTotalCalorie() - (ObjpProtide - metrics.ProteinsLeft + MainForm2.ActivityController.getTotalProtide()) * 4.0F - (ObjpGlucide - metrics.CarbohydratesLeft + MainForm2.ActivityController.getTotalGlucide()) * 4.0F - (ObjpLipide - metrics.LipidsLeft + MainForm2.ActivityController.getTotalLipide()) * 9.0F)
                 ' Fix truncates toward zero, so 60 adds 15 here and 15 below, while -6 adds -1 to
                 ' each. This figure goes to Label_F2 and the "Protide" slice despite its name.
-                xNew_pg_g = CInt((ObjpProtide - metrics._weight + MainForm2.ActivityController.getTotalProtide()) * 4.0F + Fix(reste / 4))
-                xNew_pc_g = CInt((ObjpGlucide - metrics._ratio + MainForm2.ActivityController.getTotalGlucide()) * 4.0F + Fix(reste / 4))
+                xNew_pg_g = CInt((ObjpProtide - metrics.ProteinsLeft + MainForm2.ActivityController.getTotalProtide()) * 4.0F + Fix(reste / 4))
+                xNew_pc_g = CInt((ObjpGlucide - metrics.CarbohydratesLeft + MainForm2.ActivityController.getTotalGlucide()) * 4.0F + Fix(reste / 4))
                 ' Takes whatever is left, so the three figures always add up to the calorie total.
                 ' In the example, 2000 - 415 - 1015 = 570.
-                xNew_pp_g = ObjpCalorie - metrics._column + MainForm2.ActivityController.getTotalCalorie() - xNew_pg_g - xNew_pc_g
+                xNew_pp_g = ObjpCalorie - metrics.CaloriesLeft + MainForm2.ActivityController.getTotalCalorie() - xNew_pg_g - xNew_pc_g
             Else
                 xNew_pg_g = 0
                 xNew_pc_g = 0
@@ -331,9 +331,9 @@ Friend NotInheritable Class NutritionForm
             PieData7.SetList(data)
         End If
 
-        ' The calorie goal less metrics._column plus activity calories. Label_F9 below shows the
-        ' same sum without the _column term.
-        Label_F5.Text = (ObjpCalorie - metrics._column + MainForm2.ActivityController.getTotalCalorie()).ToString() & " Kcal"
+        ' The calorie goal less metrics.CaloriesLeft plus activity calories. Label_F9 below shows the
+        ' same sum without the CaloriesLeft term.
+        Label_F5.Text = (ObjpCalorie - metrics.CaloriesLeft + MainForm2.ActivityController.getTotalCalorie()).ToString() & " Kcal"
 
         ' Affiche la consommation du jour 
         Label_F9.Text = CStr(ObjpCalorie + MainForm2.ActivityController.getTotalCalorie()) & " Kcal"
@@ -356,7 +356,7 @@ Friend NotInheritable Class NutritionForm
             PieData22.SetList(data)
             ' Sinon si en calorie 
         ElseIf m = SelectionForm.ViewMode.Calories Then
-            ' The same split as above but without the metrics._column, _weight, _ratio and _margin
+            ' The same split as above but without the metrics.CaloriesLeft, ProteinsLeft, CarbohydratesLeft and LipidsLeft
             ' terms, so it adds up to the Label_F9 total rather than the Label_F5 one.
             Dim resteJour As Integer = CInt(ObjpCalorie + MainForm2.ActivityController.getTotalCalorie() - (ObjpProtide + MainForm2.ActivityController.getTotalProtide()) * 4.0F - (ObjpGlucide + MainForm2.ActivityController.getTotalGlucide()) * 4.0F - (ObjpLipide + MainForm2.ActivityController.getTotalLipide()) * 9.0F)
             btotalProtide1 = CInt((ObjpProtide + MainForm2.ActivityController.getTotalProtide()) * 4.0F + Fix(resteJour / 4))
