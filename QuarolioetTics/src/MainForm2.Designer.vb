@@ -90,10 +90,10 @@ Partial Class MainForm2
         Me._menuItemTarget = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemGoals = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemSelect = New System.Windows.Forms.ToolStripMenuItem()
-        Me._menuItemLanguageFr = New System.Windows.Forms.ToolStripMenuItem()
-        Me._menuItemLanguageEn = New System.Windows.Forms.ToolStripMenuItem()
-        Me._menuItemColors = New System.Windows.Forms.ToolStripMenuItem()
-        Me._menuItemTheme = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemLabelTwo = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemLabelThree = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemLabelFour = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuItemLabelFive = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuItemClear = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuSeparatorSix = New System.Windows.Forms.ToolStripSeparator()
         Me._menuItemWeek = New System.Windows.Forms.ToolStripMenuItem()
@@ -836,7 +836,7 @@ Partial Class MainForm2
         '
         '_menuItemGoals
         '
-        Me._menuItemGoals.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemSelect, Me._menuItemLanguageFr, Me._menuItemLanguageEn, Me._menuItemColors, Me._menuItemTheme})
+        Me._menuItemGoals.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._menuItemSelect, Me._menuItemLabelTwo, Me._menuItemLabelThree, Me._menuItemLabelFour, Me._menuItemLabelFive})
         Me._menuItemGoals.Name = "_menuItemGoals"
         Me._menuItemGoals.Text = "_menuItemGoals"
         '
@@ -846,29 +846,29 @@ Partial Class MainForm2
         Me._menuItemSelect.Text = StringResources.LabelStrings.LabelOne
         AddHandler Me._menuItemSelect.Click, AddressOf Me.ResetSelectedNodes
         '
-        '_menuItemLanguageFr
+        '_menuItemLabelTwo
         '
-        Me._menuItemLanguageFr.Name = "_menuItemLanguageFr"
-        Me._menuItemLanguageFr.Text = StringResources.LabelStrings.LabelTwo
-        AddHandler Me._menuItemLanguageFr.Click, AddressOf Me.MarkSelectedAsWw
+        Me._menuItemLabelTwo.Name = "_menuItemLabelTwo"
+        Me._menuItemLabelTwo.Text = StringResources.LabelStrings.LabelTwo
+        AddHandler Me._menuItemLabelTwo.Click, AddressOf Me.MoveSelectedToLabelTwo
         '
-        '_menuItemLanguageEn
+        '_menuItemLabelThree
         '
-        Me._menuItemLanguageEn.Name = "_menuItemLanguageEn"
-        Me._menuItemLanguageEn.Text = StringResources.LabelStrings.LabelThree
-        AddHandler Me._menuItemLanguageEn.Click, AddressOf Me.MarkSelectedAsWx
+        Me._menuItemLabelThree.Name = "_menuItemLabelThree"
+        Me._menuItemLabelThree.Text = StringResources.LabelStrings.LabelThree
+        AddHandler Me._menuItemLabelThree.Click, AddressOf Me.MoveSelectedToLabelThree
         '
-        '_menuItemColors
+        '_menuItemLabelFour
         '
-        Me._menuItemColors.Name = "_menuItemColors"
-        Me._menuItemColors.Text = StringResources.LabelStrings.LabelFour
-        AddHandler Me._menuItemColors.Click, AddressOf Me.MarkSelectedAsWy
+        Me._menuItemLabelFour.Name = "_menuItemLabelFour"
+        Me._menuItemLabelFour.Text = StringResources.LabelStrings.LabelFour
+        AddHandler Me._menuItemLabelFour.Click, AddressOf Me.MoveSelectedToLabelFour
         '
-        '_menuItemTheme
+        '_menuItemLabelFive
         '
-        Me._menuItemTheme.Name = "_menuItemTheme"
-        Me._menuItemTheme.Text = StringResources.LabelStrings.LabelFive
-        AddHandler Me._menuItemTheme.Click, AddressOf Me.MarkSelectedAsWz
+        Me._menuItemLabelFive.Name = "_menuItemLabelFive"
+        Me._menuItemLabelFive.Text = StringResources.LabelStrings.LabelFive
+        AddHandler Me._menuItemLabelFive.Click, AddressOf Me.MoveSelectedToLabelFive
         '
         '_menuItemClear
         '

@@ -312,7 +312,7 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
-    Public Sub MarkSelectedAsWw(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub MoveSelectedToLabelTwo(ByVal sender As Object, ByVal e As EventArgs)
         ' Moving to LabelTwo is the only move that requires a licence.
         If Not HardwareIdentity.IsLicenseValid() Then
             MessageBox.Show(ResourceStrings.GetString(1875700411), ResourceStrings.GetString(1875662761), MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
@@ -339,7 +339,7 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
-    Public Sub MarkSelectedAsWx(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub MoveSelectedToLabelThree(ByVal sender As Object, ByVal e As EventArgs)
         If NoteTree.SelectedNode IsNot Nothing Then
             Dim noeud As TreeNode
             Dim i As Integer
@@ -361,7 +361,7 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
-    Public Sub MarkSelectedAsWy(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub MoveSelectedToLabelFour(ByVal sender As Object, ByVal e As EventArgs)
         If NoteTree.SelectedNode IsNot Nothing Then
             Dim noeud As TreeNode
             Dim i As Integer
@@ -383,7 +383,7 @@ Partial Friend NotInheritable Class MainForm2
         End If
     End Sub
 
-    Public Sub MarkSelectedAsWz(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub MoveSelectedToLabelFive(ByVal sender As Object, ByVal e As EventArgs)
         If NoteTree.SelectedNode IsNot Nothing Then
             Dim i As Integer
             Dim texte As String = NoteTree.SelectedNode.Text

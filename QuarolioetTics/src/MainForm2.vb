@@ -143,7 +143,7 @@ Partial Friend NotInheritable Class MainForm2
     Private _menuItemProfile As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemUser As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemLanguage As System.Windows.Forms.ToolStripMenuItem
-    Private _menuItemTheme As System.Windows.Forms.ToolStripMenuItem
+    Private _menuItemLabelFive As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemUpdate As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemQuit As System.Windows.Forms.ToolStripMenuItem
     Private _searchFieldFood As Composants.ChampRecherche
@@ -177,8 +177,8 @@ Partial Friend NotInheritable Class MainForm2
     Private _menuItemZoomIn As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemZoomOut As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemFullScreen As System.Windows.Forms.ToolStripMenuItem
-    Private _menuItemLanguageFr As System.Windows.Forms.ToolStripMenuItem
-    Private _menuItemLanguageEn As System.Windows.Forms.ToolStripMenuItem
+    Private _menuItemLabelTwo As System.Windows.Forms.ToolStripMenuItem
+    Private _menuItemLabelThree As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemWeek As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemMonth As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemYear As System.Windows.Forms.ToolStripMenuItem
@@ -246,7 +246,7 @@ Partial Friend NotInheritable Class MainForm2
     Private _menuItemNotes As System.Windows.Forms.ToolStripMenuItem
     Private _menuItemTags As System.Windows.Forms.ToolStripMenuItem
     Friend PictureDivider As System.Windows.Forms.PictureBox
-    Private _menuItemColors As System.Windows.Forms.ToolStripMenuItem
+    Private _menuItemLabelFour As System.Windows.Forms.ToolStripMenuItem
     Private _buttonAddFood As System.Windows.Forms.Button
     Private _newEntryButton As System.Windows.Forms.Button
     Public Shared ToolbarButtonNew As System.Windows.Forms.ToolStripButton
