@@ -23,4 +23,14 @@ Public Class DayNoteTests
 		Assert.Equal("Reste : une pomme", XmlStorage.ReadXmlField(jour, relu))
 		Assert.Equal("", XmlStorage.ReadXmlField(New Date(2024, 3, 10).ToShortDateString(), relu))
 	End Sub
+
+	''' <summary>The earlier layout's entry: writing with create replaces all the old values of the key.</summary>
+	<Fact>
+	Public Sub AnEntryOfTheEarlierLayoutKeepsOnlyTheValueWritten()
+		Dim doc As New XmlDocument
+		doc.LoadXml("<Racine><Values.Note><Value>a</Value><Value>b</Value></Values.Note></Racine>")
+		XmlStorage.WriteXmlEntry(_file, "Note", "c", True, doc)
+		Assert.Equal(1, doc.DocumentElement("Values.Note").ChildNodes.Count)
+		Assert.Equal("c", XmlStorage.ReadXmlEntry("Note", doc))
+	End Sub
 End Class

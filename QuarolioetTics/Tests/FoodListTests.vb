@@ -163,6 +163,25 @@ Public Class FoodListTests
 		Assert.Equal({R(1875705742)}, Repondre(Sub() Fenetre.OnItemEditClick(Fenetre, EventArgs.Empty), Ok))
 	End Sub
 
+	''' <summary>The food search of the second list shows foods there, so that list has no category to rename.</summary>
+	<Fact>
+	Public Sub RenamingACategoryWhileTheSecondListShowsASearchRenamesTheOthers()
+		Ouvrir()
+		Dim recherche = Champ(Of ChampRecherche)(Fenetre, "_searchFieldFood")
+		recherche.TextValue = "car"
+		recherche.PictureBoxRechercherClick(recherche, EventArgs.Empty)
+		MainForm2.ItemListBox.SelectedItem = "Legumes"
+		Repondre(Sub() Fenetre.OnItemEditClick(Fenetre, EventArgs.Empty),
+			Sub(f)
+				Champ(Of TextBoxBorder)(f, "nouveauLibelle").Text = "Legumes verts"
+				CType(f, EditNameDialog).OnConfirmClick(f, EventArgs.Empty)
+			End Sub, Ok)
+
+		Assert.Equal({"Fruits", "Legumes verts", R(1875664127)}, Liste())
+		Assert.Equal({"Carotte"}, MainForm2.CategoryListBox.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
+		Assert.Equal({"Carotte"}, AlimentsDe("Legumes verts"))
+	End Sub
+
 	''' <summary>Saving the order ends the program (OpenWebsiteAndExit), so the test stops before it.</summary>
 	<Fact>
 	Public Sub TheCategoryOrderDialogListsTheFilesCategoriesAndKeepsTheChoiceInTheProfile()

@@ -86,4 +86,18 @@ Public Class ProfileTests
 		Assert.All(Files("Marie"), Sub(f) Assert.False(File.Exists(f), f))
 		Assert.All(Files("Paul"), Sub(f) Assert.True(File.Exists(f), f))
 	End Sub
+
+	''' <summary>The installer's registry value is looked at on every start; a fresh install without it still opens the chooser.</summary>
+	<Fact>
+	Public Sub TheChooserOpensWithoutTheInstallersRegistryValue()
+		Dim cle = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RegItemSystem.SubKeyValeur, True)
+		cle.DeleteValue(RegItemSystem.SubKeyVerifCreerIcone)
+		Try
+			Using form = Chooser()
+				Assert.Empty(form.Controls.OfType(Of ComboBoxBorder)().Single().Items)
+			End Using
+		Finally
+			cle.SetValue(RegItemSystem.SubKeyVerifCreerIcone, 0, Microsoft.Win32.RegistryValueKind.DWord)
+		End Try
+	End Sub
 End Class

@@ -104,8 +104,17 @@ Public Class RecipeTests
 				CatalogForm.ListBox6.SelectedIndex = 1
 				fenetre.OnItemDoubleClicked(f, EventArgs.Empty)
 				Assert.Equal({"Pomme;150;78"}, Lignes(fenetre.ItemGrid))
+				' The picture whose tooltip says delete removes the row clicked; the food is then added again.
+				fenetre.ItemGrid.CurrentCell = fenetre.ItemGrid.Rows(0).Cells(0)
+				GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Champ(Of PictureBox)(f, "deletePic"), {EventArgs.Empty})
+				Assert.Empty(Lignes(fenetre.ItemGrid))
+				fenetre.OnItemDoubleClicked(f, EventArgs.Empty)
 				Champ(Of TextBox)(f, "TextBox1").Text = "Compote"
 				fenetre.OnSave(f, EventArgs.Empty)
+			End Sub,
+			Sub(f)
+				Champ(Of NumericUpDownBorder)(f, "NumericUpDownBorder1").Value = 150
+				CType(f, AddFoodForm).AddEntry(f, EventArgs.Empty)
 			End Sub,
 			Sub(f)
 				Champ(Of NumericUpDownBorder)(f, "NumericUpDownBorder1").Value = 150

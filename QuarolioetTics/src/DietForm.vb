@@ -951,7 +951,7 @@ Partial Friend NotInheritable Class DietForm
         End If
 
         IniFile.WriteIniValue(ResourceStrings.GetString(1875662820), StringResources.MessageStrings.Message11, _
-                        Me.cbb_Aliment.SelectedItem.ToString(), AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
+                        CStr(Me.cbb_Aliment.SelectedIndex), AppPaths.ApplicationFolder & System.IO.Path.DirectorySeparatorChar & MainForm2.CurrentUser.nom & ResourceStrings.GetString(1875662838))
 
         MessageBox.Show(ResourceStrings.GetString(1875673924), ResourceStrings.GetString(1875668932) _
                         , MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)

@@ -21,10 +21,11 @@ Friend NotInheritable Class EditNameDialog
 
     ''' <summary>
     ''' Keeps the renamed meal at its old position. Only the first copy of a duplicate name is
-    ''' replaced. If the name is absent, IndexOf gives -1 and Insert throws.
+    ''' replaced. A list that does not hold the name is left as it is.
     ''' </summary>
     Private Sub modifierRep(ByRef listDePaniers As List(Of String), ByVal v1 As String, ByVal vv As String)
         Dim index As Integer = listDePaniers.IndexOf(v1)
+        If index = -1 Then Return
         listDePaniers.Remove(v1)
         listDePaniers.Insert(index, vv)
     End Sub
@@ -34,14 +35,14 @@ Friend NotInheritable Class EditNameDialog
     ''' </summary>
     Private Sub modifierRep(ByRef listDePaniers As ListBox, ByVal v1 As String, ByVal vv As String)
         Dim index As Integer = listDePaniers.Items.IndexOf(v1)
+        If index = -1 Then Return
         listDePaniers.Items.Remove(v1)
         listDePaniers.Items.Insert(index, vv)
     End Sub
 
     Public Sub OnConfirmClick(sender As Object, e As EventArgs) Handles closeModifierPicture.Click
 
-        ' The lists are renamed one after another. If a call throws partway, the earlier lists are
-        ' already renamed while the later lists and the profile keep the old name.
+        ' The lists are renamed one after another, then the profile.
         modifierRep(listeDePaniers, nomDeRepasAAefacer, nouveauLibelle.Text)
         modifierRep(MainForm2.CategoryListBox, nomDeRepasAAefacer, nouveauLibelle.Text)
         modifierRep(MainForm2.ItemListBox, nomDeRepasAAefacer, nouveauLibelle.Text)

@@ -269,9 +269,9 @@ Public Module Utilities
         ' Opened read-only, so administrator rights are not needed to read it.
         Dim subKEY As RegistryKey = Registry.LocalMachine.OpenSubKey(RegItemSystem.SubKeyValeur, False)
 
-        ' Requires both the key and the value to exist. The value must be a DWORD: a boxed Integer
-        ' 1 equals 1, but a string "1" does not.
-        resultat = subKEY.GetValue(RegItemSystem.SubKeyVerifCreerIcone).Equals(1)
+        ' A missing key or value gives False. The value must be a DWORD: a boxed Integer 1 equals
+        ' 1, but a string "1" does not.
+        resultat = subKEY IsNot Nothing AndAlso Object.Equals(subKEY.GetValue(RegItemSystem.SubKeyVerifCreerIcone), 1)
 
         Return resultat
     End Function
@@ -295,7 +295,7 @@ Public Module Utilities
     ''' Verif si Windows peu suivre sur le site
     ''' </summary>
     Function IsLegacyFlagEnabled() As Boolean
-        ' Unlike HasRegistryFlag, a missing key or value returns False here.
+        ' As in HasRegistryFlag, a missing key or value returns False.
         Dim subKEY As RegistryKey = Registry.LocalMachine.OpenSubKey(RegItemSystem.SubKeyLocationVerifPageWeb, False)
         If subKEY Is Nothing Then
             Return False

@@ -38,7 +38,7 @@ Public Module XmlStorage
         Dim node As String = "Values." & key.Replace(" ", Nothing)
 
         If create = True Then
-            For Each xmlnode As XmlNode In doc.DocumentElement.Item(node).ChildNodes
+            For Each xmlnode As XmlNode In doc.DocumentElement.Item(node).ChildNodes.Cast(Of XmlNode)().ToList()
                 If xmlnode.Name.Equals("Value") Then
                     xmlnode.ParentNode.RemoveChild(xmlnode)
                 End If
