@@ -21,4 +21,13 @@ Public MustInherit Class DataFileTest
 	Protected Shared Function R(ByVal id As Integer) As String
 		Return ResourceStrings.GetString(id)
 	End Function
+
+	''' <summary>Raises a control's event as the user's gesture does (OnClick, OnMouseDoubleClick, OnKeyDown).</summary>
+	Protected Shared Sub Declencher(ByVal controle As Control, ByVal methode As String, ByVal args As EventArgs)
+		controle.GetType().GetMethod(methode, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {args.GetType()}, Nothing).Invoke(controle, {args})
+	End Sub
+
+	Protected Shared Sub Cliquer(ByVal controle As Control)
+		Declencher(controle, "OnClick", EventArgs.Empty)
+	End Sub
 End Class

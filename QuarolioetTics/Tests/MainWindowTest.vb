@@ -149,18 +149,9 @@ Public MustInherit Class MainWindowTest
 		Return CType(If(f IsNot Nothing, f.GetValue(objet), objet.GetType().GetProperty(nom, Tous).GetValue(objet)), T)
 	End Function
 
-	''' <summary>Raises a control's event as the user's gesture does (OnClick, OnMouseDoubleClick, OnKeyDown).</summary>
-	Protected Shared Sub Declencher(ByVal controle As Control, ByVal methode As String, ByVal args As EventArgs)
-		controle.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {args.GetType()}, Nothing).Invoke(controle, {args})
-	End Sub
-
 	Protected Shared Function Controles(ByVal parent As Control) As IEnumerable(Of Control)
 		Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
 	End Function
-
-	Protected Shared Sub Cliquer(ByVal controle As Control)
-		Declencher(controle, "OnClick", EventArgs.Empty)
-	End Sub
 
 	Protected Shared Function Relu(ByVal chemin As String) As Xml.XmlDocument
 		Dim doc As New Xml.XmlDocument

@@ -96,6 +96,11 @@ Public Class RecipeTests
 	<Fact>
 	Public Sub TheFoodDatabaseWindowBuildsARecipeFromTheFoodFileAndSavesIt()
 		Ouvrir(avecRecette:=False)
+		Dim ajouter150g As Action(Of Form) =
+			Sub(f)
+				Champ(Of NumericUpDownBorder)(f, "NumericUpDownBorder1").Value = 150
+				CType(f, AddFoodForm).AddEntry(f, EventArgs.Empty)
+			End Sub
 		Repondre(Sub() Champ(Of ToolStripMenuItem)(Fenetre, "_menuItemFavorites").PerformClick(),
 			Sub(f)
 				Dim fenetre = CType(f, CatalogForm)
@@ -106,20 +111,13 @@ Public Class RecipeTests
 				Assert.Equal({"Pomme;150;78"}, Lignes(fenetre.ItemGrid))
 				' The picture whose tooltip says delete removes the row clicked; the food is then added again.
 				fenetre.ItemGrid.CurrentCell = fenetre.ItemGrid.Rows(0).Cells(0)
-				GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Champ(Of PictureBox)(f, "deletePic"), {EventArgs.Empty})
+				Cliquer(Champ(Of PictureBox)(f, "deletePic"))
 				Assert.Empty(Lignes(fenetre.ItemGrid))
 				fenetre.OnItemDoubleClicked(f, EventArgs.Empty)
 				Champ(Of TextBox)(f, "TextBox1").Text = "Compote"
 				fenetre.OnSave(f, EventArgs.Empty)
 			End Sub,
-			Sub(f)
-				Champ(Of NumericUpDownBorder)(f, "NumericUpDownBorder1").Value = 150
-				CType(f, AddFoodForm).AddEntry(f, EventArgs.Empty)
-			End Sub,
-			Sub(f)
-				Champ(Of NumericUpDownBorder)(f, "NumericUpDownBorder1").Value = 150
-				CType(f, AddFoodForm).AddEntry(f, EventArgs.Empty)
-			End Sub, Ok)
+			ajouter150g, ajouter150g, Ok)
 
 		Dim compote = Recette("Compote")
 		Assert.Equal({"Pomme;150;78"}, compote.Items.Select(Function(i) i.Nom & ";" & i.Poids & ";" & i.Calorie).ToArray())
